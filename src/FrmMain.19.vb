@@ -1,0 +1,49 @@
+Partial Public Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Private Sub PictureBox_CuePoint_PLAYER2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Try
+            ' Index 1 is the second deck. Markers do nothing while it holds no song.
+            If (DJStudio.Player_GetStatus(1) <> AudioDjStudio.enumPlayerStatus.SOUND_NONE) Then
+                Dim Temp_Button_Cue_Point As New Button
+                Temp_Button_Cue_Point.Text = sender.Tag
+                ' ManageCuePoint takes a Button, so a throwaway button carries the clicked
+                ' marker's Tag as its Text.
+                ManageCuePoint(1, Temp_Button_Cue_Point, CueOperation.SeekCue, -1)
+                ' Disposed right after the seek, since it only exists to pass the Tag.
+                Temp_Button_Cue_Point.Dispose()
+            End If
+        Catch ex As Exception
+            LogsForm_Add(FunctionReturnString_ProcessException(ex) & " - PictureBox_CuePoint_PLAYER2_MouseDown : " & sender.Tag & "")
+        End Try
+    End Sub
+
+    Private Sub PictureBox_CuePoint_PLAYER1_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            ' sender is late bound. Any failure to swap the highlight image is silently ignored.
+            sender.Image = My.Resources.cue_point_select
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub PictureBox_CuePoint_PLAYER1_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            sender.Image = My.Resources.cue_point
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub PictureBox_CuePoint_PLAYER2_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            sender.Image = My.Resources.cue_point_select
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub PictureBox_CuePoint_PLAYER2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            sender.Image = My.Resources.cue_point
+        Catch ex As Exception
+        End Try
+    End Sub
+End Class

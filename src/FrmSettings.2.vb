@@ -1,0 +1,173 @@
+Partial Public Class FrmSettings
+  Inherits System.Windows.Forms.Form
+
+  Private WithEvents Timer_RecorderReady As System.Windows.Forms.Timer
+
+#Region "Recorder settings"
+
+#End Region
+
+  ''' <summary>
+  ''' One handler serves Apply, Cancel, Open Folder and Browse and picks the action by the sender's
+  ''' control name, so renaming a button silently disables its branch.
+  ''' </summary>
+  Private Sub Button_Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Dim Lang As String = Nothing
+    Dim intComboBox_Languages As Integer
+
+    Select Case sender.Name
+      Case "Button_Apply"
+
+#Region "Language"
+        ' Default used when no language is selected (index -1) or the index is past the last case.
+        ' The case order must match the item order in ComboBox_Languages.
+        Lang = "en-US"
+        intComboBox_Languages = Me.ComboBox_Languages.SelectedIndex
+        Select Case intComboBox_Languages
+          Case 0
+            Lang = "en-US"
+          Case 1
+            Lang = "fr-FR"
+          Case 2
+            Lang = "de-DE"
+          Case 3
+            Lang = "es-ES"
+          Case 4
+            Lang = "it-IT"
+          Case 5
+            Lang = "pt-PT"
+          Case 6
+            Lang = "nl-NL"
+          Case 7
+            Lang = "ru-RU"
+          Case 8
+            Lang = "ja-JP"
+          Case 9
+            Lang = "zh-CN"
+          Case 10
+            Lang = "ko-KR"
+          Case 11
+            Lang = "ar-SA"
+          Case 12
+            Lang = "tr-TR"
+          Case 13
+            Lang = "pl-PL"
+          Case 14
+            Lang = "sv-SE"
+          Case 15
+            Lang = "da-DK"
+          Case 16
+            Lang = "el-GR"
+          Case 17
+            Lang = "cs-CZ"
+          Case 18
+            Lang = "hu-HU"
+          Case 19
+            Lang = "fi-FI"
+        End Select
+        ' The registry value persists the choice for the next start. The thread cultures affect
+        ' only resources and formatting read afterwards on this thread.
+        My.Computer.Registry.SetValue(My.Settings.RegistryPath, "Language", Lang)
+        System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo(Lang)
+        System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo(Lang)
+#End Region
+
+#Region "Playback"
+        ' SelectedIndex is -1 when nothing is selected, and that value is passed on unchanged.
+        m_iOutputDeviceMaster = CShort(Fix(Me.ComboBox_Playback_Master.SelectedIndex))
+        m_iOutputDeviceMonitor = CShort(Fix(Me.ComboBox_Playback_Monitor.SelectedIndex))
+#End Region
+
+#Region "UPDATES"
+        If Chk_CheckUpdates.Checked = True Then
+          ' Stored as the strings "TRUE"/"FALSE", not as a Boolean, so readers must compare the
+          ' text.
+          My.Settings.Setting_AutomaticallyCheckUpdate = "TRUE"
+        Else
+          My.Settings.Setting_AutomaticallyCheckUpdate = "FALSE"
+        End If
+
+        If Chk_SendReport.Checked = False Then
+          My.Settings.SendReport = "FALSE"
+        Else
+          My.Settings.SendReport = "TRUE"
+        End If
+#End Region
+
+#Region "Automix"
+        ' The trackbar is in seconds and the setting in milliseconds, so 15 becomes 15000.
+        My.Settings.AutoMix_TriggerEndofSongMS = TrackBar_AutoMixTriggerEndofSong.Value * 1000
+#End Region
+
+#Region "RECORDER"
+        ' Indexes are stored as text. With no selection this writes "-1".
+        My.Settings.Recorder_FileRenaimingType = Me.ComboBox_FileRenaming.SelectedIndex.ToString
+        My.Settings.Recorder_FileRenaimingWhere = Me.ComboBox_Where.SelectedIndex.ToString
+        My.Settings.Recorder_FileRenaimingFileName = TextBox_FileName.Text
+        ' The caller reads these public copies after the dialog closes.
+        m_REC_TotalSoundDevices = REC_TotalSoundDevices
+        m_REC_TotalInputDevices = REC_TotalInputDevices
+        m_REC_CurrentInputDevice = REC_CurrentInputDevice
+        m_REC_CurrentInputChannel = REC_CurrentInputChannel
+        m_FormatQuality = CShort(Fix(Me.ComboBox_InputFormats.SelectedIndex))
+        m_FormatBitrate = CShort(Fix(Me.ComboBox_OutputCBR.SelectedIndex))
+#End Region
+
+        ' Only Apply sets OK. Cancel and Escape close without it, so the caller should take the
+        ' public fields below only when the result is OK.
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Close()
+
+      Case "Button_Cancel"
+        Me.Close()
+
+      Case "Button_OpenFolder"
+        Process.Start("explorer.exe", TextBox_OutputPath.Text)
+
+      Case "Button_Browse"
+        Dim dialog As New FolderBrowserDialog
+        dialog.ShowNewFolderButton = True
+        dialog.SelectedPath = TextBox_OutputPath.Text
+        dialog.Description = My.Resources.GlobalString.frmDVDFormatSetting_Button_OpenOutput_Click_PleaseSelectAFolder
+        Try
+          If dialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            TextBox_OutputPath.Text = dialog.SelectedPath
+            ' The folder is saved to settings as soon as it is browsed, even if the dialog is
+            ' later cancelled.
+            My.Settings.History_RecordFolder = dialog.SelectedPath
+          End If
+        Catch ex As Exception
+          MyMessageBox(Me, ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Hand, Nothing)
+          LogsForm_Add(ex.Message & " : " & sender.Name)
+        End Try
+
+    End Select
+
+  End Sub
+  ''' <summary>
+  ''' Set once, on the first activation.
+  ''' </summary>
+  Private Sub FrmSettings_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    If FormLoaded = False Then
+      FormLoaded = True
+    End If
+  End Sub
+  ''' <summary>
+  ''' Form-level KeyDown only sees Escape when KeyPreview is on or no child control has focus.
+  ''' </summary>
+  Private Sub FrmSettings_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Select Case e.KeyData
+      Case Keys.Escape
+        MyBase.Close()
+    End Select
+  End Sub
+#Region "Recorder"
+#Region "variables"
+  Private Property ComboBox_InputFormats As System.Windows.Forms.ComboBox
+  Private Property ComboBox_OutputCBR As System.Windows.Forms.ComboBox
+  Private Property ComboBox_Playback_Monitor As System.Windows.Forms.ComboBox
+  Private Property ComboBox_Playback_Master As System.Windows.Forms.ComboBox
+#End Region
+#End Region
+
+End Class
