@@ -1,0 +1,3 @@
+' Placeholder, filled by the stand-ins.
+Namespace AudioDjStudio
+End Namespace
