@@ -99,7 +99,7 @@ Public Class FrmActivate
         End If
 
         'Activate app
-        If Activate.UserActivate("", sCode) = False Then
+        If DJMusicMixer.Activate.UserActivate("", sCode) = False Then
             'Enable when activate failed
             TextBox_Code.Enabled = True
             ' Buy Now is re-enabled below, after this branch.

@@ -6,8 +6,6 @@ Partial Public Class FrmMain
 
 #Region "Declarations"
 
-  Private Property Label_VideoPosition2 As Label
-  Private Property Label_VideoPosition1 As Label
 #End Region
 
 #Region "Form Initialization"

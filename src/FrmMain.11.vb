@@ -24,22 +24,22 @@ Partial Public Class FrmMain
             ' Only players 0 to 3 get a waveform and beat markers. Events for other indexes do
             ' nothing.
             If e.nPlayerIndex = 0 Or e.nPlayerIndex = 1 Or e.nPlayerIndex = 2 Or e.nPlayerIndex = 3 Then
-                GetMP3Bitrate(DJStudio, e.nPlayerIndex, soundLength, False)
+                SoundDurationGet(DJStudio, e.nPlayerIndex, soundLength, False)
                 ' Longer sounds get a lower resolution value. For example, a length of 5000 uses 4
                 ' and a length of 400000 uses 2.
                 If soundLength <= 1000 Then
-                    ShowWaveform(DJStudio.DisplayWaveform, e.nPlayerIndex, CType(6, AudioDjStudio.enumWaveformResolutions))
+                    AnalyzeFullSound(DJStudio.DisplayWaveform, e.nPlayerIndex, CType(6, AudioDjStudio.enumWaveformResolutions))
                 ElseIf soundLength > 1000 And soundLength <= 10000 Then
-                    ShowWaveform(DJStudio.DisplayWaveform, e.nPlayerIndex, CType(4, AudioDjStudio.enumWaveformResolutions))
+                    AnalyzeFullSound(DJStudio.DisplayWaveform, e.nPlayerIndex, CType(4, AudioDjStudio.enumWaveformResolutions))
                 ElseIf soundLength > 10000 And soundLength <= 300000 Then
-                    ShowWaveform(DJStudio.DisplayWaveform, e.nPlayerIndex, CType(3, AudioDjStudio.enumWaveformResolutions))
+                    AnalyzeFullSound(DJStudio.DisplayWaveform, e.nPlayerIndex, CType(3, AudioDjStudio.enumWaveformResolutions))
                 ElseIf soundLength > 300000 Then
-                    ShowWaveform(DJStudio.DisplayWaveform, e.nPlayerIndex, CType(2, AudioDjStudio.enumWaveformResolutions))
+                    AnalyzeFullSound(DJStudio.DisplayWaveform, e.nPlayerIndex, CType(2, AudioDjStudio.enumWaveformResolutions))
                 End If
                 ' This handles pending window messages before the beat markers are set, so other
                 ' event handlers can run here.
                 My.Application.DoEvents()
-                SetBeatMarker(DJStudio, e.nPlayerIndex)
+                BeatsDetectRequest(DJStudio, e.nPlayerIndex)
             End If
 
         Catch ex As Exception

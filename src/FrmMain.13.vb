@@ -16,8 +16,8 @@ Partial Public Class FrmMain
             If e.nPlayerIndex = E_Player_Index.DECK_A Or e.nPlayerIndex = E_Player_Index.DECK_B Or e.nPlayerIndex = E_Player_Index.SAMPLER_DECK_A Or e.nPlayerIndex = E_Player_Index.SAMPLER_DECK_B Then
 
                 ' Left and right peaks each move their own bar for this player.
-                ChangeVuMeterBarLevel(DJStudio.GraphicBarsManager, m_hWndVuMeterLeft(e.nPlayerIndex), e.nPeakLeft) 
-                ChangeVuMeterBarLevel(DJStudio.GraphicBarsManager, m_hWndVuMeterRight(e.nPlayerIndex), e.nPeakRight)
+                SetGraphicBarValue(DJStudio.GraphicBarsManager, m_hWndVuMeterLeft(e.nPlayerIndex), e.nPeakLeft) 
+                SetGraphicBarValue(DJStudio.GraphicBarsManager, m_hWndVuMeterRight(e.nPlayerIndex), e.nPeakRight)
             End If
         Catch ex As Exception
             ' Errors are logged and not rethrown, so nothing propagates back out of the engine's

@@ -152,7 +152,7 @@ Partial Public Class FrmMain
     End Sub
 
     '// Manage the positioning on the waveform full while the mouse moves
-    Private Sub PictureBox_FullWave_PLAYER_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox_FullWave_PLAYER_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox_FullWave_PLAYER1.MouseMove, PictureBox_FullWave_PLAYER2.MouseMove
         Dim pictureBoxTag As Object
         Try
 
@@ -184,7 +184,7 @@ Partial Public Class FrmMain
     End Sub
 
     '// Implement positioning for the waveform full
-    Private Sub PictureBox_FullWave_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox_FullWave_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox_FullWave_PLAYER1.MouseDown, PictureBox_FullWave_PLAYER2.MouseDown, PictureBox_FullWave_PLAYER_MONITOR.MouseDown
         Dim pictureBoxTag As Object
         Try
 
@@ -218,7 +218,7 @@ Partial Public Class FrmMain
     End Sub
 
     '// Manage the mouse state
-    Private Sub PictureBox_FullWave_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox_FullWave_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox_FullWave_PLAYER1.MouseUp, PictureBox_FullWave_PLAYER2.MouseUp, PictureBox_FullWave_PLAYER_MONITOR.MouseUp
         Try
             sender.Cursor = Cursors.Default
 
@@ -230,7 +230,7 @@ Partial Public Class FrmMain
     End Sub
 
     '// Enable the refreshing of the waveform full - PictureBox.Paint Event
-    Private Sub PictureBox_FullWave_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox_FullWave_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox_FullWave_PLAYER1.Paint, PictureBox_FullWave_PLAYER2.Paint
         Dim pictureBoxTag As Object = sender.Tag
 
         If pictureBoxTag = "1" Then

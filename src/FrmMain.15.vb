@@ -195,7 +195,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Button_Players_Click(sender As Object, e As EventArgs)
+    Private Sub Button_Players_Click(sender As Object, e As EventArgs) Handles Button_Play_PLAYER1.Click, Button_Play_PLAYER2.Click, Button_Pause_PLAYER1.Click, Button_Pause_PLAYER2.Click, Button_Sync_PLAYER1.Click, Button_Sync_PLAYER2.Click, Button_Add_Playlist.Click, Button_Remove_Playlist.Click, Button_RemoveAll_Playlist.Click, Button_OpenPlaylist_Playlist.Click, Button_SavePlaylist_Playlist.Click, Button_LoadOnDeckA.Click, Button_LoadOnDeckB.Click, Button_Tag_Playlist.Click
         Dim sButton As Object
         Try
 
@@ -257,10 +257,10 @@ Partial Public Class FrmMain
                         PlayListView_RemoveAll(True)
                     End If
 
-                Case "BUTTON_SYNC_PLAYER2_TO_PLAYER1"
+                Case "PLAYER1"
                     SyncPlayer(0)
 
-                Case "BUTTON_SYNC_PLAYER1_TO_PLAYER2"
+                Case "PLAYER2"
                     SyncPlayer(1)
 
                 Case "BUTTON_LOAD_PLAYER1"

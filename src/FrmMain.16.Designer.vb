@@ -13,7 +13,7 @@ Partial Class FrmMain
     Friend WithEvents Button_Sampler3 As System.Windows.Forms.Button
     Friend WithEvents ProgressBar_Sampler3 As System.Windows.Forms.Panel
     Friend WithEvents ProgressBarSampler3 As System.Windows.Forms.Panel
-    Friend WithEvents DataSet1 As System.Data.DataSet
+    Friend WithEvents DataSet1 As DJMusicMixer.DataSet
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Label_Sampler_NAME1 As System.Windows.Forms.Label
     Friend WithEvents Button_Sampler_TriggerMode1 As System.Windows.Forms.Button

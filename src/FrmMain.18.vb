@@ -18,7 +18,7 @@ Partial Public Class FrmMain
 #Region "Form Events"
 
 #Region "WaveformFull"
-    Private Sub Timer_DrawCurrentPos_PLAYER1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_DrawCurrentPos_PLAYER1_Tick(sender As Object, e As EventArgs) Handles Timer_DrawCurrentPos_PLAYER1.Tick
         Try
             Dim PlayerStatus As enumPlayerStatus = DJStudio.GetStatus(0)
             Dim ScaleUnits As enumScaleUnits = DJStudio.ScaleUnits
@@ -60,7 +60,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Timer_DrawCurrentPos_PLAYER2_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_DrawCurrentPos_PLAYER2_Tick(sender As Object, e As EventArgs) Handles Timer_DrawCurrentPos_PLAYER2.Tick
         Dim ScaleUnits As enumScaleUnits
         Dim TrackLength As Double
         Dim MonitorWidth As Integer
@@ -117,7 +117,7 @@ Partial Public Class FrmMain
 #End Region
 
     'This timer is Enabled inside the PLAYER1_PlayListComplete Function
-    Private Sub Timer_BlinkPlayButton_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_BlinkPlayButton_Tick(sender As Object, e As EventArgs) Handles Timer_BlinkPlayButton.Tick
         Try
             Dim PlayerStatus1 As enumPlayerStatus = DJStudio.GetStatus(0)
             Dim PlayerStatus2 As enumPlayerStatus = DJStudio.GetStatus(1)
@@ -164,12 +164,12 @@ Partial Public Class FrmMain
 #Region "Timers to the pulse function"
 
     'Delegated to process the pulse indipendently from the Mixer and linked to its BPM
-    Private Sub Timer_WavePulse_PLAYER1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_WavePulse_PLAYER1_Tick(sender As Object, e As EventArgs) Handles Timer_WavePulse_PLAYER1.Tick
         Try
 
             ' PulseColorIndex and PulseColorDirection are shared with the deck 2 pulse timer.
             ' While both timers run, each tick of either one moves the same index.
-            DJStudio.DisplayWaveform.SetImage(0, PLAYER1_PulseColorImage(CInt(PulseColorIndex), 0))
+            DJStudio.DisplayWaveform.SetImage(0, PLAYER1_PulseColorImage.GetPixel(CInt(PulseColorIndex), 0))
 
             If Not PulseColorDirection Then
                 PulseColorIndex += 1
@@ -200,12 +200,12 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Timer_WavePulse_PLAYER2_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_WavePulse_PLAYER2_Tick(sender As Object, e As EventArgs) Handles Timer_WavePulse_PLAYER2.Tick
         Try
 
             ' This shares its index and direction with the deck 1 pulse timer, so both decks step
             ' through one common sequence.
-            DJStudio.DisplayWaveform.SetImage(1, PLAYER2_PulseColorImage(CInt(PulseColorIndex), 0))
+            DJStudio.DisplayWaveform.SetImage(1, PLAYER2_PulseColorImage.GetPixel(CInt(PulseColorIndex), 0))
 
             If Not PulseColorDirection Then
                 PulseColorIndex += 1
@@ -237,7 +237,7 @@ Partial Public Class FrmMain
 
 #End Region
 
-    Private Sub Panel_PLAYER_DragDrop(sender As Object, e As DragEventArgs)
+    Private Sub Panel_PLAYER_DragDrop(sender As Object, e As DragEventArgs) Handles Panel_PLAYER1.DragDrop, Panel_PLAYER2.DragDrop
         Try
             Dim strFile As String = ""
 
@@ -288,7 +288,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Panel_PLAYER_DragEnter(sender As Object, e As DragEventArgs)
+    Private Sub Panel_PLAYER_DragEnter(sender As Object, e As DragEventArgs) Handles Panel_PLAYER1.DragEnter, Panel_PLAYER2.DragEnter
         ' Every drag is accepted here. Filtering by source and format happens on drop.
         e.Effect = DragDropEffects.Copy
     End Sub
@@ -300,7 +300,7 @@ Partial Public Class FrmMain
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button_Cue_PLAYER1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Button_Cue_PLAYER1_MouseDown(sender As Object, e As MouseEventArgs) Handles Button_Cue1_PLAYER1.MouseDown, Button_Cue2_PLAYER1.MouseDown, Button_Cue3_PLAYER1.MouseDown, Button_Cue4_PLAYER1.MouseDown, Button_Cue5_PLAYER1.MouseDown, Button_Cue6_PLAYER1.MouseDown, Button_Cue7_PLAYER1.MouseDown, Button_Cue8_PLAYER1.MouseDown
         Try
             ' Clicks are ignored while deck 1 is uninitialized, and likewise for deck 2 in its own
             ' handler.
@@ -328,7 +328,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub PictureBox_CuePoint_PLAYER1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox_CuePoint_PLAYER1_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox_CuePoint1_PLAYER1.MouseDown, PictureBox_CuePoint2_PLAYER1.MouseDown, PictureBox_CuePoint3_PLAYER1.MouseDown, PictureBox_CuePoint4_PLAYER1.MouseDown, PictureBox_CuePoint5_PLAYER1.MouseDown, PictureBox_CuePoint6_PLAYER1.MouseDown, PictureBox_CuePoint7_PLAYER1.MouseDown, PictureBox_CuePoint8_PLAYER1.MouseDown
         Dim Cue As Button = Nothing
         Try
             If DJStudio.GetStatus(0) <> enumPlayerStatus.Uninitialized Then
@@ -348,7 +348,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Button_Cue_PLAYER2_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Button_Cue_PLAYER2_MouseDown(sender As Object, e As MouseEventArgs) Handles Button_Cue1_PLAYER2.MouseDown, Button_Cue2_PLAYER2.MouseDown, Button_Cue3_PLAYER2.MouseDown, Button_Cue4_PLAYER2.MouseDown, Button_Cue5_PLAYER2.MouseDown, Button_Cue6_PLAYER2.MouseDown, Button_Cue7_PLAYER2.MouseDown, Button_Cue8_PLAYER2.MouseDown
         Try
             If DJStudio.GetStatus(1) <> enumPlayerStatus.Uninitialized Then
 

@@ -159,7 +159,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub TrackBar_Volume_Alpha_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TrackBar_VideoCrossFade.ValueChanged, TrackBar_Alpha_PLAYER1.ValueChanged
+    Private Sub TrackBar_Volume_Alpha_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TrackBar_VideoCrossFade.ValueChanged, TrackBar_Alpha_PLAYER1.ValueChanged, TrackBar_Alpha_PLAYER2.ValueChanged
         ' Nothing reaches the video mixer until the form has finished loading.
         If FormLoaded Then
             Dim lfValue1 As Single, lfValue2 As Single
@@ -200,7 +200,7 @@ Partial Public Class FrmMain
     'CROSSFADE BETWEEN #2 MUSIC PLAYERS
     '###################################################################################################################
 
-    Private Sub Timer_CrossFade_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer_CrossFade_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer_CrossFade.Tick
         Dim lfDirection As Integer
         ' Each tick moves the crossfader one unit: direction 0 toward MinValue (deck 0), direction
         ' 1 toward MaxValue (deck 1).
@@ -230,7 +230,7 @@ Partial Public Class FrmMain
     ''' One handler serves both buttons and picks the direction from the button name. The fade speed
     ''' is set by the timer interval.
     ''' </summary>
-    Private Sub Button_CrossFade_To_PLAYER1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button_CrossFade_To_PLAYER1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_CrossFade_To_PLAYER1.Click, Button_CrossFade_To_PLAYER2.Click
         Select Case sender.Name
             Case "Button_CrossFade_To_PLAYER1"
                 CrossFadeDirection = 0
@@ -241,7 +241,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub Button_AutoMixPlaylist_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button_AutoMixPlaylist_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_AutoMixPlaylist.Click
         ' Auto-mix can only be turned on with a non-empty playlist; otherwise the button is forced
         ' back to its off colours.
         If PlaylistView.Items.Count > 0 Then
@@ -266,7 +266,7 @@ Partial Public Class FrmMain
             sender.ForeColor = Color.White
 
             ' TrainingMotion is started only when neither load button has focus.
-            If Not Me.Button_LoadPLAYER2.Focused And Not Me.Button_LoadPLAYER1.Focused Then
+            If Not Me.Button_LoadOnDeckB.Focused And Not Me.Button_LoadOnDeckA.Focused Then
                 TrainingMotion.Start(500)
             End If
         End If

@@ -168,7 +168,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Button_AutoMix_Loop_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button_AutoMix_Loop_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button_AutoMix_Loop.Click
         ' AutoMixLoop decides whether Playlist_AutoMix wraps to the first item or stops at the end
         ' of the list.
         If AutoMixLoop = False Then 'Enable Loop
@@ -276,7 +276,7 @@ Partial Public Class FrmMain
             If My.Computer.FileSystem.DirectoryExists(My.Settings.History_PlayList_OpenFile) Then
                 ofd.InitialDirectory = My.Settings.History_PlayList_OpenFile
             Else
-                ofd.InitialDirectory = CommonLib.SPECIALFOLDERPATH(Environment.SpecialFolder.MyMusic)
+                ofd.InitialDirectory = GetSpecialFolderPath(Environment.SpecialFolder.MyMusic)
             End If
             ofd.Filter = MainModule.Audio_Input
             ofd.FilterIndex = 1

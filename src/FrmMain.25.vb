@@ -279,7 +279,7 @@ Partial Public Class FrmMain
 
 #End Region
 
-    Private Sub PlaylistView_ColumnClick(sender As Object, e As ColumnClickEventArgs)
+    Private Sub PlaylistView_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles PlaylistView.ColumnClick
         Try
 
             ' Determine whether the column is the same as the last column clicked.
@@ -311,7 +311,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub PlaylistView_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub PlaylistView_DoubleClick(sender As Object, e As EventArgs) Handles PlaylistView.DoubleClick
         Dim Path As String = ""
         Dim LoadStatus As Integer = -1
         Try
@@ -333,7 +333,7 @@ Partial Public Class FrmMain
     End Sub
 
 
-    Private Sub PlaylistView_ItemDrag(sender As Object, e As ItemDragEventArgs)
+    Private Sub PlaylistView_ItemDrag(sender As Object, e As ItemDragEventArgs) Handles PlaylistView.ItemDrag
         Try
             Dim objPL As playlistctrl
             objPL = CType(sender, playlistctrl)

@@ -56,11 +56,11 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub PlaylistView_ItemSelectionChanged(sender As Object, e As ListViewItemSelectionChangedEventArgs)
+    Private Sub PlaylistView_ItemSelectionChanged(sender As Object, e As ListViewItemSelectionChangedEventArgs) Handles PlaylistView.ItemSelectionChanged
         PlayListView_ShowTotalItems()
     End Sub
 
-    Private Sub PlaylistView_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub PlaylistView_KeyDown(sender As Object, e As KeyEventArgs) Handles PlaylistView.KeyDown
         Try
 
             Select Case e.KeyCode
@@ -148,7 +148,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Button_ViewColumn_Playlist_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_ViewColumn_Playlist_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_ViewColumn_Playlist.MouseDown, Button_ViewList_Playlist.MouseDown
         Try
 
             If e.Button = System.Windows.Forms.MouseButtons.Left Then

@@ -11,7 +11,7 @@ Partial Public Class FrmMain
     ''' Shared handler for all loop minus, plus and master buttons of both decks. It dispatches on
     ''' the button name, so a renamed button falls through and nothing is played.
     ''' </summary>
-    Private Sub Button_LoopMinus_PLAYER1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Button_LoopMinus_PLAYER1_MouseDown(sender As Object, e As MouseEventArgs) Handles Button_LoopMinus_PLAYER1.MouseDown, Button_LoopPlus_PLAYER1.MouseDown, Button_LoopOnOff_PLAYER1.MouseDown, Button_LoopMinus_PLAYER2.MouseDown, Button_LoopPlus_PLAYER2.MouseDown, Button_LoopOnOff_PLAYER2.MouseDown
         Try
             Dim Player As Single = 0
 
@@ -91,7 +91,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Button_LoopMinus_PLAYER1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Button_LoopMinus_PLAYER1_MouseUp(sender As Object, e As MouseEventArgs) Handles Button_LoopMinus_PLAYER1.MouseUp, Button_LoopPlus_PLAYER1.MouseUp, Button_LoopOnOff_PLAYER1.MouseUp, Button_LoopMinus_PLAYER2.MouseUp, Button_LoopPlus_PLAYER2.MouseUp, Button_LoopOnOff_PLAYER2.MouseUp
         Try
             Dim Player As Single = 0
 
@@ -133,7 +133,7 @@ Partial Public Class FrmMain
     ''' Unlike the minus and plus buttons, a bounce always calls Loop_Play with True. It passes a
     ''' BOUNCE_n command in place of an entry from LOOP_BeatTimeArray.
     ''' </summary>
-    Private Sub Button_LoopBounceDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_LoopBounceDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button_LoopBounce1_PLAYER1.MouseDown, Button_LoopBounce2_PLAYER1.MouseDown, Button_LoopBounce4_PLAYER1.MouseDown, Button_LoopBounce12_PLAYER1.MouseDown, Button_LoopBounce14_PLAYER1.MouseDown, Button_LoopBounce18_PLAYER1.MouseDown, Button_LoopBounce116_PLAYER1.MouseDown, Button_LoopBounce132_PLAYER1.MouseDown, Button_LoopBounce1_PLAYER2.MouseDown, Button_LoopBounce2_PLAYER2.MouseDown, Button_LoopBounce4_PLAYER2.MouseDown, Button_LoopBounce12_PLAYER2.MouseDown, Button_LoopBounce14_PLAYER2.MouseDown, Button_LoopBounce18_PLAYER2.MouseDown, Button_LoopBounce116_PLAYER2.MouseDown, Button_LoopBounce132_PLAYER2.MouseDown
         Try
             Dim Player As Single = 0
             Dim CMD As String = ""

@@ -39,7 +39,7 @@ Partial Public Class FrmMain
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button_LoopBounceUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_LoopBounceUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_LoopBounce1_PLAYER1.MouseUp, Button_LoopBounce2_PLAYER1.MouseUp, Button_LoopBounce4_PLAYER1.MouseUp, Button_LoopBounce12_PLAYER1.MouseUp, Button_LoopBounce14_PLAYER1.MouseUp, Button_LoopBounce18_PLAYER1.MouseUp, Button_LoopBounce116_PLAYER1.MouseUp, Button_LoopBounce132_PLAYER1.MouseUp, Button_LoopBounce1_PLAYER2.MouseUp, Button_LoopBounce2_PLAYER2.MouseUp, Button_LoopBounce4_PLAYER2.MouseUp, Button_LoopBounce12_PLAYER2.MouseUp, Button_LoopBounce14_PLAYER2.MouseUp, Button_LoopBounce18_PLAYER2.MouseUp, Button_LoopBounce116_PLAYER2.MouseUp, Button_LoopBounce132_PLAYER2.MouseUp
         Try
 
             With sender
@@ -74,7 +74,7 @@ Partial Public Class FrmMain
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button_LoopInOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_LoopInOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_LoopIn_PLAYER1.Click, Button_LoopOut_PLAYER1.Click, Button_LoopIn_PLAYER2.Click, Button_LoopOut_PLAYER2.Click
 
 
         ' One variable serves every case and is overwritten by PositionGet before it is stored.
@@ -167,7 +167,7 @@ Partial Public Class FrmMain
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button_LoopInOut_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_LoopInOut_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_LoopIn_PLAYER1.MouseDown, Button_LoopOut_PLAYER1.MouseDown, Button_LoopIn_PLAYER2.MouseDown, Button_LoopOut_PLAYER2.MouseDown
         Dim Value As Single
         Dim Increase As Single = 0
         Try
@@ -215,7 +215,7 @@ Partial Public Class FrmMain
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button_LoopInOut_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_LoopInOut_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_LoopIn_PLAYER1.MouseUp, Button_LoopOut_PLAYER1.MouseUp, Button_LoopIn_PLAYER2.MouseUp, Button_LoopOut_PLAYER2.MouseUp
         Dim Value As Single
         Dim Increase As Single = 0
 

@@ -73,13 +73,13 @@ Partial Public Class FrmMain
     End Sub
 #End Region
 
-    Private Sub ListBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ListBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox_Beats_PLAYER1.MouseClick
     End Sub
 
-    Private Sub ListBox2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ListBox2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox_Beats_PLAYER2.MouseClick
     End Sub
 
-    Private Sub Label_Beat_PLAYER1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label_Beat_PLAYER1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_Beat1_PLAYER1.MouseDown, Label_Beat2_PLAYER1.MouseDown, Label_Beat3_PLAYER1.MouseDown, Label_Beat4_PLAYER1.MouseDown
         Try
             ' An empty Tag exits; tags other than "_1" to "_4" do nothing.
             If sender.Tag = "" Then Exit Sub
@@ -107,7 +107,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Label_Beat_PLAYER2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label_Beat_PLAYER2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_Beat1_PLAYER2.MouseDown, Label_Beat2_PLAYER2.MouseDown, Label_Beat3_PLAYER2.MouseDown, Label_Beat4_PLAYER2.MouseDown
         Try
             If sender.Tag = "" Then Exit Sub
 

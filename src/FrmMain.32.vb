@@ -123,7 +123,7 @@ Partial Public Class FrmMain
 
 #Region "Panel_Sampler_DragDrop"
 
-    Private Sub Panel_Sampler_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs)
+    Private Sub Panel_Sampler_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Panel_Sampler1.DragDrop, Panel_Sampler2.DragDrop, Panel_Sampler3.DragDrop, Panel_Sampler4.DragDrop, Panel_Sampler5.DragDrop, Panel_Sampler6.DragDrop, Panel_Sampler7.DragDrop, Panel_Sampler8.DragDrop, Panel_Sampler9.DragDrop, Panel_Sampler10.DragDrop, Panel_Sampler11.DragDrop, Panel_Sampler12.DragDrop, Panel_Sampler13.DragDrop, Panel_Sampler14.DragDrop, Panel_Sampler15.DragDrop, Panel_Sampler16.DragDrop, Panel_Sampler17.DragDrop, Panel_Sampler18.DragDrop, Panel_Sampler19.DragDrop, Panel_Sampler20.DragDrop, Panel_Sampler21.DragDrop, Panel_Sampler22.DragDrop, Panel_Sampler23.DragDrop, Panel_Sampler24.DragDrop, Panel_Sampler25.DragDrop, Panel_Sampler26.DragDrop, Panel_Sampler27.DragDrop, Panel_Sampler28.DragDrop, Panel_Sampler29.DragDrop, Panel_Sampler30.DragDrop, Panel_Sampler31.DragDrop, Panel_Sampler32.DragDrop
         Dim file As String = ""
 
         Try
@@ -154,7 +154,7 @@ Partial Public Class FrmMain
 
 #Region "Panel_Sampler_DragEnter"
 
-    Private Sub Panel_Sampler_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs)
+    Private Sub Panel_Sampler_DragEnter(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Panel_Sampler1.DragEnter, Panel_Sampler2.DragEnter, Panel_Sampler3.DragEnter, Panel_Sampler4.DragEnter, Panel_Sampler5.DragEnter, Panel_Sampler6.DragEnter, Panel_Sampler7.DragEnter, Panel_Sampler8.DragEnter, Panel_Sampler9.DragEnter, Panel_Sampler10.DragEnter, Panel_Sampler11.DragEnter, Panel_Sampler12.DragEnter, Panel_Sampler13.DragEnter, Panel_Sampler14.DragEnter, Panel_Sampler15.DragEnter, Panel_Sampler16.DragEnter, Panel_Sampler17.DragEnter, Panel_Sampler18.DragEnter, Panel_Sampler19.DragEnter, Panel_Sampler20.DragEnter, Panel_Sampler21.DragEnter, Panel_Sampler22.DragEnter, Panel_Sampler23.DragEnter, Panel_Sampler24.DragEnter, Panel_Sampler25.DragEnter, Panel_Sampler26.DragEnter, Panel_Sampler27.DragEnter, Panel_Sampler28.DragEnter, Panel_Sampler29.DragEnter, Panel_Sampler30.DragEnter, Panel_Sampler31.DragEnter, Panel_Sampler32.DragEnter
         ' Every drag is accepted here; files are filtered on drop.
         e.Effect = DragDropEffects.Copy
     End Sub
@@ -163,7 +163,7 @@ Partial Public Class FrmMain
 
 #Region "Button_Sampler_MouseEnter"
 
-    Private Sub Button_Sampler_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub Button_Sampler_MouseEnter(sender As Object, e As EventArgs) Handles Button_Sampler1.MouseEnter, Button_Sampler2.MouseEnter, Button_Sampler3.MouseEnter, Button_Sampler4.MouseEnter, Button_Sampler5.MouseEnter, Button_Sampler6.MouseEnter, Button_Sampler7.MouseEnter, Button_Sampler8.MouseEnter, Button_Sampler9.MouseEnter, Button_Sampler10.MouseEnter, Button_Sampler11.MouseEnter, Button_Sampler12.MouseEnter, Button_Sampler13.MouseEnter, Button_Sampler14.MouseEnter, Button_Sampler15.MouseEnter, Button_Sampler16.MouseEnter, Button_Sampler17.MouseEnter, Button_Sampler18.MouseEnter, Button_Sampler19.MouseEnter, Button_Sampler20.MouseEnter, Button_Sampler21.MouseEnter, Button_Sampler22.MouseEnter, Button_Sampler23.MouseEnter, Button_Sampler24.MouseEnter, Button_Sampler25.MouseEnter, Button_Sampler26.MouseEnter, Button_Sampler27.MouseEnter, Button_Sampler28.MouseEnter, Button_Sampler29.MouseEnter, Button_Sampler30.MouseEnter, Button_Sampler31.MouseEnter, Button_Sampler32.MouseEnter
 
         Try
             If sender.Tag.ToString <> "" Then
@@ -191,7 +191,7 @@ Partial Public Class FrmMain
 
 #Region "Button_Sampler_MouseLeave"
 
-    Private Sub Button_Sampler_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub Button_Sampler_MouseLeave(sender As Object, e As EventArgs) Handles Button_Sampler1.MouseLeave, Button_Sampler2.MouseLeave, Button_Sampler3.MouseLeave, Button_Sampler4.MouseLeave, Button_Sampler5.MouseLeave, Button_Sampler6.MouseLeave, Button_Sampler7.MouseLeave, Button_Sampler8.MouseLeave, Button_Sampler9.MouseLeave, Button_Sampler10.MouseLeave, Button_Sampler11.MouseLeave, Button_Sampler12.MouseLeave, Button_Sampler13.MouseLeave, Button_Sampler14.MouseLeave, Button_Sampler15.MouseLeave, Button_Sampler16.MouseLeave, Button_Sampler17.MouseLeave, Button_Sampler18.MouseLeave, Button_Sampler19.MouseLeave, Button_Sampler20.MouseLeave, Button_Sampler21.MouseLeave, Button_Sampler22.MouseLeave, Button_Sampler23.MouseLeave, Button_Sampler24.MouseLeave, Button_Sampler25.MouseLeave, Button_Sampler26.MouseLeave, Button_Sampler27.MouseLeave, Button_Sampler28.MouseLeave, Button_Sampler29.MouseLeave, Button_Sampler30.MouseLeave, Button_Sampler31.MouseLeave, Button_Sampler32.MouseLeave
 
         Try
             If sender.Tag.ToString <> "" Then

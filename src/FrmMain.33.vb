@@ -1,7 +1,7 @@
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button_Sampler_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_Sampler_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_Sampler1.MouseDown, Button_Sampler2.MouseDown, Button_Sampler3.MouseDown, Button_Sampler4.MouseDown, Button_Sampler5.MouseDown, Button_Sampler6.MouseDown, Button_Sampler7.MouseDown, Button_Sampler8.MouseDown, Button_Sampler9.MouseDown, Button_Sampler10.MouseDown, Button_Sampler11.MouseDown, Button_Sampler12.MouseDown, Button_Sampler13.MouseDown, Button_Sampler14.MouseDown, Button_Sampler15.MouseDown, Button_Sampler16.MouseDown, Button_Sampler17.MouseDown, Button_Sampler18.MouseDown, Button_Sampler19.MouseDown, Button_Sampler20.MouseDown, Button_Sampler21.MouseDown, Button_Sampler22.MouseDown, Button_Sampler23.MouseDown, Button_Sampler24.MouseDown, Button_Sampler25.MouseDown, Button_Sampler26.MouseDown, Button_Sampler27.MouseDown, Button_Sampler28.MouseDown, Button_Sampler29.MouseDown, Button_Sampler30.MouseDown, Button_Sampler31.MouseDown, Button_Sampler32.MouseDown
         Try
 
             If sender.Tag.ToString <> "" Then

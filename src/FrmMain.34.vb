@@ -1,7 +1,7 @@
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button_Sampler_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Button_Sampler_MouseUp(sender As Object, e As MouseEventArgs) Handles Button_Sampler1.MouseUp, Button_Sampler2.MouseUp, Button_Sampler3.MouseUp, Button_Sampler4.MouseUp, Button_Sampler5.MouseUp, Button_Sampler6.MouseUp, Button_Sampler7.MouseUp, Button_Sampler8.MouseUp, Button_Sampler9.MouseUp, Button_Sampler10.MouseUp, Button_Sampler11.MouseUp, Button_Sampler12.MouseUp, Button_Sampler13.MouseUp, Button_Sampler14.MouseUp, Button_Sampler15.MouseUp, Button_Sampler16.MouseUp, Button_Sampler17.MouseUp, Button_Sampler18.MouseUp, Button_Sampler19.MouseUp, Button_Sampler20.MouseUp, Button_Sampler21.MouseUp, Button_Sampler22.MouseUp, Button_Sampler23.MouseUp, Button_Sampler24.MouseUp, Button_Sampler25.MouseUp, Button_Sampler26.MouseUp, Button_Sampler27.MouseUp, Button_Sampler28.MouseUp, Button_Sampler29.MouseUp, Button_Sampler30.MouseUp, Button_Sampler31.MouseUp, Button_Sampler32.MouseUp
 
         Try
 

@@ -98,7 +98,7 @@ Partial Public Class FrmMain
             ' change.
             If Not Player(CShort(PlayerNumber), PlayerFunctions.Load, FilePath, False) Then Exit Sub
 
-            AudioFileLengthGet(DJStudio, CShort(PlayerNumber), FileLength, True)
+            SoundDurationGet(DJStudio, CShort(PlayerNumber), FileLength, True)
             FileLengthString = FileLength.ToString()
 
             ' The pad's label must be a child control whose name is the button's name with

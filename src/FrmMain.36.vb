@@ -257,8 +257,8 @@ packer:
             SAMPLER = DataSet1.Tables("SAMPLER").NewRow
             SAMPLER.Item("START_POS") = ButtonSetup(0)
             SAMPLER.Item("END_POS") = ButtonSetup(1)
-            SAMPLER.Item("LOAD_PATH") = ButtonSetup(2)
-            SAMPLER.Item("LOAD_NAME") = ButtonSetup(3)
+            SAMPLER.Item("LOAD_NAME") = ButtonSetup(2)
+            SAMPLER.Item("LOAD_PATH") = ButtonSetup(3)
             SAMPLER.Item("LOAD_EFFECT") = ButtonSetup(4)
 
             SAMPLER.Item("LABEL_1") = ButtonSetup(5)

@@ -2,7 +2,7 @@ Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
 #Region "Sampler"
-    Private Sub Button_SamplerSetting_Click(sender As Object, e As EventArgs)
+    Private Sub Button_SamplerSetting_Click(sender As Object, e As EventArgs) Handles Button_SamplerSetting.Click
         Try
             Dim FormObj As New FrmEdit_Sampler
             ' The dialog gets this form's instance, so any change it makes acts on the same
@@ -108,7 +108,7 @@ Partial Public Class FrmMain
             LogsForm_Add(ex.Message & "Sampler_CloseAll ")
         End Try
     End Sub
-    Private Sub Button_Sampler_TriggerMode_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Button_Sampler_TriggerMode_MouseDown(sender As Object, e As MouseEventArgs) Handles Button_Sampler_TriggerMode1.MouseDown, Button_Sampler_TriggerMode2.MouseDown, Button_Sampler_TriggerMode3.MouseDown, Button_Sampler_TriggerMode4.MouseDown
         Try
             ' Late-bound on sender, so this file needs Option Strict Off. The Tag must match one
             ' of these strings exactly. Any other tag changes no mode and no image.

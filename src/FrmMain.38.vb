@@ -125,7 +125,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub Button_Sampler_FX_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_Sampler_FX_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_Sampler_FX1.MouseDown, Button_Sampler_FX2.MouseDown, Button_Sampler_FX3.MouseDown, Button_Sampler_FX4.MouseDown
 
         Try
 

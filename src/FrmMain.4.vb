@@ -29,7 +29,7 @@ Partial Public Class FrmMain
     ''' Activated fires every time the window regains focus. FormLoaded limits the setup to the
     ''' first activation.
     ''' </summary>
-    Private Sub FrmMain_Activated(sender As System.Object, e As System.EventArgs)
+    Private Sub FrmMain_Activated(sender As System.Object, e As System.EventArgs) Handles MyBase.Activated, MyBase.Shown
         Dim sampler_number As Integer
         Dim CTRL As Button
         Dim Output As Integer
@@ -123,7 +123,7 @@ Partial Public Class FrmMain
                 For sampler_number = 1 To 4
                     ' Find searches all nested controls. Indexing (0) throws when nothing matches,
                     ' and CType throws on a non-Button. The Catch then ends the whole setup.
-                    CTRL = CType(Me.Controls.Find("" & sampler_number.ToString, True)(0), Button)
+                    CTRL = CType(Me.Controls.Find("Button_Sampler_FX" & sampler_number.ToString, True)(0), Button)
                     Output = 0
                     Select Case sampler_number
                         Case 1
@@ -151,7 +151,7 @@ Partial Public Class FrmMain
                 Judge_Step = 9
 
                 For trigger_number = 1 To 4
-                    CTRL_Trigger = CType(Me.Controls.Find("" & trigger_number.ToString, True)(0), Button)
+                    CTRL_Trigger = CType(Me.Controls.Find("Button_Sampler_TriggerMode" & trigger_number.ToString, True)(0), Button)
                     triggermode = 0
                     Select Case trigger_number
                         Case 1

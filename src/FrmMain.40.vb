@@ -17,7 +17,7 @@ Partial Public Class FrmMain
     ''' AccessibleName picks the effect. The player is addressed as 0F but the sampler as 1, so the
     ''' two use different numbering for the same deck.
     ''' </summary>
-    Private Sub Button_Effect_Player1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_Effect_Player1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Effect1_PLAYER1.Click, Button_Effect2_PLAYER1.Click, Button_Effect3_PLAYER1.Click, Button_Effect4_PLAYER1.Click, Button_Effect5_PLAYER1.Click, Button_Effect6_PLAYER1.Click, Button_Effect7_PLAYER1.Click, Button_Effect8_PLAYER1.Click, Button_Effect9_PLAYER1.Click, Button_Effect10_PLAYER1.Click, Button_Effect11_PLAYER1.Click, Button_Effect12_PLAYER1.Click
         Try
             'Declare those locally to player
             Dim effects As EffectsType
@@ -91,7 +91,7 @@ Partial Public Class FrmMain
     ''' Same as Button_Effect_Player1 for deck 2: player index 1F, sampler 2, and the PLAYER2
     ''' colours.
     ''' </summary>
-    Private Sub Button_Effect_Player2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_Effect_Player2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Effect1_PLAYER2.Click, Button_Effect2_PLAYER2.Click, Button_Effect3_PLAYER2.Click, Button_Effect4_PLAYER2.Click, Button_Effect5_PLAYER2.Click, Button_Effect6_PLAYER2.Click, Button_Effect7_PLAYER2.Click, Button_Effect8_PLAYER2.Click, Button_Effect9_PLAYER2.Click, Button_Effect10_PLAYER2.Click, Button_Effect11_PLAYER2.Click, Button_Effect12_PLAYER2.Click
         Try
             'Declare those locally to player
             Dim effects As EffectsType
@@ -157,7 +157,7 @@ Partial Public Class FrmMain
     ''' Only "Flanger" is handled. Its wet/dry mix is always read from the deck 1 slider and applied
     ''' to player 0F. The fourth argument is True only on this path.
     ''' </summary>
-    Private Sub TrackBar_Effect_PLAYER_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
+    Private Sub TrackBar_Effect_PLAYER_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles TrackBar_Effect_PLAYER1.Scroll
         Select Case sender.Data_Retrieve_Value
             Case "Flanger"
                 m_fxFlanger.WetDryMix = TrackBar_Effect_PLAYER1.Value 'Current presets

@@ -122,7 +122,7 @@ Partial Public Class FrmMain
                                 ' values.
                                 randomIndex = CInt(Int(9 * Rnd() + 1))
                                 If Loaded_File_Format(CInt(nPlayerIndex)) = Module1.GetStringA(Of String)(2737721292UI) Then
-                                    VideoPlayer_PositionGet(DJStudio.DisplayVideoPlayer, CShort(nPlayerIndex), position, True)
+                                    VideoPositionGet(DJStudio.DisplayVideoPlayer, CShort(nPlayerIndex), position, True)
                                     Player(CShort(nPlayerIndex), PlayerFunctions.Pause, "", False)
                                     Reserved_Player(38, CInt(nPlayerIndex), MainModule.filepath_libmedia, False, 0, -1, 100, My.Settings.libmedia_pass, Module1.GetStringB(Of String)(3278102265UI) & randomIndex.ToString() & Module1.GetStringB(Of String)(2447880799UI))
                                     n_Backspin_StartTime = position
@@ -216,7 +216,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Timer_AutoSeek_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_AutoSeek_Tick(sender As Object, e As EventArgs) Handles Timer_AutoSeek.Tick
         Try
             If n_Backspin_JumpForward Then
                 n_Backspin_CurrentDuration += n_Backspin_SeekTime
@@ -236,9 +236,9 @@ Partial Public Class FrmMain
             End If
 
             If Loaded_File_Format(CInt(n_Backspin_PlayerIndex)) = Module1.GetStringE(Of String)(4014115797UI) Then
-                VideoPlayer_Seek(DJStudio.DisplayVideoPlayer, CShort(n_Backspin_PlayerIndex), CInt(n_Backspin_CurrentDuration))
+                SeekVideo(DJStudio.DisplayVideoPlayer, CShort(n_Backspin_PlayerIndex), CInt(n_Backspin_CurrentDuration))
             Else
-                Player_SeekSound(DJStudio, CShort(n_Backspin_PlayerIndex), CUInt(n_Backspin_CurrentDuration))
+                SeekSound(DJStudio, CShort(n_Backspin_PlayerIndex), CUInt(n_Backspin_CurrentDuration))
             End If
 
             ' Deck buttons are restored only on the tick that ended the spin. Indices other than 0

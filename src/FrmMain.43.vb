@@ -7,7 +7,7 @@ Partial Public Class FrmMain
 
 #Region "PLAYLIST"
 
-    Private Sub Button_Playlist_Play_Click(sender As Object, e As EventArgs)
+    Private Sub Button_Playlist_Play_Click(sender As Object, e As EventArgs) Handles Button_Playlist_Play.Click
         Try
             ' The preview player toggles between playing and stopped. Any status other than
             ' SOUND_PLAYING counts as stopped and starts a new load.
@@ -40,7 +40,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub PlaylistView_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub PlaylistView_SelectedIndexChanged(sender As Object, e As EventArgs) Handles PlaylistView.SelectedIndexChanged
         Dim Position, Duration As Double
 
         Try
@@ -73,7 +73,7 @@ Partial Public Class FrmMain
 #End Region
 
 #Region "MONITOR"
-    Private Sub Button_Monitor_PLAYER1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Button_Monitor_PLAYER1_MouseDown(sender As Object, e As MouseEventArgs) Handles Button_Monitor_PLAYER1.MouseDown, Button_Monitor_PLAYER2.MouseDown
         Try
             ' One handler serves both monitor buttons, dispatched by control name. The caption
             ' text is the toggle state, so renaming "Monitor OFF" breaks the switch.
@@ -121,7 +121,7 @@ Partial Public Class FrmMain
 
 #Region "CLOCK"
 
-    Private Sub Timer_Time_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_Time_Tick(sender As Object, e As EventArgs) Handles Timer_Time.Tick
         Try
             ' Mode 0 gives a 24-hour clock, mode 1 gives a 12-hour clock with an AM/PM designator
             ' (13:05:00 shows as "01:05:00 PM"), and mode 2 shows the stopwatch.
@@ -137,7 +137,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Label_Time_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Label_Time_MouseDown(sender As Object, e As MouseEventArgs) Handles Label_Time.MouseDown
         Try
             ' Right-click resets only in stopwatch mode. Disabling and re-enabling the timer
             ' restarts its interval, so the first tick after a reset comes a full interval later.
@@ -163,14 +163,14 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Timer_StopWatch_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_StopWatch_Tick(sender As Object, e As EventArgs) Handles Timer_StopWatch.Tick
         ' Each tick adds 1000 to the count, whatever interval the timer has.
         StopWatchValue += 1000
     End Sub
 #End Region
 
 #Region "Form SETTINGS Options"
-    Private Sub Button_Settings_Click(sender As Object, e As EventArgs)
+    Private Sub Button_Settings_Click(sender As Object, e As EventArgs) Handles Button_Settings.Click
         ShowSetting(1)
     End Sub
 
@@ -236,7 +236,7 @@ Partial Public Class FrmMain
     End Sub
 #End Region
 
-    Private Sub TrackBar_Pitch_Player_ValueChanged(sender As Object, e As System.EventArgs)
+    Private Sub TrackBar_Pitch_Player_ValueChanged(sender As Object, e As System.EventArgs) Handles TrackBar_Pitch_PLAYER1.ValueChanged, TrackBar_Pitch_PLAYER2.ValueChanged
 
         Try
             Dim tmpVol As Single

@@ -6,20 +6,20 @@ Partial Public Class FrmMain
 
     'PITCH--------------------------------------------------------------------------------
     'reset pitch and cross fade to 0
-    Private Sub Button_Pitch_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub Button_Pitch_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Button_Pitch_Reset_PLAYER1.MouseDown, Button_Pitch_Reset_PLAYER2.MouseDown, Button_CrossFade_Reset.MouseDown
         Try
 
             ' Dispatch is by control name through late binding, so renaming a control makes its
             ' case silently do nothing.
             Select Case sender.Name
 
-                Case "TrackBar_Pitch_PLAYER1"
+                Case "Button_Pitch_Reset_PLAYER1"
                     TrackBar_Pitch_PLAYER1.Value = 0
 
-                Case "TrackBar_Pitch_PLAYER2"
+                Case "Button_Pitch_Reset_PLAYER2"
                     TrackBar_Pitch_PLAYER2.Value = 0
 
-                Case "TrackBar_CrossFade"
+                Case "Button_CrossFade_Reset"
 
                     'cancel cross fade if in progress
                     If Timer_CrossFade.Enabled Then Timer_CrossFade.Enabled = False
@@ -35,7 +35,7 @@ Partial Public Class FrmMain
     End Sub
 
     'show context menu to set pitch range for +/- pitch trackers
-    Private Sub Label_PitchValue_PLAYER_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub Label_PitchValue_PLAYER_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Label_PitchValue_PLAYER1.MouseDown, Label_PitchValue_PLAYER2.MouseDown
 
         Try
 
@@ -78,7 +78,7 @@ Partial Public Class FrmMain
     End Sub
 
 
-    Private Sub Label_PitchValue_PLAYER_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Label_PitchValue_PLAYER_MouseEnter(ByVal sender As Object, ByVal e As EventArgs) Handles Label_PitchValue_PLAYER1.MouseEnter, Label_PitchValue_PLAYER2.MouseEnter
         Try
 
             Select Case sender.Name
@@ -106,7 +106,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Label_PitchValue_PLAYER_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Label_PitchValue_PLAYER_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles Label_PitchValue_PLAYER1.MouseLeave, Label_PitchValue_PLAYER2.MouseLeave
 
         ' This handler has no Try, so an exception here is not logged.
         Select Case sender.Name
@@ -211,7 +211,7 @@ Partial Public Class FrmMain
 
 
     'lock / unlock tempo (pitch)
-    Private Sub Button_TempoLock_PLAYER_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub Button_TempoLock_PLAYER_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Button_TempoLock_PLAYER1.MouseDown, Button_TempoLock_PLAYER2.MouseDown
 
         Try
 

@@ -147,7 +147,7 @@ Partial Public Class FrmMain
     '                                   ComboBox_InputDevices_SelectedIndexChanged
     '       
     ' ***********************************************************************************
-    Private Sub ComboBox_InputDevices_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox_InputDevices_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_InputDevices.SelectedIndexChanged
         Try
             Dim Value As Integer
             Value = CShort(CType(ComboBox_InputDevices.SelectedItem, Integer))
@@ -177,7 +177,7 @@ Partial Public Class FrmMain
     '                                   ComboBox_InputChannels_SelectedIndexChanged
     '       
     ' ***********************************************************************************
-    Private Sub ComboBox_InputChannels_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox_InputChannels_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_InputChannels.SelectedIndexChanged
         Try
             Dim CurrentVolume As Integer
             REC_CurrentInputChannel = CShort(CType(ComboBox_InputChannels.SelectedItem, Integer))
@@ -202,7 +202,7 @@ Partial Public Class FrmMain
     '                                   Timer_Recorder_GetStatus_Tick
     '       
     ' ***********************************************************************************
-    Private Sub Timer_Recorder_GetStatus_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_Recorder_GetStatus_Tick(sender As Object, e As EventArgs) Handles Timer_Recorder_GetStatus.Tick
         Dim CurrentVolume As Integer
         Try
 
@@ -231,7 +231,7 @@ Partial Public Class FrmMain
     '                                   Timer_Init_Recorder_Tick
     '       
     ' ***********************************************************************************
-    Private Sub Timer_Init_Recorder_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_Init_Recorder_Tick(sender As Object, e As EventArgs) Handles Timer_Init_Recorder.Tick
 
         ' Disabled first so the initialisation runs once.
         Timer_Init_Recorder.Enabled = False
@@ -244,7 +244,7 @@ Partial Public Class FrmMain
     '                                   ComboBox_InputFormats_SelectedIndexChanged
     '       
     ' ***********************************************************************************
-    Private Sub ComboBox_InputFormats_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox_InputFormats_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_InputFormats.SelectedIndexChanged
         Try
             Dim lMaxBitRates As Integer
             Dim i As Integer
@@ -273,7 +273,7 @@ Partial Public Class FrmMain
     '                                   MyKnob_Volume_Recorder_ValueChanged
     '       
     ' ***********************************************************************************
-    Private Sub MyKnob_Volume_Recorder_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub MyKnob_Volume_Recorder_ValueChanged(sender As Object, e As EventArgs) Handles MyKnob_Volume_Recorder.ValueChanged
 
     End Sub
 
@@ -282,7 +282,7 @@ Partial Public Class FrmMain
     '                                   Label_RecFile_Click
     '       
     ' ***********************************************************************************
-    Private Sub Label_RecFile_Click(sender As Object, e As EventArgs)
+    Private Sub Label_RecFile_Click(sender As Object, e As EventArgs) Handles Label_RecFile.Click
         ' Text is set only once a recording has started; Tag holds the full path.
         If Label_RecFile.Text <> "" Then
             Process.Start("EXPLORER.EXE", "/SELECT, " & Chr(34) & Label_RecFile.Tag)
@@ -293,7 +293,7 @@ Partial Public Class FrmMain
     '                                   Label_RecFile_MouseEnter
     '       
     ' ***********************************************************************************
-    Private Sub Label_RecFile_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub Label_RecFile_MouseEnter(sender As Object, e As EventArgs) Handles Label_RecFile.MouseEnter
         If Label_RecFile.Text <> "" Then
             Label_RecFile.BackColor = Color.FromArgb(255, 80, 80, 80)
             Label_RecFile.Cursor = Cursors.Hand
@@ -305,7 +305,7 @@ Partial Public Class FrmMain
     '                                   Label_RecFile_MouseLeave
     '       
     ' ***********************************************************************************
-    Private Sub Label_RecFile_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub Label_RecFile_MouseLeave(sender As Object, e As EventArgs) Handles Label_RecFile.MouseLeave
         Label_RecFile.BackColor = Color.Transparent
         Label_RecFile.Cursor = Cursors.Arrow
     End Sub
@@ -316,7 +316,7 @@ Partial Public Class FrmMain
     '       
     ' ***********************************************************************************
 
-    Private Sub Timer_RecorderWaitForSound_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_RecorderWaitForSound_Tick(sender As Object, e As EventArgs) Handles Timer_RecorderWaitForSound.Tick
         Try
 
 
@@ -364,7 +364,7 @@ Partial Public Class FrmMain
     '       
     ' ***********************************************************************************
 
-    Private Sub Timer_Trial_Stop_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_Trial_Stop_Tick(sender As Object, e As EventArgs) Handles Timer_Trial_Stop.Tick
         Try
 
             Trial_30MinValue += 1
@@ -436,7 +436,7 @@ Partial Public Class FrmMain
     '                                   CheckBoxKeepAspectRatio_CheckedChanged
     '       
     ' ***********************************************************************************
-    Private Sub CheckBoxKeepAspectRatio_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxKeepAspectRatio_CheckedChanged(sender As Object, e As EventArgs) Handles checkBoxKeepAspectRatio.CheckedChanged
         ' Changes before FormLoaded is set have no effect.
         If FormLoaded Then
             Try
@@ -463,7 +463,7 @@ Partial Public Class FrmMain
     '                                   Timer_ExtractAudio_Tick
     '       
     ' ***********************************************************************************
-    Private Sub Timer_ExtractAudio_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_ExtractAudio_Tick(sender As Object, e As EventArgs) Handles Timer_ExtractAudio.Tick
         ' One-shot: it acts on whatever ExtractAudioPlayerIndex holds when the tick fires.
         Timer_ExtractAudio.Enabled = False
         DJStudio.DisplayVideoPlayer.IsExtractAudio(ExtractAudioPlayerIndex, True)

@@ -1,7 +1,7 @@
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button_VideoScreen_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button_VideoScreen_Click(sender As System.Object, e As System.EventArgs) Handles Button_VideoScreen.Click
         Try
 
             ' Failures while hiding or showing are logged instead of raised.
@@ -19,7 +19,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Button_VideoFadeLink_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button_VideoFadeLink_Click(sender As System.Object, e As System.EventArgs) Handles Button_VideoFadeLink.Click
 
         If (b_VideoCrossFadeLinked = True) Then
             Button_VideoFadeLink.Image = My.Resources.video_fade_link_
@@ -32,7 +32,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub Timer_VideoCrossFade_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer_VideoCrossFade_Tick(sender As System.Object, e As System.EventArgs) Handles Timer_VideoCrossFade.Tick
 
         ' Any value other than 0 or 1 leaves the track bar unchanged while the timer keeps
         ' ticking.
@@ -48,7 +48,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub Label_VideoPosition1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Label_VideoPosition1_Click(sender As System.Object, e As System.EventArgs) Handles Label_VideoPosition1.Click, Label_VideoPosition2.Click
 
         ' The sender's Text is read late-bound; the "»" label fades upward, any other sender fades
         ' downward.
@@ -61,7 +61,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub Button_VideoOSD_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button_VideoOSD_Click(sender As System.Object, e As System.EventArgs) Handles Button_VideoOSD.Click
 
         If frmOSD.Visible = True Then
             frmOSD.Hide()
@@ -71,7 +71,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub Timer_GetLastError_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer_GetLastError_Tick(sender As System.Object, e As System.EventArgs) Handles Timer_GetLastError.Tick
 
         ' Only a change in the code is handled, so an error that stays set is logged once and
         ' again only after a different code has been seen.
@@ -95,7 +95,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
 
         ' Runs before the position reads, so every cue below takes the position after the spin
         ' stops.
@@ -116,7 +116,7 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub Button6_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
 
         DJStudio.JogSpinSeek(0, "0")
 

@@ -246,7 +246,7 @@ Partial Public Class FrmMain
 	''' on the decimal separator.
 	''' </summary>
 	Friend Shared Function FormatValue(value As Object, style As String) As String
-		Return Format(value, style)
+		Return Strings.Format(value, style)
 	End Function
 
 	''' <summary>
@@ -1136,6 +1136,70 @@ Partial Public Class FrmMain
 
 	Friend Shared Function BeatsDetectRequest(player As AudioDjStudio.AudioDjStudio, playerIndex As Short) As AudioDjStudio.enumErrorCodes
 		Return player.BeatsDetectRequest(playerIndex)
+	End Function
+
+	Friend Shared Function Effects_DirectXApply(effects As AudioDjStudio.EffectsMan, playerIndex As Short, effect As AudioDjStudio.enumDirectXEffects, param As Integer) As AudioDjStudio.enumErrorCodes
+		Return effects.DirectXApply(playerIndex, effect, param)
+	End Function
+
+	Friend Shared Function Effects_DirectXRemove(effects As AudioDjStudio.EffectsMan, playerIndex As Short, effect As AudioDjStudio.enumDirectXEffects) As AudioDjStudio.enumErrorCodes
+		Return effects.DirectXRemove(playerIndex, effect)
+	End Function
+
+	Friend Shared Function Effects_FlangerGetParams(effects As AudioDjStudio.EffectsMan, playerIndex As Short, ByRef params As AudioDjStudio.EffectsFlanger) As AudioDjStudio.enumErrorCodes
+		Return effects.FlangerGetParams(playerIndex, params)
+	End Function
+
+	Friend Shared Function Effects_FlangerSetParams(effects As AudioDjStudio.EffectsMan, playerIndex As Short, params As AudioDjStudio.EffectsFlanger) As AudioDjStudio.enumErrorCodes
+		Return effects.FlangerSetParams(playerIndex, params)
+	End Function
+
+	Friend Shared Function Effects_EchoSetParams(effects As AudioDjStudio.EffectsMan, playerIndex As Short, params As AudioDjStudio.EffectsEcho) As AudioDjStudio.enumErrorCodes
+		Return effects.EchoSetParams(playerIndex, params)
+	End Function
+
+	Friend Shared Function Effects_DistortionSetParams(effects As AudioDjStudio.EffectsMan, playerIndex As Short, params As AudioDjStudio.EffectsDistortion) As AudioDjStudio.enumErrorCodes
+		Return effects.DistortionSetParams(playerIndex, params)
+	End Function
+
+	Friend Shared Function Effects_ChorusSetParams(effects As AudioDjStudio.EffectsMan, playerIndex As Short, params As AudioDjStudio.EffectsChorus) As AudioDjStudio.enumErrorCodes
+		Return effects.ChorusSetParams(playerIndex, params)
+	End Function
+
+	Friend Shared Function Effects_ReverbSetParams(effects As AudioDjStudio.EffectsMan, playerIndex As Short, params As AudioDjStudio.EffectsWavesReverb) As AudioDjStudio.enumErrorCodes
+		Return effects.ReverbSetParams(playerIndex, params)
+	End Function
+
+	Friend Shared Function Effects_GargleSetParams(effects As AudioDjStudio.EffectsMan, playerIndex As Short, params As AudioDjStudio.EffectsGargle) As AudioDjStudio.enumErrorCodes
+		Return effects.GargleSetParams(playerIndex, params)
+	End Function
+
+	Friend Shared Function Effects_AutoWahEnable(effects As AudioDjStudio.EffectsMan, playerIndex As Short, channels As AudioDjStudio.enumChannelMasks, firstParam As Single, secondParam As Single, thirdParam As Single, fourthParam As Single, fifthParam As Single, sixthParam As Single, lastParam As Integer) As AudioDjStudio.enumErrorCodes
+		Return effects.AutoWahEnable(playerIndex, channels, firstParam, secondParam, thirdParam, fourthParam, fifthParam, sixthParam, lastParam)
+	End Function
+
+	Friend Shared Function Effects_AutoWahDisable(effects As AudioDjStudio.EffectsMan, playerIndex As Short) As AudioDjStudio.enumErrorCodes
+		Return effects.AutoWahDisable(playerIndex)
+	End Function
+
+	Friend Shared Function Effects_PhaserEnable(effects As AudioDjStudio.EffectsMan, playerIndex As Short, channels As AudioDjStudio.enumChannelMasks, firstParam As Single, secondParam As Single, thirdParam As Single, fourthParam As Single, fifthParam As Single, sixthParam As Single, lastParam As Integer) As AudioDjStudio.enumErrorCodes
+		Return effects.PhaserEnable(playerIndex, channels, firstParam, secondParam, thirdParam, fourthParam, fifthParam, sixthParam, lastParam)
+	End Function
+
+	Friend Shared Function Effects_PhaserDisable(effects As AudioDjStudio.EffectsMan, playerIndex As Short) As AudioDjStudio.enumErrorCodes
+		Return effects.PhaserDisable(playerIndex)
+	End Function
+
+	Friend Shared Function Effects_VocalRemoverEnable(effects As AudioDjStudio.EffectsMan, playerIndex As Short, firstParam As Integer, secondParam As Integer, thirdParam As Integer) As AudioDjStudio.enumErrorCodes
+		Return effects.VocalRemoverEnable(playerIndex, firstParam, secondParam, thirdParam)
+	End Function
+
+	Friend Shared Function Effects_VocalRemoverDisable(effects As AudioDjStudio.EffectsMan, playerIndex As Short) As AudioDjStudio.enumErrorCodes
+		Return effects.VocalRemoverDisable(playerIndex)
+	End Function
+
+	Friend Shared Function Effects_SoundDirectionSet(effects As AudioDjStudio.EffectsMan, playerIndex As Short, direction As AudioDjStudio.enumSoundDirections) As AudioDjStudio.enumErrorCodes
+		Return effects.SoundDirectionSet(playerIndex, direction)
 	End Function
 
 End Class

@@ -12,10 +12,9 @@ Partial Public Class FrmMain
 #Region "Variables"
     'Track the current active video mixer window.
     'A form variable to access the above video mixer window.
-    Private ReadOnly frmOnScreenDisplay As FrmOSD
 #End Region
 
-    Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             'If the form fully loaded, then handle closing events. If not, only the report setting is handled.
             If FormLoaded Then
@@ -92,8 +91,8 @@ Partial Public Class FrmMain
 
                 frmMixer.Close()
                 frmMixer.Dispose()
-                frmOnScreenDisplay.Close()
-                frmOnScreenDisplay.Dispose()
+                frmOSD.Close()
+                frmOSD.Dispose()
 
                 'Show the new offer window when the mixer is closing.
                 Dim offerForm As New FrmNewOffer()
@@ -120,7 +119,7 @@ Partial Public Class FrmMain
         Me.Close()
     End Sub
 
-    Private Sub FrmMain_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub FrmMain_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F12 And MainModule.AdminMode Then
             'Code in this block will run if the F12 key is pressed and the following code can only be accessed if in admin mode.
             FrmLogs.Show()

@@ -9,7 +9,7 @@ Partial Public Class FrmMain
     REM --------------------------------------------------------
 
     REM -----------------------------------------------------------------------
-    Private Sub FrmMain_Load(sender As Object, e As System.EventArgs)
+    Private Sub FrmMain_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Try
             Dim sLanguage As String
             Dim sText As String
@@ -18,9 +18,9 @@ Partial Public Class FrmMain
             Original_OS_Language = My.Application.Culture.ToString
             Original_OS_LanguageName = Replace(My.Application.Culture.Name, "ReplaceFrom", "ReplaceTo")
             REM ---------------------------------------------------------------------------
-            sLanguage = "CultureDefault"
+            sLanguage = "en-US"
             ' A missing value comes back as an empty string here, which matches no case below.
-            sText = Trim(CStr(My.Computer.Registry.GetValue(My.Settings.RegistryPath, "sStyle_bg", "")))
+            sText = Trim(CStr(My.Computer.Registry.GetValue(My.Settings.RegistryPath, "Language", "")))
             REM ----------------------------------------------------------
             Select Case sText
                 Case "Language01"
@@ -61,6 +61,8 @@ Partial Public Class FrmMain
                     sLanguage = "Culture18"
                 Case "Culture19"
                     sLanguage = "Culture19"
+                Case Is <> ""
+                    sLanguage = sText
             End Select
             ' Both the UI culture and the formatting culture follow the saved choice, so resources
             ' and number formats loaded later on this thread match it. A name that is not a known

@@ -15,7 +15,7 @@ Partial Public Class FrmMain
     ''' with the window size; does nothing before load or while minimized, when control sizes are
     ''' not usable.
     ''' </summary>
-    Private Sub FrmMain_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmMain_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
 
         Try
             ' 

@@ -6,7 +6,7 @@ Imports System.Data.OleDb
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button_Tab1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_Tab1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Tab1.Click, Button_Tab2.Click
         ' Both buttons are reset to grey and then only the clicked one is turned blue. A tag other
         ' than "On" or "Off" still highlights the sender but leaves the panels as they were.
         Button_Tab1.BackColor = Color.FromArgb(255, 80, 80, 80)
@@ -24,7 +24,7 @@ Partial Public Class FrmMain
         sender.BackColor = Color.DodgerBlue
     End Sub
 
-    Private Sub Button_Menu_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_Menu_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_Menu.MouseDown
         Try
             MainContextMenuStrip.Show(Button_Menu, New Point(0, Button_Menu.Height))
         Catch ex As System.Exception
@@ -32,7 +32,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Button_Activate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_Activate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Activate.Click
         TrainingMotion.Hide()
         Dim PlayerIndex As Integer
         ' Player indexes 0 through 39 are stopped, forty in all; a player above 39 would keep
@@ -56,13 +56,13 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub Timer_CheckUpdate_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer_CheckUpdate_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_CheckUpdate.Tick
         ' The timer is turned off before the check, so each enable gives a single update check.
         Timer_CheckUpdate.Enabled = False
         DJMusicMixer.Activate.CheckUpdate(False)
     End Sub
 
-    Private Sub HelpMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HelpMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpMenu.Click, ContactSupportMenu.Click, GetMoreEvlaRixSoftwareMenu.Click, FeedbackMenu.Click, CheckForUpdatesMenu.Click, AboutMenu.Click
         Try
             Select Case sender.Tag
                 Case "Help"
@@ -90,7 +90,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Button_Center_Player_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_Center_Player_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Center_Player.Click, Button_Center_Recorder.Click, Button_Center_Video.Click
         Select Case sender.Tag
             Case "Player"
                 ChangeCenterTab(1)
@@ -148,7 +148,7 @@ Partial Public Class FrmMain
         End Select
     End Sub
 
-    Private Sub PictureBox_Cover_PLAYER1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox_Cover_PLAYER1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox_Cover_PLAYER1.Click, PictureBox_Cover_PLAYER2.Click
         Dim ShowAlbumArt As String = ""
         Select Case sender.Tag
             Case "PIC1"

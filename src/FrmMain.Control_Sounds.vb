@@ -12,7 +12,7 @@ Partial Public Class FrmMain
     ''' Each tick does one brake step. Decks with an empty Loaded_File_Format entry are stepped by
     ''' tempo, others by sample rate; n_BrakeEffect_Down picks slowing down or speeding back up.
     ''' </summary>
-    Private Sub Timer_Brake_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer_Brake_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer_Brake.Tick
         ' Exceptions are swallowed. A failure before the timer is disabled leaves it running, so
         ' the step repeats on the next tick.
         Try
@@ -145,7 +145,7 @@ Partial Public Class FrmMain
     ''' One handler serves several knobs and picks a branch by sender.Name, so knob names must be
     ''' unique. Sampler_ApplyVolume takes 1 for deck index 0 and 2 for deck index 1.
     ''' </summary>
-    Private Sub Knob_High_PLAYER1_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Knob_High_PLAYER2.ValueChanged, Knob_Mid_PLAYER1.ValueChanged, Knob_Low_PLAYER1.ValueChanged
+    Private Sub Knob_High_PLAYER1_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Knob_High_PLAYER2.ValueChanged, Knob_Mid_PLAYER1.ValueChanged, Knob_Low_PLAYER1.ValueChanged, Knob_High_PLAYER1.ValueChanged, Knob_Mid_PLAYER2.ValueChanged, Knob_Low_PLAYER2.ValueChanged
         If FormLoaded = False Then Return
         Try
             Select Case sender.Name
@@ -183,7 +183,7 @@ Partial Public Class FrmMain
     End Sub
 
 
-    Private Sub Knob_Reset_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Knob_Reset_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Knob_High_PLAYER1.MouseDown, Knob_Mid_PLAYER1.MouseDown, Knob_Low_PLAYER1.MouseDown, Knob_Filter_PLAYER1.MouseDown, Knob_High_PLAYER2.MouseDown, Knob_Mid_PLAYER2.MouseDown, Knob_Low_PLAYER2.MouseDown, Knob_Filter_PLAYER2.MouseDown
         ' Only a right-click resets the knob to 0. Value is set late-bound, so any sender must
         ' expose a settable Value.
         If e.Button = Windows.Forms.MouseButtons.Right Then sender.Value = 0
@@ -191,7 +191,7 @@ Partial Public Class FrmMain
     ''' <summary>
     ''' Filter changes are applied together with the deck's current high, mid and low knob values.
     ''' </summary>
-    Private Sub Knob_Filter_PLAYER1_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Knob_Filter_PLAYER1.ValueChanged
+    Private Sub Knob_Filter_PLAYER1_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Knob_Filter_PLAYER1.ValueChanged, Knob_Filter_PLAYER2.ValueChanged
         Try
             Select Case sender.Name
                 Case Knob_Filter_PLAYER1.Name

@@ -24,7 +24,7 @@ Partial Module MainModule
             ' Cases match the enum's numeric value, not its member names, so renumbering a member
             ' of enumErrorCodes changes which text it gets. Zero, positive codes and anything
             ' below -100 match no case and return the empty string.
-            Select Case Err
+            Select Case CInt(Err)
 
                 Case -1
                     ErrText = "The Microphone Is Not Setup Correctly On Your Sound Card"

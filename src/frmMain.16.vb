@@ -5,7 +5,7 @@ Partial Public Class FrmMain
 
 #End Region
 
-    Private Sub Button_Sync_PLAYER_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_Sync_PLAYER_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_Sync_PLAYER1.MouseDown, Button_Sync_PLAYER2.MouseDown
         Try
             ' The control's Name picks the deck, so the buttons must be named exactly "PLAYER1" or
             ' "PLAYER2". With any other name nothing is recoloured. Sender is read late-bound as
@@ -32,7 +32,7 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Button_Sync_PLAYER_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_Sync_PLAYER_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_Sync_PLAYER1.MouseUp, Button_Sync_PLAYER2.MouseUp
         Try
             Select Case sender.Name
                 Case "PLAYER1"
@@ -55,17 +55,17 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Button_Pause_PLAYER_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_Pause_PLAYER_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_Pause_PLAYER1.MouseDown, Button_Pause_PLAYER2.MouseDown
         Try
-            ' This follows the same naming rule as the sync button: only "PLAYER1" and "PLAYER2"
-            ' are recoloured.
+            ' Only the pause buttons, named "BUTTON_STOP_PLAYER1" and "BUTTON_STOP_PLAYER2", are
+            ' recoloured.
             Select Case sender.Name
-                Case "PLAYER1"
+                Case "BUTTON_STOP_PLAYER1"
                     sender.BackColor = Color_ButtonPressed_PLAYER1_BackColor
                     sender.ForeColor = Color_ButtonPressed_PLAYER1_ForeColor
                     sender.Parent.BackColor = Color_ButtonPressed_PLAYER1_BackColor
 
-                Case "PLAYER2"
+                Case "BUTTON_STOP_PLAYER2"
                     sender.BackColor = Color_ButtonPressed_PLAYER2_BackColor
                     sender.ForeColor = Color_ButtonPressed_PLAYER2_ForeColor
                     sender.Parent.BackColor = Color_ButtonPressed_PLAYER2_BackColor
@@ -78,15 +78,15 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub Button_Pause_PLAYER_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button_Pause_PLAYER_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_Pause_PLAYER1.MouseUp, Button_Pause_PLAYER2.MouseUp
         Try
             Select Case sender.Name
-                Case "PLAYER1"
+                Case "BUTTON_STOP_PLAYER1"
                     sender.BackColor = Color_ButtonNormal_PLAYER1_BackColor
                     sender.ForeColor = Color_ButtonNormal_PLAYER1_ForeColor
                     sender.Parent.BackColor = Color_ButtonNormal_PLAYER1_BackColor
 
-                Case "PLAYER2"
+                Case "BUTTON_STOP_PLAYER2"
                     sender.BackColor = Color_ButtonNormal_PLAYER2_BackColor
                     sender.ForeColor = Color_ButtonNormal_PLAYER2_ForeColor
                     sender.Parent.BackColor = Color_ButtonNormal_PLAYER2_BackColor
@@ -102,14 +102,14 @@ Partial Public Class FrmMain
 #Region "Player Tab Interface"
 
     ' FOR PLAYER 1 + TAB PAGE INDEX
-    Private Sub Button_PlayerTab1_PLAYER1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_PlayerTab1_PLAYER1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_PlayerTab1_PLAYER1.Click, Button_PlayerTab2_PLAYER1.Click, Button_PlayerTab3_PLAYER1.Click
         ' The tab number comes from the clicked control's Tag and should be 1, 2 or 3. A Tag of
         ' Nothing converts to 0, which hides every panel. A non-numeric Tag makes CInt throw here.
         ChangePlayerTab(0, CInt(sender.Tag))
     End Sub
 
     ' FOR PLAYER 2 + TAB PAGE INDEX
-    Private Sub Button_PlayerTab1_PLAYER2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_PlayerTab1_PLAYER2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_PlayerTab1_PLAYER2.Click, Button_PlayerTab2_PLAYER2.Click, Button_PlayerTab3_PLAYER2.Click
         ChangePlayerTab(1, CInt(sender.Tag))
     End Sub
 

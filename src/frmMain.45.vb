@@ -241,7 +241,7 @@ Partial Public Class FrmMain
     ' Waiting for recorder initialization
     '
     ' *********************************************************************************************************************************
-    Private Sub Timer_RecorderReady_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_RecorderReady_Tick(sender As Object, e As EventArgs) Handles Timer_RecorderReady.Tick
         Try
             Dim nState = CInt(AudioRecorder.RecorderState)
 
@@ -362,7 +362,7 @@ Partial Public Class FrmMain
     ' Blink the Rec button
     '
     ' *********************************************************************************************************************************
-    Private Sub Timer_Recorder_Blink_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer_Recorder_Blink_Tick(sender As Object, e As EventArgs) Handles Timer_Recorder_Blink.Tick
         BlinkValue = Not BlinkValue
 
         If (BlinkValue) Then
@@ -379,7 +379,7 @@ Partial Public Class FrmMain
     ' Record
     '
     ' *********************************************************************************************************************************
-    Private Sub Button_Rec_Click(sender As Object, e As EventArgs)
+    Private Sub Button_Rec_Click(sender As Object, e As EventArgs) Handles Button_Rec.Click, Button_Stop.Click, Button_Rec_Settings.Click
         Try
             ' The branch is picked by the caption of the control that raised the event, compared
             ' exactly with "Rec", "Stop" or "Settings". Any other caption does nothing.

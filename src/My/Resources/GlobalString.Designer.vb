@@ -61,6 +61,12 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend Shared ReadOnly Property Audio_Tab_Comment() As String
+            Get
+                Return ResourceManager.GetString("Audio_Tab_Comment", resourceCulture)
+            End Get
+        End Property
+        
         Friend Shared ReadOnly Property AudioFiles() As String
             Get
                 Return ResourceManager.GetString("AudioFiles", resourceCulture)
@@ -91,9 +97,129 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend Shared ReadOnly Property CHOOSE_BEAT_TIME_01_32() As String
+            Get
+                Return ResourceManager.GetString("CHOOSE_BEAT_TIME_01_32", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property ComboBox3_Items_1_16() As String
+            Get
+                Return ResourceManager.GetString("ComboBox3_Items_1_16", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property ComboBox3_Items_1_32() As String
+            Get
+                Return ResourceManager.GetString("ComboBox3_Items_1_32", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property ComboBox3_Items_1_4() As String
+            Get
+                Return ResourceManager.GetString("ComboBox3_Items_1_4", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property ComboBox3_Items_1_8() As String
+            Get
+                Return ResourceManager.GetString("ComboBox3_Items_1_8", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property ComboBox3_Items_Beat() As String
+            Get
+                Return ResourceManager.GetString("ComboBox3_Items_Beat", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property ComboBox3_Items_Beats_16() As String
+            Get
+                Return ResourceManager.GetString("ComboBox3_Items_Beats_16", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property ComboBox3_Items_Beats_2() As String
+            Get
+                Return ResourceManager.GetString("ComboBox3_Items_Beats_2", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property ComboBox3_Items_Beats_32() As String
+            Get
+                Return ResourceManager.GetString("ComboBox3_Items_Beats_32", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property ComboBox3_Items_Beats_4() As String
+            Get
+                Return ResourceManager.GetString("ComboBox3_Items_Beats_4", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property ComboBox3_Items_Beats_8() As String
+            Get
+                Return ResourceManager.GetString("ComboBox3_Items_Beats_8", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property ComboBox3_Items_HalfBeat() As String
+            Get
+                Return ResourceManager.GetString("ComboBox3_Items_HalfBeat", resourceCulture)
+            End Get
+        End Property
+        
         Friend Shared ReadOnly Property FileListControl_Add_Audio() As String
             Get
                 Return ResourceManager.GetString("FileListControl_Add_Audio", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property Font_StringArial() As String
+            Get
+                Return ResourceManager.GetString("Font_StringArial", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property Font_StringAriblk() As String
+            Get
+                Return ResourceManager.GetString("Font_StringAriblk", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Button_FaceBook_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Button_FaceBook_Name", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Button_FaceBook_Text() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Button_FaceBook_Text", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Button_Site_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Button_Site_Name", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Button_Site_Text() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Button_Site_Text", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Button_Twitter_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Button_Twitter_Name", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Button_Twitter_Text() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Button_Twitter_Text", resourceCulture)
             End Get
         End Property
         
@@ -109,9 +235,93 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend Shared ReadOnly Property FrmAbout_FrmAbout_Panel1_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_FrmAbout_Panel1_Name", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_FrmAbout_Panel_Bottom_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_FrmAbout_Panel_Bottom_Name", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_FrmAbout_pictureBox_Logo_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_FrmAbout_pictureBox_Logo_Name", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Label1_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Label1_Name", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Label_Copyright_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Label_Copyright_Name", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Label_Copyright_Text() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Label_Copyright_Text", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Label_EULA_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Label_EULA_Name", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Label_EULA_Text() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Label_EULA_Text", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Label_Ver_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Label_Ver_Name", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Label_Version_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Label_Version_Name", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_Name", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_pictureBox_PictureBox_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_pictureBox_PictureBox_Name", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmAbout_TableLayoutPanel1_Name() As String
+            Get
+                Return ResourceManager.GetString("FrmAbout_TableLayoutPanel1_Name", resourceCulture)
+            End Get
+        End Property
+        
         Friend Shared ReadOnly Property FrmActivate_ActivateApp_Finish() As String
             Get
                 Return ResourceManager.GetString("FrmActivate_ActivateApp_Finish", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmActivate_FrmActivateKey_Load_() As String
+            Get
+                Return ResourceManager.GetString("FrmActivate_FrmActivateKey_Load_", resourceCulture)
             End Get
         End Property
         
@@ -346,6 +556,12 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend Shared ReadOnly Property FrmMain_Button_AutoMixPlaylist_Click_Play() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_Button_AutoMixPlaylist_Click_Play", resourceCulture)
+            End Get
+        End Property
+        
         Friend Shared ReadOnly Property FrmMain_Button_Sampler_MouseEnter_DragFileHere() As String
             Get
                 Return ResourceManager.GetString("FrmMain_Button_Sampler_MouseEnter_DragFileHere", resourceCulture)
@@ -410,6 +626,114 @@ Namespace My.Resources
         Friend Shared ReadOnly Property FrmMain_Loop_Play_Loop() As String
             Get
                 Return ResourceManager.GetString("FrmMain_Loop_Play_Loop", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_1_PLAYER1() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_1_PLAYER1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_1_PLAYER2() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_1_PLAYER2", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_2_PLAYER1() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_2_PLAYER1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_2_PLAYER2() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_2_PLAYER2", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_3_PLAYER1() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_3_PLAYER1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_3_PLAYER2() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_3_PLAYER2", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_4_PLAYER1() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_4_PLAYER1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_4_PLAYER2() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_4_PLAYER2", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_5_PLAYER1() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_5_PLAYER1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_5_PLAYER2() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_5_PLAYER2", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_6_PLAYER1() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_6_PLAYER1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_6_PLAYER2() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_6_PLAYER2", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_7_PLAYER1() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_7_PLAYER1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_7_PLAYER2() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_7_PLAYER2", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_8_PLAYER1() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_8_PLAYER1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_btnCue_8_PLAYER2() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_btnCue_8_PLAYER2", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_ManageCuePoint_Cue() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_ManageCuePoint_Cue", resourceCulture)
             End Get
         End Property
         
@@ -543,6 +867,12 @@ Namespace My.Resources
         Friend Shared ReadOnly Property FrmMain_SetFormCtrlText_Add() As String
             Get
                 Return ResourceManager.GetString("FrmMain_SetFormCtrlText_Add", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmMain_SetFormCtrlText_At() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_SetFormCtrlText_At", resourceCulture)
             End Get
         End Property
         
@@ -925,6 +1255,36 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend Shared ReadOnly Property FrmOSD_Button_Center_Click() As String
+            Get
+                Return ResourceManager.GetString("FrmOSD_Button_Center_Click", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmOSD_Button_LeftBottom_Click() As String
+            Get
+                Return ResourceManager.GetString("FrmOSD_Button_LeftBottom_Click", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmOSD_Button_LeftCenter_Click() As String
+            Get
+                Return ResourceManager.GetString("FrmOSD_Button_LeftCenter_Click", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmOSD_Button_RightBottom_Click() As String
+            Get
+                Return ResourceManager.GetString("FrmOSD_Button_RightBottom_Click", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmOSD_Button_Top_Click() As String
+            Get
+                Return ResourceManager.GetString("FrmOSD_Button_Top_Click", resourceCulture)
+            End Get
+        End Property
+        
         Friend Shared ReadOnly Property FrmOSD_FrmOSD_Load_Transparency() As String
             Get
                 Return ResourceManager.GetString("FrmOSD_FrmOSD_Load_Transparency", resourceCulture)
@@ -1069,6 +1429,12 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Arabic() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Arabic", resourceCulture)
+            End Get
+        End Property
+        
         Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_AutomaticallyCheckForUpdates() As String
             Get
                 Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_AutomaticallyCheckForUpdates", resourceCulture)
@@ -1093,6 +1459,30 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Bulgarian() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Bulgarian", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Danish_Denmark() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Danish_Denmark", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Dutch_Netherlands() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Dutch_Netherlands", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_English_UnitedStates() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_English_UnitedStates", resourceCulture)
+            End Get
+        End Property
+        
         Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_FileName() As String
             Get
                 Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_FileName", resourceCulture)
@@ -1105,15 +1495,51 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Finnish_Finland() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Finnish_Finland", resourceCulture)
+            End Get
+        End Property
+        
         Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_FormatQuality() As String
             Get
                 Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_FormatQuality", resourceCulture)
             End Get
         End Property
         
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_French_France() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_French_France", resourceCulture)
+            End Get
+        End Property
+        
         Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_General() As String
             Get
                 Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_General", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_German_Germany() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_German_Germany", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Greek_Greece() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Greek_Greece", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Hebrew_Israel() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Hebrew_Israel", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Indonesian_Indonesia() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Indonesian_Indonesia", resourceCulture)
             End Get
         End Property
         
@@ -1132,6 +1558,30 @@ Namespace My.Resources
         Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_InputDevices() As String
             Get
                 Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_InputDevices", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Irish() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Irish", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Italian_Italy() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Italian_Italy", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Japanese_Japan() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Japanese_Japan", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Korean_Korea() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Korean_Korea", resourceCulture)
             End Get
         End Property
         
@@ -1165,6 +1615,12 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Portuguese_Portugal() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Portuguese_Portugal", resourceCulture)
+            End Get
+        End Property
+        
         Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Recording() As String
             Get
                 Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Recording", resourceCulture)
@@ -1186,6 +1642,30 @@ Namespace My.Resources
         Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Settings() As String
             Get
                 Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Settings", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Spanish_Spain() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Spanish_Spain", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Thai_Thailand() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Thai_Thailand", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Turkish_Turkey() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Turkish_Turkey", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmSettings_FrmSettings_Load_Ukrainian_Ukraine() As String
+            Get
+                Return ResourceManager.GetString("FrmSettings_FrmSettings_Load_Ukrainian_Ukraine", resourceCulture)
             End Get
         End Property
         
@@ -1222,6 +1702,12 @@ Namespace My.Resources
         Friend Shared ReadOnly Property FrmSettings_UpdateInputFormats_NotAvailable() As String
             Get
                 Return ResourceManager.GetString("FrmSettings_UpdateInputFormats_NotAvailable", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmTag_AddComment_FormCommentAdd_Load() As String
+            Get
+                Return ResourceManager.GetString("FrmTag_AddComment_FormCommentAdd_Load", resourceCulture)
             End Get
         End Property
         
@@ -1270,6 +1756,42 @@ Namespace My.Resources
         Friend Shared ReadOnly Property FrmTag_AlbumSort() As String
             Get
                 Return ResourceManager.GetString("FrmTag_AlbumSort", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmTag_AnalyzeTags_FlacTag() As String
+            Get
+                Return ResourceManager.GetString("FrmTag_AnalyzeTags_FlacTag", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmTag_AnalyzeTags_ID3v1Tag() As String
+            Get
+                Return ResourceManager.GetString("FrmTag_AnalyzeTags_ID3v1Tag", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmTag_AnalyzeTags_ID3v2Tag() As String
+            Get
+                Return ResourceManager.GetString("FrmTag_AnalyzeTags_ID3v2Tag", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmTag_AnalyzeTags_MP4Tag() As String
+            Get
+                Return ResourceManager.GetString("FrmTag_AnalyzeTags_MP4Tag", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmTag_AnalyzeTags_OggTag() As String
+            Get
+                Return ResourceManager.GetString("FrmTag_AnalyzeTags_OggTag", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmTag_AnalyzeTags_WmaTag() As String
+            Get
+                Return ResourceManager.GetString("FrmTag_AnalyzeTags_WmaTag", resourceCulture)
             End Get
         End Property
         
@@ -1408,6 +1930,12 @@ Namespace My.Resources
         Friend Shared ReadOnly Property FrmTag_DiscNo() As String
             Get
                 Return ResourceManager.GetString("FrmTag_DiscNo", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmTag_DisplayPicture_Buttons_Click() As String
+            Get
+                Return ResourceManager.GetString("FrmTag_DisplayPicture_Buttons_Click", resourceCulture)
             End Get
         End Property
         
@@ -1621,9 +2149,21 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend Shared ReadOnly Property FrmTag_VerReplace() As String
+            Get
+                Return ResourceManager.GetString("FrmTag_VerReplace", resourceCulture)
+            End Get
+        End Property
+        
         Friend Shared ReadOnly Property FrmTag_Version() As String
             Get
                 Return ResourceManager.GetString("FrmTag_Version", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property FrmTag_VersionNumber() As String
+            Get
+                Return ResourceManager.GetString("FrmTag_VersionNumber", resourceCulture)
             End Get
         End Property
         
@@ -1787,6 +2327,18 @@ Namespace My.Resources
         Friend Shared ReadOnly Property FrmTrialReminder_FrmTrialReminder_Load_TrialReminder() As String
             Get
                 Return ResourceManager.GetString("FrmTrialReminder_FrmTrialReminder_Load_TrialReminder", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property LogsForm_Add_Internal_Error() As String
+            Get
+                Return ResourceManager.GetString("LogsForm_Add_Internal_Error", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property NameUnit() As String
+            Get
+                Return ResourceManager.GetString("NameUnit", resourceCulture)
             End Get
         End Property
         
@@ -1979,6 +2531,12 @@ Namespace My.Resources
         Friend Shared ReadOnly Property SamplerDeckB() As String
             Get
                 Return ResourceManager.GetString("SamplerDeckB", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property SelectedAudioFormat_Beat() As String
+            Get
+                Return ResourceManager.GetString("SelectedAudioFormat_Beat", resourceCulture)
             End Get
         End Property
         
@@ -3318,6 +3876,24 @@ Namespace My.Resources
         Friend Shared ReadOnly Property UserActivate_YourInternetConnectionIsNotValid() As String
             Get
                 Return ResourceManager.GetString("UserActivate_YourInternetConnectionIsNotValid", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property VBMessageBox_Info_AddLineHas() As String
+            Get
+                Return ResourceManager.GetString("VBMessageBox_Info_AddLineHas", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property VBMessageBox_Info_AddLineThe() As String
+            Get
+                Return ResourceManager.GetString("VBMessageBox_Info_AddLineThe", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property VBMessageBox_Info_AudioSoundEditor1_SoundLoadingDone() As String
+            Get
+                Return ResourceManager.GetString("VBMessageBox_Info_AudioSoundEditor1_SoundLoadingDone", resourceCulture)
             End Get
         End Property
         

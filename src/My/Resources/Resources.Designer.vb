@@ -271,6 +271,51 @@ Namespace My.Resources
         End Property
         
         '''<summary>
+        '''  Looks up a localized string similar to Playlist auto mix.
+        '''</summary>
+        Friend ReadOnly Property FrmMain_Button_AutoMixPlaylist_Click_Playlist_AutoMix_Playlist_AutoMix() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_Button_AutoMixPlaylist_Click_Playlist_AutoMix_Playlist_AutoMix", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to No loop start exit.
+        '''</summary>
+        Friend ReadOnly Property FrmMain_Players_Init_NoLoopStprtExit() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_Players_Init_NoLoopStprtExit", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Play list view open.
+        '''</summary>
+        Friend ReadOnly Property FrmMain_PlayListView_Open_PlayListView_Open() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_PlayListView_Open_PlayListView_Open", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Play list view setup.
+        '''</summary>
+        Friend ReadOnly Property FrmMain_PlayListView_Setup_PlayListView_Setup() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_PlayListView_Setup_PlayListView_Setup", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string similar to Play list view setup column menu.
+        '''</summary>
+        Friend ReadOnly Property FrmMain_PlayListView_SetupColumnMenu_PlayListView_SetupColumnMenu() As String
+            Get
+                Return ResourceManager.GetString("FrmMain_PlayListView_SetupColumnMenu_PlayListView_SetupColumnMenu", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
         Friend ReadOnly Property knob_player1() As System.Drawing.Bitmap
@@ -970,4 +1015,36 @@ Namespace My.Resources
             End Get
         End Property
     End Module
+    
+    '''<summary>
+    '''  The two images of the sampler editor, read through the Resources module's ResourceManager.
+    '''</summary>
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Friend Class GlobalImage
+        
+        Friend Shared ReadOnly Property Button_Play_Large_Stop() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Button_Play_Large_Stop", Culture), System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property Button_Sampler_Video_Large_Black() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Button_Sampler_Video_Large_Black", Culture), System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Class
 End Namespace
+
+'''<summary>
+'''  Gives an image as text (its PNG bytes in Base64), so that it fits in a sampler button's tag.
+'''</summary>
+Friend Module GlobalImageExtensions
+    <Global.System.Runtime.CompilerServices.Extension()>  _
+    Friend Function FromImageToString(ByVal image As System.Drawing.Image) As String
+        Using stream As New Global.System.IO.MemoryStream()
+            image.Save(stream, Global.System.Drawing.Imaging.ImageFormat.Png)
+            Return Convert.ToBase64String(stream.ToArray())
+        End Using
+    End Function
+End Module
