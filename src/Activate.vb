@@ -30,20 +30,31 @@ Module Activate
     End Function
 
     ''' <summary>
-    ''' No update service is known, so the running version is the newest one.
+    ''' Compares the running version with the newest one the server names (version.htm beside the settings
+    ''' document). A newer version is always told; "up to date" and "no connection" only when asked.
     ''' </summary>
     Public Sub CheckUpdate(ByVal ShowMessage As Boolean)
-        If ShowMessage Then
+        Dim Newest As Version
+        Try
+            Newest = New Version(Trim(New WebClient().DownloadString(New Uri(New Uri(My.Settings.SendEmailSettingLink), "version.htm"))))
+        Catch ex As Exception
+            LogsForm_Add(ex.Message & " at checking for updates..")
+            If ShowMessage Then MyMessageBox(Nothing, My.Resources.GlobalString.frmDownload_StartDownload_YouNeedToBeConnectedToTheInternet, My.Resources.GlobalString.CheckUpdate_CheckForUpdates, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End Try
+        If Newest > My.Application.Info.Version Then
+            MyMessageBox(Nothing, My.Resources.GlobalString.CheckUpdate_ThereIsANewVersionOfDJMusicMixerAvailable & " (" & Newest.ToString & ")", My.Resources.GlobalString.CheckUpdate_CheckForUpdates, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        ElseIf ShowMessage Then
             MyMessageBox(Nothing, My.Resources.GlobalString.CheckUpdate_YourSoftwareIsUpToDate, My.Resources.GlobalString.CheckUpdate_CheckForUpdates, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
 
     ''' <summary>
-    ''' True when the host of the program's home URL answers at all.
+    ''' True when the host of the server (the settings document's address) answers at all.
     ''' </summary>
     Public Function CheckInternetConnection() As Boolean
         Try
-            Dim request As WebRequest = WebRequest.Create(New Uri(My.Settings.URL_Home).GetLeftPart(UriPartial.Authority))
+            Dim request As WebRequest = WebRequest.Create(New Uri(My.Settings.SendEmailSettingLink).GetLeftPart(UriPartial.Authority))
             request.Timeout = 5000
             request.GetResponse().Close()
         Catch ex As WebException

@@ -1,7 +1,7 @@
 Partial Public Class FrmEdit_Sampler
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button_Color_Click(sender As Object, e As EventArgs)
+    Private Sub Button_Color_Click(sender As Object, e As EventArgs) Handles Button_Color1.Click, Button_Color2.Click, Button_Color3.Click, Button_Color4.Click, Button_Color5.Click, Button_Color6.Click
         ' The button is matched by control name through late binding, so renaming a colour button
         ' breaks this match.
         Select Case sender.name
@@ -54,17 +54,17 @@ Partial Public Class FrmEdit_Sampler
         SelectedColor = colorIndex
 
         UpdateSelectedButton( _
-                           "", _
-                           "", _
+                           "-1", _
+                           "-1", _
                            colorIndex.ToString(), _
-                           "", _
+                           "-1", _
                            My.Resources.GlobalImage.Button_Sampler_Video_Large_Black.FromImageToString, _
-                           "", _
-                           "", _
+                           "-1", _
+                           "-1", _
                            CStr(Color.Black.ToArgb))
     End Sub
 
-    Private Sub Button_OK_Click(sender As Object, e As EventArgs)
+    Private Sub Button_OK_Click(sender As Object, e As EventArgs) Handles Button_OK.Click, Button_Cancel.Click, Button_Browse.Click
         Try
             Select Case sender.Tag
                 Case "Open"
@@ -144,7 +144,7 @@ Partial Public Class FrmEdit_Sampler
         End Try
     End Sub
 
-    Private Sub FrmEdit_Sampler_Activated(sender As Object, e As EventArgs)
+    Private Sub FrmEdit_Sampler_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         ' Activated fires every time the form gains focus. The flag limits this setup to the first
         ' activation.
         If FormLoaded = False Then
@@ -153,7 +153,7 @@ Partial Public Class FrmEdit_Sampler
         End If
     End Sub
 
-    Private Sub FrmEdit_Sampler_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FrmEdit_Sampler_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             ' This close also covers the paths that leave the Open branch before player 4 is
             ' closed, such as a failed load or an exception.

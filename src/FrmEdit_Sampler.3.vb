@@ -1,7 +1,7 @@
 Partial Public Class FrmEdit_Sampler
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmEdit_Sampler_Load(sender As Object, e As EventArgs)
+    Private Sub FrmEdit_Sampler_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Me.Text = My.Resources.GlobalString.FrmEdit_Sampler_FrmEdit_Sampler_Load_Sampler
             Button_OK.Text = My.Resources.GlobalString.FrmTag_ButtonPicture_Click_Save
@@ -138,7 +138,7 @@ Partial Public Class FrmEdit_Sampler
     End Sub
 
     Private Sub FlowLayoutPanel_GiveFeedback(sender As Object,
-                        e As GiveFeedbackEventArgs)
+                        e As GiveFeedbackEventArgs) Handles FlowLayoutPanel_1.GiveFeedback, FlowLayoutPanel_2.GiveFeedback, FlowLayoutPanel_3.GiveFeedback, FlowLayoutPanel_4.GiveFeedback
         ' Without this, Windows would swap in its default drag cursor and the pad image would not
         ' show.
         e.UseDefaultCursors = False
@@ -146,7 +146,7 @@ Partial Public Class FrmEdit_Sampler
     End Sub
 
     Private Sub FlowLayoutPanel_DragEnter(sender As Object,
-                           e As DragEventArgs)
+                           e As DragEventArgs) Handles FlowLayoutPanel_1.DragEnter, FlowLayoutPanel_2.DragEnter, FlowLayoutPanel_3.DragEnter, FlowLayoutPanel_4.DragEnter
         ' The drop is accepted only if the source offered Move alone and the data is of the type
         ' being dragged. Otherwise the effect stays None and no drop happens.
         If e.AllowedEffect = DragDropEffects.Move AndAlso e.Data.GetDataPresent(dragtype) Then
@@ -155,7 +155,7 @@ Partial Public Class FrmEdit_Sampler
     End Sub
 
     Private Sub FlowLayoutPanel_1_DragDrop(sender As Object,
-                            e As DragEventArgs)
+                            e As DragEventArgs) Handles FlowLayoutPanel_1.DragDrop
         Try
             Dim ctrl As Control = DirectCast(e.Data.GetData(dragtype), Control)
             ' e.X and e.Y are screen coordinates, so they must be converted to client coordinates
@@ -175,7 +175,7 @@ Partial Public Class FrmEdit_Sampler
     End Sub
 
     Private Sub FlowLayoutPanel_2_DragDrop(sender As Object,
-                            e As DragEventArgs)
+                            e As DragEventArgs) Handles FlowLayoutPanel_2.DragDrop
         Try
             Dim ctrl As Control = DirectCast(e.Data.GetData(dragtype), Control)
             Dim targetCtrl As Control = FlowLayoutPanel_2.GetChildAtPoint(FlowLayoutPanel_2.PointToClient(New Point(e.X, e.Y)))
@@ -189,7 +189,7 @@ Partial Public Class FrmEdit_Sampler
     End Sub
 
     Private Sub FlowLayoutPanel_3_DragDrop(sender As Object,
-                            e As DragEventArgs)
+                            e As DragEventArgs) Handles FlowLayoutPanel_3.DragDrop
         Try
             Dim ctrl As Control = DirectCast(e.Data.GetData(dragtype), Control)
             Dim targetCtrl As Control, ind As Integer
@@ -205,7 +205,7 @@ Partial Public Class FrmEdit_Sampler
     End Sub
 
     Private Sub FlowLayoutPanel_4_DragDrop(sender As Object,
-                            e As DragEventArgs)
+                            e As DragEventArgs) Handles FlowLayoutPanel_4.DragDrop
         Try
             Dim ctrl As Control = DirectCast(e.Data.GetData(dragtype), Control)
             Dim targetCtrl As Control = FlowLayoutPanel_4.GetChildAtPoint(FlowLayoutPanel_4.PointToClient(New Point(e.X, e.Y)))
@@ -219,7 +219,7 @@ Partial Public Class FrmEdit_Sampler
         End Try
     End Sub
 
-    Private Sub Button_Sampler1_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Button_Sampler1_KeyDown(sender As Object, e As KeyEventArgs) Handles Button_Sampler1.KeyDown, Button_Sampler2.KeyDown, Button_Sampler3.KeyDown, Button_Sampler4.KeyDown, Button_Sampler5.KeyDown, Button_Sampler6.KeyDown, Button_Sampler7.KeyDown, Button_Sampler8.KeyDown, Button_Sampler9.KeyDown, Button_Sampler10.KeyDown, Button_Sampler11.KeyDown, Button_Sampler12.KeyDown, Button_Sampler13.KeyDown, Button_Sampler14.KeyDown, Button_Sampler15.KeyDown, Button_Sampler16.KeyDown, Button_Sampler17.KeyDown, Button_Sampler18.KeyDown, Button_Sampler19.KeyDown, Button_Sampler20.KeyDown, Button_Sampler21.KeyDown, Button_Sampler22.KeyDown, Button_Sampler23.KeyDown, Button_Sampler24.KeyDown, Button_Sampler25.KeyDown, Button_Sampler26.KeyDown, Button_Sampler27.KeyDown, Button_Sampler28.KeyDown, Button_Sampler29.KeyDown, Button_Sampler30.KeyDown, Button_Sampler31.KeyDown, Button_Sampler32.KeyDown
         If e.KeyCode = Keys.Delete Then
             RemoveSelectedButton()
         ElseIf e.KeyCode = Keys.Space Then
@@ -228,7 +228,7 @@ Partial Public Class FrmEdit_Sampler
         End If
     End Sub
 
-    Private Sub Button_Sampler_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Button_Sampler_MouseDown(sender As Object, e As MouseEventArgs) Handles Button_Sampler1.MouseDown, Button_Sampler2.MouseDown, Button_Sampler3.MouseDown, Button_Sampler4.MouseDown, Button_Sampler5.MouseDown, Button_Sampler6.MouseDown, Button_Sampler7.MouseDown, Button_Sampler8.MouseDown, Button_Sampler9.MouseDown, Button_Sampler10.MouseDown, Button_Sampler11.MouseDown, Button_Sampler12.MouseDown, Button_Sampler13.MouseDown, Button_Sampler14.MouseDown, Button_Sampler15.MouseDown, Button_Sampler16.MouseDown, Button_Sampler17.MouseDown, Button_Sampler18.MouseDown, Button_Sampler19.MouseDown, Button_Sampler20.MouseDown, Button_Sampler21.MouseDown, Button_Sampler22.MouseDown, Button_Sampler23.MouseDown, Button_Sampler24.MouseDown, Button_Sampler25.MouseDown, Button_Sampler26.MouseDown, Button_Sampler27.MouseDown, Button_Sampler28.MouseDown, Button_Sampler29.MouseDown, Button_Sampler30.MouseDown, Button_Sampler31.MouseDown, Button_Sampler32.MouseDown
         ' CType throws if sender is not a Button.
         SelectButton(CType(sender, Button))
     End Sub

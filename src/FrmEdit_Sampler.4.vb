@@ -141,25 +141,25 @@ Partial Public Class FrmEdit_Sampler
                 ' Each bank is assumed to hold exactly eight buttons at indexes 0 to 7.
                 For A As Integer = 0 To 7
                     SelectedButton = FlowLayoutPanel_1.Controls(A).Name
-                    UpdateSelectedButton("Value1", "Value2", "Value3", "Value4" & A + (1).ToString, TextBox_Sampler_NAME1.Text, "Value1", "Value2", "Value3")
+                    UpdateSelectedButton("-1", "-1", "-1", "-1", TextBox_Sampler_NAME1.Text, "-1", "-1", "-1")
                 Next
 
 
                 For B As Integer = 0 To 7
                     SelectedButton = FlowLayoutPanel_2.Controls(B).Name
-                    UpdateSelectedButton("Value2", "Value5", "Value3", "Value6" & B + (9).ToString, TextBox_Sampler_NAME2.Text, "Value5", "Value5", "Value2")
+                    UpdateSelectedButton("-1", "-1", "-1", "-1", TextBox_Sampler_NAME2.Text, "-1", "-1", "-1")
                 Next
 
 
                 For C As Integer = 0 To 7
                     SelectedButton = FlowLayoutPanel_3.Controls(C).Name
-                    UpdateSelectedButton("Value3", "Value1", "Value3", "Value8" & C + (17).ToString, TextBox_Sampler_NAME3.Text, "Value7", "Value5", "Value1")
+                    UpdateSelectedButton("-1", "-1", "-1", "-1", TextBox_Sampler_NAME3.Text, "-1", "-1", "-1")
                 Next
 
 
                 For D As Integer = 0 To 7
                     SelectedButton = FlowLayoutPanel_4.Controls(D).Name
-                    UpdateSelectedButton("Value2", "Value7", "Value3", "Value8" & D + (25).ToString, TextBox_Sampler_NAME4.Text, "Value5", "Value2", "Value7")
+                    UpdateSelectedButton("-1", "-1", "-1", "-1", TextBox_Sampler_NAME4.Text, "-1", "-1", "-1")
                 Next
 
                 ' Runs after the four loops so the main window receives the tags those loops leave

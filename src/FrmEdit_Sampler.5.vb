@@ -18,9 +18,9 @@ Partial Public Class FrmEdit_Sampler
             ' tag is left unchanged.
             Dim CurrentButton As Button = CType(Me.Controls.Find(SelectedButton, True)(0), Button)
 
-            ' The tag holds eight fields joined by " _ ": sampler, file, name, colour, start, end,
+            ' The tag holds eight fields joined by ";": sampler, file, name, colour, start, end,
             ' volume, group. Fewer than eight parts throws and is logged.
-            Dim InfosArray() As String = CurrentButton.Tag.Split(" _ ")
+            Dim InfosArray() As String = CurrentButton.Tag.Split(";")
             Dim CurrentSamplerName As String = InfosArray(0)
             Dim CurrentFileName As String = InfosArray(1)
             Dim CurrentName As String = InfosArray(2)
@@ -41,13 +41,13 @@ Partial Public Class FrmEdit_Sampler
 
             ' The fields must be rejoined in the same order they are read above, or later reads
             ' will swap fields.
-            CurrentButton.Tag = CurrentSamplerName & " _ " &
-                         CurrentFileName & " _ " &
-                         CurrentName & " _ " &
-                         CurrentColorNumber & " _ " &
-                         CurrentStartPosValue & " _ " &
-                         CurrentEndPosValue & " _ " &
-                         CurrentVolValue & " _ " &
+            CurrentButton.Tag = CurrentSamplerName & ";" &
+                         CurrentFileName & ";" &
+                         CurrentName & ";" &
+                         CurrentColorNumber & ";" &
+                         CurrentStartPosValue & ";" &
+                         CurrentEndPosValue & ";" &
+                         CurrentVolValue & ";" &
                          CurrentGroupName
             Sampler_SetupButton(CurrentButton, CurrentButton.Tag)
         Catch ex As Exception
@@ -55,7 +55,7 @@ Partial Public Class FrmEdit_Sampler
         End Try
     End Sub
 
-    Private Sub Button_Play_Click(sender As Object, e As EventArgs)
+    Private Sub Button_Play_Click(sender As Object, e As EventArgs) Handles Button_Play.Click
 
         ' The tag holds what the next click does. Any value other than "Play" stops the preview.
         If Button_Play.Tag <> "Play" Then
@@ -86,7 +86,7 @@ Partial Public Class FrmEdit_Sampler
         End If
     End Sub
 
-    Private Sub Button_Remove_Click(sender As Object, e As EventArgs)
+    Private Sub Button_Remove_Click(sender As Object, e As EventArgs) Handles Button_Remove.Click
         RemoveSelectedButton()
     End Sub
 
@@ -112,7 +112,7 @@ Partial Public Class FrmEdit_Sampler
         End Try
     End Sub
 
-    Private Sub TextBox_Name_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox_Name_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Name.TextChanged
         ' This runs on every keystroke, so each change rewrites the pad's tag.
         UpdateSelectedButton(Name:=sender.Text)
     End Sub

@@ -897,6 +897,7 @@ Partial Class FrmEdit_Sampler
         Me.Button_Browse.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Button_Browse.Location = New System.Drawing.Point(244, 28)
         Me.Button_Browse.Name = "Button_Browse"
+        Me.Button_Browse.Tag = "Open"
         Me.Button_Browse.Size = New System.Drawing.Size(37, 25)
         Me.Button_Browse.TabIndex = 2
         Me.Button_Browse.Text = "..."
@@ -935,6 +936,7 @@ Partial Class FrmEdit_Sampler
         Me.Button_OK.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Button_OK.Location = New System.Drawing.Point(461, 420)
         Me.Button_OK.Name = "Button_OK"
+        Me.Button_OK.Tag = "OK"
         Me.Button_OK.Size = New System.Drawing.Size(94, 30)
         Me.Button_OK.TabIndex = 13
         Me.Button_OK.Text = "OK"
@@ -947,6 +949,7 @@ Partial Class FrmEdit_Sampler
         Me.Button_Cancel.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Button_Cancel.Location = New System.Drawing.Point(562, 420)
         Me.Button_Cancel.Name = "Button_Cancel"
+        Me.Button_Cancel.Tag = "Cancel"
         Me.Button_Cancel.Size = New System.Drawing.Size(94, 30)
         Me.Button_Cancel.TabIndex = 12
         Me.Button_Cancel.Text = "Cancel"

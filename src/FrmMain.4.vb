@@ -78,7 +78,7 @@ Partial Public Class FrmMain
 
                 Judge_Step = 3
 
-                If My.Settings.Setting_AutomaticallyCheckUpdate = "" Then
+                If My.Settings.Setting_AutomaticallyCheckUpdate <> "FALSE" Then
                     Timer_CheckUpdate.Enabled = True
                 End If
 

@@ -13,7 +13,7 @@ Partial Public Class FrmMain
     '                                   Recorder_CreateOutputFileName
     '       
     ' ***********************************************************************************
-    Private Function Recorder_CreateOutputFileName() As String
+    Friend Shared Function Recorder_CreateOutputFileName() As String
         Try
             Dim OutputFileName As String
             Dim DateString As String

@@ -102,7 +102,7 @@ Partial Public Class FrmMain
             End If
 
             ' This runs even when the form never finished loading.
-            If My.Settings.SendReport = "False" Then
+            If CBool(My.Settings.SendReport) Then
                 MainModule.SendReport()
             End If
 

@@ -740,6 +740,7 @@ Partial Class FrmMain
         Me.Button_LoadOnDeckB.Name = "Button_LoadOnDeckB"
         Me.Button_LoadOnDeckB.Size = New System.Drawing.Size(80, 32)
         'PictureBox_FullWave_PLAYER_MONITOR
+        Me.PictureBox_FullWave_PLAYER_MONITOR.BackColor = System.Drawing.Color.Black
         Me.PictureBox_FullWave_PLAYER_MONITOR.Dock = System.Windows.Forms.DockStyle.Right
         Me.PictureBox_FullWave_PLAYER_MONITOR.Name = "PictureBox_FullWave_PLAYER_MONITOR"
         Me.PictureBox_FullWave_PLAYER_MONITOR.Size = New System.Drawing.Size(200, 32)
@@ -1674,7 +1675,6 @@ Partial Class FrmMain
         Me.Panel_TopLeft.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel_TopLeft.Name = "Panel_TopLeft"
         'Button_Menu
-        Me.Button_Menu.ContextMenuStrip = Me.MainContextMenuStrip
         Me.Button_Menu.Dock = System.Windows.Forms.DockStyle.Left
         Me.Button_Menu.Name = "Button_Menu"
         Me.Button_Menu.Size = New System.Drawing.Size(100, 34)
@@ -2021,37 +2021,34 @@ Partial Class FrmMain
         Me.Panel_Video.Visible = False
         'TableLayoutPanel11
         Me.TableLayoutPanel11.ColumnCount = 4
-        Me.TableLayoutPanel11.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 25!))
-        Me.TableLayoutPanel11.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 25!))
-        Me.TableLayoutPanel11.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 25!))
-        Me.TableLayoutPanel11.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 25!))
-        Me.TableLayoutPanel11.Controls.Add(Me.Label_VideoPosition1_Back, 0, 0)
-        Me.TableLayoutPanel11.Controls.Add(Me.Label1, 0, 1)
-        Me.TableLayoutPanel11.Controls.Add(Me.TrackBar_Alpha_PLAYER1, 0, 2)
+        Me.TableLayoutPanel11.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 40!))
+        Me.TableLayoutPanel11.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50!))
+        Me.TableLayoutPanel11.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50!))
+        Me.TableLayoutPanel11.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 40!))
+        Me.TableLayoutPanel11.Controls.Add(Me.Label_VideoPosition1_Back, 1, 0)
+        Me.TableLayoutPanel11.Controls.Add(Me.Label1, 1, 1)
+        Me.TableLayoutPanel11.Controls.Add(Me.TrackBar_Alpha_PLAYER1, 0, 0)
         Me.TableLayoutPanel11.Controls.Add(Me.Label_VideoPosition2_Back, 2, 0)
         Me.TableLayoutPanel11.Controls.Add(Me.Label2, 2, 1)
-        Me.TableLayoutPanel11.Controls.Add(Me.TrackBar_Alpha_PLAYER2, 2, 2)
-        Me.TableLayoutPanel11.Controls.Add(Me.TrackBar_VideoCrossFade, 0, 3)
-        Me.TableLayoutPanel11.Controls.Add(Me.Button_VideoScreen, 0, 4)
-        Me.TableLayoutPanel11.Controls.Add(Me.Button_VideoFadeLink, 1, 4)
-        Me.TableLayoutPanel11.Controls.Add(Me.Button_VideoOSD, 2, 4)
-        Me.TableLayoutPanel11.Controls.Add(Me.checkBoxKeepAspectRatio, 3, 4)
+        Me.TableLayoutPanel11.Controls.Add(Me.TrackBar_Alpha_PLAYER2, 3, 0)
+        Me.TableLayoutPanel11.Controls.Add(Me.TrackBar_VideoCrossFade, 0, 2)
+        Me.TableLayoutPanel11.Controls.Add(Me.Button_VideoScreen, 0, 3)
+        Me.TableLayoutPanel11.Controls.Add(Me.Button_VideoFadeLink, 1, 3)
+        Me.TableLayoutPanel11.Controls.Add(Me.Button_VideoOSD, 2, 3)
+        Me.TableLayoutPanel11.Controls.Add(Me.checkBoxKeepAspectRatio, 0, 4)
         Me.TableLayoutPanel11.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel11.Name = "TableLayoutPanel11"
         Me.TableLayoutPanel11.RowCount = 5
         Me.TableLayoutPanel11.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100!))
         Me.TableLayoutPanel11.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 16!))
         Me.TableLayoutPanel11.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 30!))
-        Me.TableLayoutPanel11.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 30!))
         Me.TableLayoutPanel11.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 28!))
+        Me.TableLayoutPanel11.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 22!))
         Me.TableLayoutPanel11.Size = New System.Drawing.Size(256, 330)
-        Me.TableLayoutPanel11.SetColumnSpan(Me.Label_VideoPosition1_Back, 2)
-        Me.TableLayoutPanel11.SetColumnSpan(Me.Label1, 2)
-        Me.TableLayoutPanel11.SetColumnSpan(Me.TrackBar_Alpha_PLAYER1, 2)
-        Me.TableLayoutPanel11.SetColumnSpan(Me.Label_VideoPosition2_Back, 2)
-        Me.TableLayoutPanel11.SetColumnSpan(Me.Label2, 2)
-        Me.TableLayoutPanel11.SetColumnSpan(Me.TrackBar_Alpha_PLAYER2, 2)
+        Me.TableLayoutPanel11.SetRowSpan(Me.TrackBar_Alpha_PLAYER1, 2)
+        Me.TableLayoutPanel11.SetRowSpan(Me.TrackBar_Alpha_PLAYER2, 2)
         Me.TableLayoutPanel11.SetColumnSpan(Me.TrackBar_VideoCrossFade, 4)
+        Me.TableLayoutPanel11.SetColumnSpan(Me.checkBoxKeepAspectRatio, 4)
         'Label_VideoPosition1_Back
         Me.Label_VideoPosition1_Back.Controls.Add(Me.Label_VideoPosition1)
         Me.Label_VideoPosition1_Back.BackColor = System.Drawing.Color.Black
@@ -2071,7 +2068,7 @@ Partial Class FrmMain
         'TrackBar_Alpha_PLAYER1
         Me.TrackBar_Alpha_PLAYER1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TrackBar_Alpha_PLAYER1.Name = "TrackBar_Alpha_PLAYER1"
-        Me.TrackBar_Alpha_PLAYER1.Size = New System.Drawing.Size(120, 26)
+        Me.TrackBar_Alpha_PLAYER1.Size = New System.Drawing.Size(40, 200)
         Me.TrackBar_Alpha_PLAYER1.Value = 100
         'Label_VideoPosition2_Back
         Me.Label_VideoPosition2_Back.Controls.Add(Me.Label_VideoPosition2)
@@ -2092,7 +2089,7 @@ Partial Class FrmMain
         'TrackBar_Alpha_PLAYER2
         Me.TrackBar_Alpha_PLAYER2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TrackBar_Alpha_PLAYER2.Name = "TrackBar_Alpha_PLAYER2"
-        Me.TrackBar_Alpha_PLAYER2.Size = New System.Drawing.Size(120, 26)
+        Me.TrackBar_Alpha_PLAYER2.Size = New System.Drawing.Size(40, 200)
         Me.TrackBar_Alpha_PLAYER2.Value = 100
         'TrackBar_VideoCrossFade
         Me.TrackBar_VideoCrossFade.Dock = System.Windows.Forms.DockStyle.Fill
@@ -2113,7 +2110,7 @@ Partial Class FrmMain
         'checkBoxKeepAspectRatio
         Me.checkBoxKeepAspectRatio.Dock = System.Windows.Forms.DockStyle.Fill
         Me.checkBoxKeepAspectRatio.Name = "checkBoxKeepAspectRatio"
-        Me.checkBoxKeepAspectRatio.Text = "4:3"
+        Me.checkBoxKeepAspectRatio.Text = "Keep aspect ratio"
         'TableLayoutPanel_Center_Buttons
         Me.TableLayoutPanel_Center_Buttons.ColumnCount = 3
         Me.TableLayoutPanel_Center_Buttons.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 33.33!))
@@ -3385,9 +3382,7 @@ Partial Class FrmMain
         Me.ImageList_Small_Playlist.ColorDepth = System.Windows.Forms.ColorDepth.Depth32Bit
         Me.ImageList_Small_Playlist.ImageSize = New System.Drawing.Size(16, 16)
         Me.ImageList_Small_Playlist.TransparentColor = System.Drawing.Color.Transparent
-        '
         'MainContextMenuStrip
-        '
         Me.MainContextMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpMenu, Me.ContactSupportMenu, Me.GetMoreEvlaRixSoftwareMenu, Me.ToolStripMenuItem1, Me.FeedbackMenu, Me.ToolStripMenuItem2, Me.CheckForUpdatesMenu, Me.AboutMenu})
         Me.MainContextMenuStrip.Name = "MainContextMenuStrip"
         Me.MainContextMenuStrip.Size = New System.Drawing.Size(181, 148)
@@ -3429,9 +3424,7 @@ Partial Class FrmMain
         Me.AboutMenu.Text = "About"
         'DataSet1
         Me.DataSet1.DataSetName = "DataSet"
-        '
         'FrmMain
-        '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(38, Byte), Integer), CType(CType(38, Byte), Integer), CType(CType(38, Byte), Integer))

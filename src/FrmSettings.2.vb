@@ -11,7 +11,7 @@ Partial Public Class FrmSettings
   ''' One handler serves Apply, Cancel, Open Folder and Browse and picks the action by the sender's
   ''' control name, so renaming a button silently disables its branch.
   ''' </summary>
-  Private Sub Button_Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Button_Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Apply.Click, Button_Cancel.Click, Button_OpenOutput.Click, Button_OutputBrowse.Click
     Dim Lang As String = Nothing
     Dim intComboBox_Languages As Integer
 
@@ -121,10 +121,10 @@ Partial Public Class FrmSettings
       Case "Button_Cancel"
         Me.Close()
 
-      Case "Button_OpenFolder"
+      Case "Button_OpenOutput"
         Process.Start("explorer.exe", TextBox_OutputPath.Text)
 
-      Case "Button_Browse"
+      Case "Button_OutputBrowse"
         Dim dialog As New FolderBrowserDialog
         dialog.ShowNewFolderButton = True
         dialog.SelectedPath = TextBox_OutputPath.Text
@@ -147,7 +147,7 @@ Partial Public Class FrmSettings
   ''' <summary>
   ''' Set once, on the first activation.
   ''' </summary>
-  Private Sub FrmSettings_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub FrmSettings_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
     If FormLoaded = False Then
       FormLoaded = True
     End If
@@ -155,7 +155,7 @@ Partial Public Class FrmSettings
   ''' <summary>
   ''' Form-level KeyDown only sees Escape when KeyPreview is on or no child control has focus.
   ''' </summary>
-  Private Sub FrmSettings_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+  Private Sub FrmSettings_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
     Select Case e.KeyData
       Case Keys.Escape
         MyBase.Close()
@@ -163,10 +163,6 @@ Partial Public Class FrmSettings
   End Sub
 #Region "Recorder"
 #Region "variables"
-  Private Property ComboBox_InputFormats As System.Windows.Forms.ComboBox
-  Private Property ComboBox_OutputCBR As System.Windows.Forms.ComboBox
-  Private Property ComboBox_Playback_Monitor As System.Windows.Forms.ComboBox
-  Private Property ComboBox_Playback_Master As System.Windows.Forms.ComboBox
 #End Region
 #End Region
 

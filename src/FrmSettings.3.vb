@@ -2,7 +2,7 @@ Partial Public Class FrmSettings
     Inherits System.Windows.Forms.Form
 
 #Region "Form Events"
-    Private Sub FrmSettings_Load(sender As Object, e As EventArgs)
+    Private Sub FrmSettings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Me.Text = My.Resources.GlobalString.FrmSettings_FrmSettings_Load_Settings
 
@@ -161,7 +161,7 @@ Partial Public Class FrmSettings
 
             '-------------------
             '---- Updates
-            If My.Settings.Setting_AutomaticallyCheckUpdate <> "0" Then
+            If My.Settings.Setting_AutomaticallyCheckUpdate = "FALSE" Then
                 Chk_CheckUpdates.Checked = False
             Else
                 Chk_CheckUpdates.Checked = True

@@ -8,8 +8,6 @@ Imports AudioSoundEditor
 Partial Public Class FrmTag
     Inherits System.Windows.Forms.Form
 
-    Private Property ComboBox_AvailableTags As System.Windows.Forms.ComboBox
-
     ''' <summary>
     ''' Adds a picture to the tag of the loaded file. On cancel nothing is added and FormIsChanged
     ''' keeps its value.
@@ -21,7 +19,7 @@ Partial Public Class FrmTag
         Dim newPicture As FrmTag_AddPicture = Nothing
         Try
             Select Case ComboBox_AvailableTags.Text
-                Case ""
+                Case My.Resources.GlobalString.FrmTag_AnalyzeTags_ID3v2Tag
                     FileEmbeddedPictureAdd = New FrmTag_AddPicture
                     If FileEmbeddedPictureAdd.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
                     ' The picture type chosen in the dialog is passed as an Integer and cast to
@@ -33,11 +31,11 @@ Partial Public Class FrmTag
                     ' matches what the editor holds after the add.
                     m_nAvailablePictures = AudioSoundEditor1.TagsEditor.ID3V2_GetFramesCount("")
                     If m_nAvailablePictures > 0 Then
-                        DisplayPicture("")
+                        DisplayPicture(My.Resources.GlobalString.FrmTag_AnalyzeTags_ID3v2Tag)
                     End If
                     FormIsChanged = True
 
-                Case ""
+                Case My.Resources.GlobalString.FrmTag_AnalyzeTags_WmaTag
                     FileCoverPictureAdd = New FrmTag_AddPicture
                     If FileCoverPictureAdd.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
                     ' This branch also passes the picture type as the ID3v2 enumeration.
@@ -46,11 +44,11 @@ Partial Public Class FrmTag
                     FileCoverPictureAdd = Nothing
                     m_nAvailablePictures = AudioSoundEditor1.TagsEditor.WMA_GetPicturesCount()
                     If m_nAvailablePictures > 0 Then
-                        DisplayPicture("")
+                        DisplayPicture(My.Resources.GlobalString.FrmTag_AnalyzeTags_WmaTag)
                     End If
                     FormIsChanged = True
 
-                Case ""
+                Case My.Resources.GlobalString.FrmTag_AnalyzeTags_MP4Tag
                     OpenFileDialog_Picture = New OpenFileDialog
                     With OpenFileDialog_Picture
                         ' The remembered folder is used only if it still exists; otherwise the
@@ -77,13 +75,13 @@ Partial Public Class FrmTag
                             AudioSoundEditor1.TagsEditor.MP4_AddPictureFromFile(.FileName)
                             m_nAvailablePictures = AudioSoundEditor1.TagsEditor.MP4_GetPicturesCount()
                             If m_nAvailablePictures > 0 Then
-                                DisplayPicture("")
+                                DisplayPicture(My.Resources.GlobalString.FrmTag_AnalyzeTags_MP4Tag)
                             End If
                             FormIsChanged = True
                         End If
                     End With
 
-                Case ""
+                Case My.Resources.GlobalString.FrmTag_AnalyzeTags_FlacTag
                     newPicture = New FrmTag_AddPicture
                     If newPicture.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
                     AudioSoundEditor1.TagsEditor.FLAC_AddPictureFromFile(newPicture.m_strPathname, newPicture.m_strDescription, CType(newPicture.m_nPictureType, AudioSoundEditor.enumId3v2PictureType))
@@ -91,7 +89,7 @@ Partial Public Class FrmTag
                     newPicture = Nothing
                     m_nAvailablePictures = AudioSoundEditor1.TagsEditor.FLAC_GetPicturesCount()
                     If m_nAvailablePictures > 0 Then
-                        DisplayPicture("")
+                        DisplayPicture(My.Resources.GlobalString.FrmTag_AnalyzeTags_FlacTag)
                     End If
                     FormIsChanged = True
             End Select
@@ -218,7 +216,7 @@ Partial Public Class FrmTag
         FormIsChanged = True
     End Sub
 
-    Private Sub ComboBox_Genre_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox_Genre_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox_Genre.TextChanged
         FormIsChanged = True
     End Sub
 End Class

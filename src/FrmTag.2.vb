@@ -9,7 +9,7 @@ Partial Public Class FrmTag
 #End Region
 
 #Region "Form events"
-    Private Sub FrmTag_Activated(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FrmTag_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
         Try
             ' Activated fires every time the window regains focus, so this flag limits ShowInfo
             ' and the column sizing to the first activation after Load.
@@ -31,7 +31,7 @@ Partial Public Class FrmTag
         End Try
     End Sub
 
-    Private Sub FrmTag_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+    Private Sub FrmTag_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
         Try
             ' The prompt and save come before the close-reason check, so unsaved changes are
             ' offered for saving however the form is closed.
@@ -51,7 +51,7 @@ Partial Public Class FrmTag
         End Try
     End Sub
 
-    Private Sub FrmTag_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub FrmTag_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 ' Closing here raises FormClosed, so Escape also gets the save prompt.
@@ -60,7 +60,7 @@ Partial Public Class FrmTag
         End Select
     End Sub
 
-    Private Sub FrmTag_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FrmTag_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim I As Integer
         Dim MaxValue As Integer
 

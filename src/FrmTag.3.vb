@@ -7,14 +7,14 @@ Partial Public Class FrmTag
 
 #Region "Menu Buttons"
 
-    Private Sub Button_Form_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button_Form_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Previous_File.Click, Button_Next_File.Click, Button_Save.Click, Button_RemoveTag.Click, Button_Close.Click
 
         Try
 
             ' One handler serves several buttons, chosen by control Name, so renaming a button in
             ' the designer stops its case from running.
             Select Case sender.Name
-                Case "Button_Previous"
+                Case "Button_Previous_File"
 
                     ' The save prompt comes before the bounds check, so it appears even on the
                     ' first row, where no move follows.
@@ -51,7 +51,7 @@ Partial Public Class FrmTag
 
                     MainFrm = Nothing
 
-                Case "Button_Next"
+                Case "Button_Next_File"
 
                     If FormIsChanged = True Then
                         If DialogResult.Yes = MessageBox.Show(My.Resources.GlobalString.FrmTag_FrmTag_FormClosed_DoYouWantToSaveChanges, My.Resources.GlobalString.FrmTag_FrmTag_FormClosed_TagsEditor, MessageBoxButtons.YesNo, MessageBoxIcon.Question) Then
@@ -83,7 +83,7 @@ Partial Public Class FrmTag
 
                     MainFrm = Nothing
 
-                Case "Button_Apply"
+                Case "Button_Save"
 
                     SaveTag("")
 
@@ -97,7 +97,7 @@ Partial Public Class FrmTag
 
                     MainFrm = Nothing
 
-                Case "Button_Remove"
+                Case "Button_RemoveTag"
 
                     ' Answering No leaves the file and its tags untouched.
                     If DialogResult.No = MessageBox.Show(My.Resources.GlobalString.FrmTag_Button_Form_Click_AreYouSureYouWantToRemoveTagFromThisFile, My.Resources.GlobalString.FrmTag_FrmTag_FormClosed_TagsEditor, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) Then
@@ -146,13 +146,13 @@ Partial Public Class FrmTag
 
     End Sub
 
-    Private Sub CopyMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CopyMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CopyMenuItem.Click, CopyAllMenuItem.Click
 
         Try
 
             Select Case sender.Name
 
-                Case "CopyTitleToolStripMenuItem"
+                Case "CopyMenuItem"
 
                     ' With no row selected, Item(0) throws, and the catch below shows that
                     ' message.
@@ -161,7 +161,7 @@ Partial Public Class FrmTag
                     My.Computer.Clipboard.Clear()
                     My.Computer.Clipboard.SetText(ListView_Info.Items.Item(SelectedIndice).Text & vbTab & ListView_Info.Items.Item(SelectedIndice).SubItems(1).Text)
 
-                Case "CopyToolStripMenuItem"
+                Case "CopyAllMenuItem"
 
                     Dim InfoText As String = ""
 
@@ -187,7 +187,7 @@ Partial Public Class FrmTag
 
 #Region "Tags Editor"
 
-    Private Sub ComboBoxAvailableTags_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxAvailableTags_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox_AvailableTags.SelectedIndexChanged
 
         Try
 
@@ -233,7 +233,7 @@ Partial Public Class FrmTag
 
 #End Region
 
-    Private Sub PictureBox_CoverArt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox_CoverArt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox_CoverArt.Paint
 
 
         Try

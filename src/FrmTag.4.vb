@@ -21,7 +21,7 @@ Partial Public Class FrmTag
     ''' m_nPictureIndex stays within 0 to m_nAvailablePictures - 1 only through the Previous and
     ''' Next enabled states.
     ''' </summary>
-    Private Sub ButtonPicture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonPicture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Picture_Previous.Click, Button_Picture_Next.Click, Button_Picture_Add.Click, Button_Picture_Remove.Click, Button_Picture_Extract.Click
 
         Dim strMethodName As String = "FrmTag::ButtonPicture_Click"
         Dim strErrorMessage As String
@@ -67,7 +67,7 @@ Partial Public Class FrmTag
 
                     PictureAdd()
 
-                Case "Button_Picture_Delete"
+                Case "Button_Picture_Remove"
 
                     eErrorCode = Global.AudioSoundEditor.AudioSoundEditor.GraphicDeleteEx(AudioSoundEditor1.TagsEditor, m_nPictureIndex)
 
@@ -99,7 +99,7 @@ Partial Public Class FrmTag
 
                     FormIsChanged = True
 
-                Case "Button_Picture_Save"
+                Case "Button_Picture_Extract"
 
                     SaveImageFileDialog = New SaveFileDialog()
 
@@ -167,7 +167,7 @@ EndWithError:
 
     End Sub
 
-    Private Sub ButtonComment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonComment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Comment_Add.Click, Button_Comment_Edit.Click, Button_Comment_Remove.Click, Button_Comment_Previous.Click, Button_Comment_Next.Click
 
         Dim frmAddComment As FrmTag_AddComment
         Dim frmEditComment As FrmTag_AddComment
@@ -176,7 +176,7 @@ EndWithError:
 
             Select Case sender.Name
 
-                Case "Button_Comment_Save"
+                Case "Button_Comment_Add"
 
                     frmAddComment = New FrmTag_AddComment()
                     frmAddComment.m_bAddMode = True
@@ -242,7 +242,7 @@ EndWithError:
 
                     FormIsChanged = True
 
-                Case "Button_Comment_Delete"
+                Case "Button_Comment_Remove"
 
                     ' The index is reset to 0 and the count read again after the removal, so a
                     ' stale index past the end is never shown. If no comments remain, the fields

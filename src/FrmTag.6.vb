@@ -2,6 +2,7 @@ Imports System.IO
 Imports System.Security
 Imports Vb = Microsoft.VisualBasic
 Imports System.Runtime.InteropServices
+Imports DJMusicMixer.My.Resources
 
 Partial Public Class FrmTag
     Inherits System.Windows.Forms.Form

@@ -9,10 +9,6 @@ Imports System.Windows.Forms
 Partial Public Class FrmTag
     Inherits System.Windows.Forms.Form
 
-    <DllImport("gdi32.dll", EntryPoint:="DeleteObject")> _
-    Public Shared Function DeleteObject(ByVal hObject As System.IntPtr) As Boolean
-    End Function
-
     ''' <summary>
     ''' Can be called again at any time, since the bitmap handle is only freed when nonzero. An
     ''' exception skips every later step, so the fields and counters below may stay uncleared and

@@ -23,7 +23,7 @@ Partial Public Class FrmTag
             ' then the second fixed string.
             For i As Integer = 0 To MainModule.Dictionary_ID3Genre.Count - 1
                 ' A result of 0 from CompareStrings counts as a match.
-                If CompareStrings(GetComboText(ComboBox_Genre), MainModule.Dictionary_ID3Genre.Values.ElementAtOrDefault(i), False) = 0 Then
+                If FrmSettings.CompareText(GetComboText(ComboBox_Genre), MainModule.Dictionary_ID3Genre.Values.ElementAtOrDefault(i), False) = 0 Then
                     Genre = Module1.GetStringE(Of String)(499467894UI) & i.ToString() & Module1.GetStringC(Of String)(319092561UI)
                     Exit For
                 End If

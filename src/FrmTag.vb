@@ -81,12 +81,6 @@ Partial Public Class FrmTag
 
     Private m_bModificationSavePrompt As Boolean = False
 
-    ''' <summary>
-    ''' Win32 call that frees a GDI object handle. It returns False if the handle is not valid or
-    ''' could not be deleted.
-    ''' </summary>
-    Declare Function DeleteObject Lib "gdi32.dll" (ByVal hObject As IntPtr) As Boolean
-
 
     ''' <summary>
     ''' InitializeComponent creates and wires up every WithEvents control, so any code that touches

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Rotary knob turned by dragging the mouse up (more) or down (less). The range sweeps 270
-''' degrees; with MinValue = -MaxValue, 0 points straight up. Image is drawn turned with it.
+''' degrees; with MinValue = -MaxValue, 0 points straight up. Image is drawn turned with it,
+''' over a plain dial.
 ''' </summary>
 Public Class MyKnob
     Inherits Control
@@ -73,15 +74,13 @@ Public Class MyKnob
         g.TranslateTransform(Width / 2.0F, Height / 2.0F)
         g.RotateTransform(CSng((m_Value - m_MinValue) * 270.0 / Math.Max(1, m_MaxValue - m_MinValue) - 135.0))
         Dim r As New Rectangle(-size \ 2, -size \ 2, size, size)
-        If m_Image IsNot Nothing Then
-            g.DrawImage(m_Image, r)
-        Else
-            Using b As New SolidBrush(Color.FromArgb(255, 80, 80, 80))
-                g.FillEllipse(b, r)
-            End Using
-            g.DrawEllipse(Pens.Black, r)
-            g.DrawLine(Pens.White, 0, 0, 0, -size \ 2)
-        End If
+        ' The plain dial shows through wherever the image is transparent.
+        Using b As New SolidBrush(Color.FromArgb(255, 80, 80, 80))
+            g.FillEllipse(b, r)
+        End Using
+        g.DrawEllipse(Pens.Black, r)
+        g.DrawLine(Pens.White, 0, 0, 0, -size \ 2)
+        If m_Image IsNot Nothing Then g.DrawImage(m_Image, r)
         g.ResetTransform()
     End Sub
 

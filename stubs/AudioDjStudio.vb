@@ -1,5 +1,6 @@
 ' Stand-in for the outside audio engine, written from the program's callers. It decodes sounds but plays
 ' them to no device: a clock moves each player's position, and events are raised on the UI thread.
+' The clock ticks through BeginInvoke, since a Forms timer does not tick on a later UI thread under mono.
 Namespace AudioDjStudio
 
     Public Class AudioDjStudio
@@ -50,7 +51,9 @@ Namespace AudioDjStudio
         Private Shared ReadOnly DeviceNames As String() = {"Stand-in master output", "Stand-in monitor output"}
         Friend Decks(39) As Deck
         Private ReadOnly m_pending As New Queue(Of Action)
-        Private WithEvents m_clock As New Timer With {.Interval = 25}
+        Private ReadOnly m_clock As Threading.Timer
+        Private ReadOnly m_uptime As Stopwatch = Stopwatch.StartNew()
+        Private m_tickQueuedAt As Long = -1
         Private m_scale As enumScaleUnits
         Private m_horScrollText As enumScaleUnits
         Private m_lastError As enumErrorCodes
@@ -74,7 +77,7 @@ Namespace AudioDjStudio
             DisplayWaveform = New Waveform(Me)
             DisplayWaveformScroller = New WaveformScroller(Me)
             DisplayVideoPlayer = New VideoPlayer(Me)
-            m_clock.Start()
+            m_clock = New Threading.Timer(AddressOf ClockCallback, Nothing, 25, 25)
         End Sub
 
         Protected Overrides Sub Dispose(disposing As Boolean)
@@ -87,7 +90,19 @@ Namespace AudioDjStudio
             m_pending.Enqueue(a)
         End Sub
 
-        Private Sub m_clock_Tick(sender As Object, e As EventArgs) Handles m_clock.Tick
+        ' Queues one tick at a time on the UI thread (a tick lost with a destroyed handle is retried after 1 s).
+        Private Sub ClockCallback(state As Object)
+            Dim now = m_uptime.ElapsedMilliseconds, queued = Threading.Interlocked.Read(m_tickQueuedAt)
+            If Not IsHandleCreated OrElse (queued >= 0 AndAlso now - queued < 1000) Then Return
+            Threading.Interlocked.Exchange(m_tickQueuedAt, now)
+            Try
+                BeginInvoke(New MethodInvoker(AddressOf Tick))
+            Catch ex As Exception
+            End Try
+        End Sub
+
+        Private Sub Tick()
+            Threading.Interlocked.Exchange(m_tickQueuedAt, -1)
             For Each d In Decks
                 If d.Status = enumPlayerStatus.SOUND_PLAYING Then Advance(d)
                 DisplayVUMeter.Update(Me, d)
@@ -176,7 +191,6 @@ Namespace AudioDjStudio
             For i = 0 To 3
                 Decks(i).Device = devices(i)
             Next
-            m_clock.Start()
             Return Fail(enumErrorCodes.ERR_NOERROR)
         End Function
 
@@ -185,7 +199,7 @@ Namespace AudioDjStudio
 
         Public WriteOnly Property BufferUpdateTime As Short
             Set(value As Short)
-                If value > 0 Then m_clock.Interval = value
+                If value > 0 Then m_clock.Change(value, value)
             End Set
         End Property
 

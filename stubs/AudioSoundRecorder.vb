@@ -79,24 +79,34 @@ Namespace AudioSoundRecorder
         Public nPeakRight As Integer
     End Class
 
+    Friend Module StandInTime
+        ' Milliseconds as [hh:]mm:ss[.mmm].
+        Friend Function MsToText(ByVal nMs As Double, ByVal bShowHours As Boolean, ByVal bShowMs As Boolean) As String
+            Dim t = TimeSpan.FromMilliseconds(Math.Max(0, nMs))
+            Dim s = If(bShowHours, t.ToString("hh\:mm\:ss"), CInt(Math.Floor(t.TotalMinutes)).ToString("00") & t.ToString("\:ss"))
+            Return If(bShowMs, s & t.ToString("\.fff"), s)
+        End Function
+    End Module
+
     Public Class EncodeMP3
+        Private Shared ReadOnly m_rates As Integer() = {32, 40, 48, 56, 64, 80, 96, 112, 128, 160, 192, 224, 256, 320}
         Public EncodeMode As enumMp3EncodeModes
         Public CBR As Long
 
         Public Function GetMaxBitRates(ByVal nDevice As Integer, ByVal nFormat As Integer) As Integer
-            Return 0
+            Return m_rates.Length
         End Function
 
         Public Function GetMaxBitRate(ByVal nDevice As Integer, ByVal nFormat As Integer, ByVal nIndex As Integer) As Integer
-            Return 0
+            Return m_rates(nIndex)
         End Function
 
         Public Function GetLameEncodingBitratesCount(ByVal nMode As Short, ByVal nFrequency As Short) As Short
-            Return 0
+            Return CShort(m_rates.Length)
         End Function
 
         Public Function GetLameEncodingBitrate(ByVal nMode As Short, ByVal nFrequency As Short, ByVal nIndex As Short) As Integer
-            Return 0
+            Return m_rates(nIndex)
         End Function
     End Class
 
@@ -108,22 +118,33 @@ Namespace AudioSoundRecorder
     End Class
 
     Public Class VUMeterMan
+        Friend Created As Boolean
+
+        ' No window is drawn: the peaks go out through the recorder's VUMeterValueChange event.
         Public Sub Create(ByVal hWndParent As IntPtr)
+            Created = True
         End Sub
     End Class
 
+    ' Bars are not drawn; each bar keeps its settings.
     Public Class GraphicBarsMan
+        Private ReadOnly m_bars As New Dictionary(Of IntPtr, GRAPHIC_BAR_SETTINGS)
+
         Public Function AddAudioGraphicBar(ByVal hWndParent As IntPtr, ByVal nLeft As Integer, ByVal nTop As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer) As IntPtr
-            Return IntPtr.Zero
+            Dim id As New IntPtr(m_bars.Count + 1)
+            m_bars(id) = New GRAPHIC_BAR_SETTINGS
+            Return id
         End Function
 
         Public Sub SetGraphicBarRange(ByVal hWnd As IntPtr, ByVal nMin As Integer, ByVal nMax As Integer)
         End Sub
 
         Public Sub GetGraphicBarSettings(ByVal hWnd As IntPtr, ByRef settings As GRAPHIC_BAR_SETTINGS)
+            settings = m_bars(hWnd)
         End Sub
 
         Public Sub SetGraphicBarSettings(ByVal hWnd As IntPtr, ByVal settings As GRAPHIC_BAR_SETTINGS)
+            m_bars(hWnd) = settings
         End Sub
 
         Public Sub SetVuMeterPeak(ByVal hWnd As IntPtr, ByVal nPeak As Integer)
@@ -132,6 +153,20 @@ Namespace AudioSoundRecorder
 
     Public Class AudioSoundRecorder
         Inherits Control
+
+        Private Const DeviceName As String = "Silent input (stand-in)"
+        Private Const ChannelName As String = "Silent line (stand-in)"
+        Private Const FormatName As String = "44100 Hz, 16 bits, Stereo"
+        Private ReadOnly m_format As New NAudio.Wave.WaveFormat(44100, 16, 2)
+        Private WithEvents m_timer As New Timer With {.Interval = 100}
+        Private ReadOnly m_clock As New System.Diagnostics.Stopwatch
+        Private m_writer As NAudio.Wave.WaveFileWriter
+        Private m_file As String
+        Private m_frames As Long
+        Private m_state As enumRecorderStates = enumRecorderStates.RecorderNotDefined
+        Private m_error As enumErrorCodes
+        Private m_device As Integer
+        Private m_silenceThreshold As Integer
 
         Public Event RecordingStarted As EventHandler
         Public Event RecordingPaused As EventHandler
@@ -170,30 +205,32 @@ Namespace AudioSoundRecorder
         Public WmaQuality As Integer
 
         Public Sub InitRecordingSystem()
+            If m_state = enumRecorderStates.RecorderNotDefined Then m_state = enumRecorderStates.RecorderStopped
+            m_timer.Start()
         End Sub
 
         Public Function GetInputDevicesCount() As Short
-            Return 0
+            Return 1
         End Function
 
         Public Function GetInputDeviceName(ByVal nDevice As Short) As String
-            Return ""
+            Return DeviceName
         End Function
 
         Public Function GetInputDeviceDesc(ByVal nDevice As Short) As String
-            Return ""
+            Return DeviceName
         End Function
 
         Public Function GetInputDeviceChannelsCount(ByVal nDevice As Short) As Short
-            Return 0
+            Return 1
         End Function
 
         Public Function GetInputDeviceChannelName(ByVal nDevice As Short, ByVal nChannel As Short) As String
-            Return ""
+            Return ChannelName
         End Function
 
         Public Function GetInputDeviceChannelDesc(ByVal nDevice As Short, ByVal nChannel As Short) As String
-            Return ""
+            Return ChannelName
         End Function
 
         Public Function GetInputDeviceChannelDefault(ByVal nDevice As Short) As Short
@@ -205,86 +242,149 @@ Namespace AudioSoundRecorder
         End Function
 
         Public Function GetInputDeviceChannelVolume(ByVal nDevice As Short, ByVal nChannel As Short) As Integer
-            Return 0
+            Return 100
         End Function
 
         Public Function GetCurrentInputChannelVolume(ByVal nDevice As Integer, ByVal nChannel As Integer) As Integer
-            Return 0
+            Return GetInputDeviceChannelVolume(CShort(nDevice), CShort(nChannel))
         End Function
 
+        ' -1 while the recording system is not initialised (formats still being listed).
         Public Function GetInputDeviceFormatCount(ByVal nDevice As Short) As Integer
-            Return 0
+            Return If(m_state = enumRecorderStates.RecorderNotDefined, -1, 1)
         End Function
 
         Public Function GetInputDeviceFormatName(ByVal nDevice As Short, ByVal nFormat As Short) As String
-            Return ""
+            Return FormatName
         End Function
 
         Public Function GetSupportedRecordFormatsCount(ByVal nDevice As Short) As Short
-            Return 0
+            Return 1
         End Function
 
         Public Function GetSupportedRecordFormatDesc(ByVal nDevice As Short, ByVal nFormat As Short) As String
-            Return ""
+            Return FormatName
         End Function
 
         Public Function VerifyDirectSoundInputDevice(ByVal nDevice As Short) As enumErrorCodes
-            Return enumErrorCodes.ERR_NOERROR
+            Return If(nDevice = 0, enumErrorCodes.ERR_NOERROR, enumErrorCodes.ERR_GENERIC)
         End Function
 
         Public Function SetCurrentInputDevice(ByVal nDevice As Integer) As enumErrorCodes
-            Return enumErrorCodes.ERR_NOERROR
+            m_error = VerifyDirectSoundInputDevice(CShort(nDevice))
+            Return m_error
         End Function
 
         Public Function SetCurrentInputChannel(ByVal nDevice As Integer, ByVal nChannel As Integer) As enumErrorCodes
-            Return enumErrorCodes.ERR_NOERROR
+            m_error = If(nChannel = 0, VerifyDirectSoundInputDevice(CShort(nDevice)), enumErrorCodes.ERR_GENERIC)
+            Return m_error
         End Function
 
         Public Function Start(ByVal nDevice As Integer, ByVal nChannel As Integer, ByVal strFileName As String) As enumErrorCodes
-            Return enumErrorCodes.ERR_NOERROR
+            m_error = SetCurrentInputChannel(nDevice, nChannel)
+            If m_state <> enumRecorderStates.RecorderStopped Then m_error = enumErrorCodes.ERR_GENERIC
+            If m_error <> enumErrorCodes.ERR_NOERROR Then Return m_error
+            Try
+                m_writer = New NAudio.Wave.WaveFileWriter(strFileName, m_format)
+            Catch ex As Exception
+                m_error = enumErrorCodes.ERR_GENERIC
+                Return m_error
+            End Try
+            m_file = strFileName
+            m_frames = 0
+            m_clock.Restart()
+            m_state = enumRecorderStates.RecorderRecording
+            RaiseEvent RecordingStarted(Me, EventArgs.Empty)
+            Return m_error
         End Function
 
         Public Sub Pause()
+            If m_state <> enumRecorderStates.RecorderRecording Then Return
+            WriteSilence()
+            m_clock.Stop()
+            m_state = enumRecorderStates.RecorderPaused
+            RaiseEvent RecordingPaused(Me, EventArgs.Empty)
         End Sub
 
         Public Sub [Resume]()
+            If m_state <> enumRecorderStates.RecorderPaused Then Return
+            m_clock.Start()
+            m_state = enumRecorderStates.RecorderRecording
+            RaiseEvent RecordingResumed(Me, EventArgs.Empty)
         End Sub
 
         Public Sub [Stop]()
+            If m_state <> enumRecorderStates.RecorderRecording And m_state <> enumRecorderStates.RecorderPaused Then Return
+            If m_state = enumRecorderStates.RecorderRecording Then WriteSilence()
+            m_writer.Dispose()
+            m_writer = Nothing
+            m_clock.Reset()
+            m_state = enumRecorderStates.RecorderStopped
+            RaiseEvent RecordingSize(Me, New RecordingSizeEventArgs With {.nDataSize = New IO.FileInfo(m_file).Length})
+            RaiseEvent RecordingStopped(Me, New RecordingStoppedEventArgs With {.bResult = True})
         End Sub
 
         Public Sub StopRecording()
+            [Stop]()
         End Sub
 
         Public ReadOnly Property Status As enumRecorderStates
             Get
-                Return enumRecorderStates.RecorderNotDefined
+                Return m_state
             End Get
         End Property
 
         Public ReadOnly Property RecorderState As enumRecorderStates
             Get
-                Return enumRecorderStates.RecorderNotDefined
+                Return m_state
             End Get
         End Property
 
         Public ReadOnly Property GetRecorderStatus As enumRecorderStates
             Get
-                Return enumRecorderStates.RecorderNotDefined
+                Return m_state
             End Get
         End Property
 
         Public ReadOnly Property GetLastErrorCode As enumErrorCodes
             Get
-                Return enumErrorCodes.ERR_NOERROR
+                Return m_error
             End Get
         End Property
 
         Public Function SampleTimeToString(ByVal nDuration As Long, ByVal bShowHours As Boolean, ByVal bShowMs As Boolean) As String
-            Return ""
+            Return MsToText(nDuration, bShowHours, bShowMs)
         End Function
 
         Public Sub SetSilenceDetectionThreshold(ByVal nThreshold As Integer)
+            m_silenceThreshold = nThreshold
+        End Sub
+
+        ' The silent input: zero samples up to the recording clock.
+        Private Sub WriteSilence()
+            Dim nDue = CLng(m_clock.Elapsed.TotalSeconds * m_format.SampleRate) - m_frames
+            If nDue <= 0 Then Return
+            Dim buffer(CInt(nDue) * m_format.BlockAlign - 1) As Byte
+            m_writer.Write(buffer, 0, buffer.Length)
+            m_writer.Flush()
+            m_frames += nDue
+        End Sub
+
+        Private Sub m_timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles m_timer.Tick
+            If m_state = enumRecorderStates.RecorderRecording Then
+                WriteSilence()
+                RaiseEvent RecordingDuration(Me, New RecordingDurationEventArgs With {.nDuration = m_frames * 1000 \ m_format.SampleRate})
+                RaiseEvent RecordingSize(Me, New RecordingSizeEventArgs With {.nDataSize = New IO.FileInfo(m_file).Length})
+            End If
+            If DisplayVUMeter.Created And m_state <> enumRecorderStates.RecorderStopped Then RaiseEvent VUMeterValueChange(Me, New VUMeterValueChangeEventArgs)
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then
+                m_timer.Dispose()
+                If m_writer IsNot Nothing Then m_writer.Dispose()
+            End If
+            MyBase.Dispose(disposing)
         End Sub
     End Class
 

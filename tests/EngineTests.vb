@@ -83,7 +83,7 @@ Public Class EngineTests
                        Pump(frm, 300)
                        Dim loopStart As Double
                        frm.DJStudio.SoundPositionGet(0S, loopStart, False)
-                       GetType(FrmMain).GetMethod("Loop_Play", Flags).Invoke(frm, New Object() {0, My.Resources.GlobalString.ComboBox3_Items_Beat, True})
+                       GetType(FrmMain).GetMethod("Loop_Play", Flags).Invoke(frm, New Object() {0, Global.DJMusicMixer.My.Resources.GlobalString.ComboBox3_Items_Beat, True})
                        Pump(frm, 1800)
                        Dim pos As Double
                        frm.DJStudio.SoundPositionGet(0S, pos, False)

@@ -17,7 +17,7 @@ Public Module StubServer
     Sub Main(args As String())
         Dim port As Integer = If(args.Length > 0, CInt(args(0)), 8765)
         Dim logFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "requests.log")
-        Start(port, logFile, If(args.Length > 1, args(1), "1.0.0.0"), If(args.Length > 2, args(2), " v0.0.0.0"))
+        Start(port, logFile, If(args.Length > 1, args(1), "1.0.0.0"), If(args.Length > 2, args(2), "DJMusicMixer v1.0.0.0"))
         Console.WriteLine("Server stand-in on http://127.0.0.1:" & port & "/, requests kept in " & logFile)
         Thread.Sleep(Timeout.Infinite)
     End Sub

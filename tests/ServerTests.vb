@@ -1,0 +1,79 @@
+Imports System.Reflection
+Imports System.Threading
+Imports DJMusicMixer
+
+Public Class ServerTests
+
+    '// Starts the server stand-in on a free 127.0.0.1 port, points the settings link at it, runs body, and
+    '// returns what the server kept of the requests it received.
+    Private Shared Function RunAgainstServer(body As Action) As String
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim logFile As String = Path.Combine(Path.GetTempPath(), "server_requests_" & port & ".log")
+        File.Delete(logFile)
+        Dim info As New ApplicationServices.AssemblyInfo(GetType(FrmMain).Assembly)
+        Dim server As Net.HttpListener = StubServer.Start(port, logFile, "1.0.0.0", info.ProductName & " v" & info.Version.ToString)
+        Dim settings As Object = GetType(FrmMain).Assembly.GetType("DJMusicMixer.My.MySettings").GetProperty("Default").GetValue(Nothing)
+        Dim oldLink As String = settings("SendEmailSettingLink")
+        settings("SendEmailSettingLink") = "http://127.0.0.1:" & port & "/settings.htm"
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Try
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        settings("SendEmailSettingLink") = oldLink
+        server.Close()
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+        Return If(File.Exists(logFile), File.ReadAllText(logFile), "")
+    End Function
+
+    <Fact>
+    Public Sub FeedbackDialogSendsTheTypedTextToTheServer()
+        Dim sendEnabledWhileBlank As Boolean = True
+        Dim log As String = RunAgainstServer(Sub()
+                                                 Dim frm As New FrmFeedback()
+                                                 frm.Show()
+                                                 Dim send As Button = DirectCast(frm.Controls.Find("Button_Send", True)(0), Button)
+                                                 Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
+                                                 AddHandler closer.Tick, Sub()
+                                                                             For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot frm).ToList()
+                                                                                 box.Close()
+                                                                             Next
+                                                                         End Sub
+                                                 Dim wait = Sub()
+                                                                Dim until As Date = Now.AddMilliseconds(600)
+                                                                Do While Now < until : Application.DoEvents() : Thread.Sleep(10) : Loop
+                                                            End Sub
+                                                 wait()
+                                                 sendEnabledWhileBlank = send.Enabled
+                                                 frm.Controls.Find("TextBox_Like", True)(0).Text = "the crossfader"
+                                                 wait()
+                                                 closer.Start()
+                                                 send.PerformClick()
+                                                 closer.Stop()
+                                             End Sub)
+        Assert.False(sendEnabledWhileBlank)
+        Assert.Contains("GET /feedback.htm?Feedback=", log)
+        Assert.Contains("Thing I like: the crossfader", log)
+    End Sub
+
+    <Fact>
+    Public Sub SendReportSendsTheBufferedLogToTheServer()
+        Dim mainModule As Type = GetType(FrmMain).Assembly.GetType("DJMusicMixer.MainModule")
+        Dim log As String = RunAgainstServer(Sub()
+                                                 mainModule.GetMethod("LogsForm_Add").Invoke(Nothing, New Object() {"deck A could not load track.mp3"})
+                                                 mainModule.GetMethod("SendReport").Invoke(Nothing, Nothing)
+                                             End Sub)
+        Assert.Contains("GET /report.htm?", log)
+        Assert.Contains("Errors and Logs: deck A could not load track.mp3", log)
+    End Sub
+
+End Class
