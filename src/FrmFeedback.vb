@@ -85,8 +85,8 @@ Public Class FrmFeedback
         ProcessorSpeed() & " - " & _
         VideoCardName & vbNewLine & _
         "Video card ram: " & RoundObjectSize(BytesConvert(Ram)) & vbNewLine & _
-        "Windows disk size: " & (System.IO.Path.GetPathRoot(Environment.SystemDirectory)).ToString & _
-                              GetDriveFreeSize((System.IO.Path.GetPathRoot(Environment.SystemDirectory)).ToString, ShowDiscSize.ConvertedSize) & vbNewLine & _
+        "Windows disk size: " & (System.IO.Path.GetPathRoot(Environment.SystemDirectory & Path.DirectorySeparatorChar)).ToString & _
+                              GetDriveFreeSize((System.IO.Path.GetPathRoot(Environment.SystemDirectory & Path.DirectorySeparatorChar)).ToString, ShowDiscSize.ConvertedSize) & vbNewLine & _
         "Thing I like: " & TextBox_Like.Text & vbNewLine & _
         "Thing I didn't like: " & TextBox_Dislike.Text & vbNewLine & _
         "Email: " & TextBox_Email.Text & vbNewLine

@@ -269,7 +269,7 @@ Partial Public Class FrmMain
                 Counter += 1
             Loop
 
-            Label_Playlist_TimeInfo.Text = My.Resources.GlobalString.FrmMain_PlayListView_ShowTotalTimes_TotalTime & " " & DJStudio.FromMsToFormattedTime(TotalSongsDurationInMinutes, True, False, "Microsoft Sans Serif", "", 0)
+            Label_Playlist_TimeInfo.Text = My.Resources.GlobalString.FrmMain_PlayListView_ShowTotalTimes_TotalTime & " " & DJStudio.FromMsToFormattedTime(TotalSongsDurationInMinutes, True, False, ":", "", 0)
             Label_Playlist_TimeInfo.Refresh()
 
         Catch ex As Exception

@@ -152,7 +152,7 @@ Partial Public Class FrmMain
         Try
 
             If e.Button = System.Windows.Forms.MouseButtons.Left Then
-                Dim rowype As Object = sender.Text
+                Dim rowype As Object = sender.Tag
                 ' The pattern has no wildcards, so Like acts as a plain equality test here.
                 If rowype Like "VIEW_COLUMN" Then
 

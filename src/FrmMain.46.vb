@@ -150,7 +150,7 @@ Partial Public Class FrmMain
     Private Sub ComboBox_InputDevices_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_InputDevices.SelectedIndexChanged
         Try
             Dim Value As Integer
-            Value = CShort(CType(ComboBox_InputDevices.SelectedItem, Integer))
+            Value = CShort(CType(ComboBox_InputDevices.SelectedIndex, Integer))
             If AudioRecorder.SetCurrentInputDevice(Value) <> enumErrorCodes.ERR_OK Then
                 MyMessageBox(Me, My.Resources.GlobalString.frmAudioRecorder_ComboBox_InputDevices_SelectedIndexChanged_TheSelectedDeviceIsNotAccessible, "", MessageBoxButtons.OK, MessageBoxIcon.Error, Nothing)
 
@@ -161,7 +161,7 @@ Partial Public Class FrmMain
             End If
             ' The device is stored only after it is accepted, so the revert above always targets
             ' the last good device.
-            REC_CurrentInputDevice = CShort(CType(ComboBox_InputDevices.SelectedItem, Integer))
+            REC_CurrentInputDevice = CShort(CType(ComboBox_InputDevices.SelectedIndex, Integer))
 
             ' The channel list depends on the device and is refreshed after it changes.
             UpdateInputChannels()
@@ -180,7 +180,7 @@ Partial Public Class FrmMain
     Private Sub ComboBox_InputChannels_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_InputChannels.SelectedIndexChanged
         Try
             Dim CurrentVolume As Integer
-            REC_CurrentInputChannel = CShort(CType(ComboBox_InputChannels.SelectedItem, Integer))
+            REC_CurrentInputChannel = CShort(CType(ComboBox_InputChannels.SelectedIndex, Integer))
 
             If AudioRecorder.SetCurrentInputChannel(REC_CurrentInputDevice, REC_CurrentInputChannel) = enumErrorCodes.ERR_OK Then
 
@@ -249,7 +249,7 @@ Partial Public Class FrmMain
             Dim lMaxBitRates As Integer
             Dim i As Integer
             ComboBox_OutputCBR.Items.Clear()
-            lMaxBitRates = AudioRecorder.EncodeFormats.MP3.GetMaxBitRates(CType(ComboBox_InputDevices.SelectedItem, Integer), CType(ComboBox_InputFormats.SelectedItem, Integer))
+            lMaxBitRates = AudioRecorder.EncodeFormats.MP3.GetMaxBitRates(CType(ComboBox_InputDevices.SelectedIndex, Integer), CType(ComboBox_InputFormats.SelectedIndex, Integer))
 
             ' With no bitrates, the CBR list stays empty with no selection.
             If lMaxBitRates <= 0 Then Exit Sub
@@ -257,7 +257,7 @@ Partial Public Class FrmMain
             ComboBox_OutputCBR.Items.Clear()
 
             For i = 0 To lMaxBitRates - 1
-                ComboBox_OutputCBR.Items.Add(AudioRecorder.EncodeFormats.MP3.GetMaxBitRate(CType(ComboBox_InputDevices.SelectedItem, Integer), CType(ComboBox_InputFormats.SelectedItem, Integer), i))
+                ComboBox_OutputCBR.Items.Add(AudioRecorder.EncodeFormats.MP3.GetMaxBitRate(CType(ComboBox_InputDevices.SelectedIndex, Integer), CType(ComboBox_InputFormats.SelectedIndex, Integer), i))
             Next
 
             ' The first bitrate is selected by default.

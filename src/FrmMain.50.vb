@@ -67,7 +67,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Function AudioSetup_SaveSetup(ByVal ButtonPanel As Panel) As String
-        Return CStr(ButtonPanel.Tag)
+        Return CStr(ButtonPanel.Tag) & ";;;;;;;"
     End Function
 
 End Class

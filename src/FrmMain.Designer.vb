@@ -711,11 +711,13 @@ Partial Class FrmMain
         'Button_ViewList_Playlist
         Me.Button_ViewList_Playlist.Dock = System.Windows.Forms.DockStyle.Left
         Me.Button_ViewList_Playlist.Name = "Button_ViewList_Playlist"
+        Me.Button_ViewList_Playlist.Tag = "VIEW_LIST"
         Me.Button_ViewList_Playlist.Size = New System.Drawing.Size(72, 32)
         Me.Button_ViewList_Playlist.Text = "VIEW_LIST"
         'Button_ViewColumn_Playlist
         Me.Button_ViewColumn_Playlist.Dock = System.Windows.Forms.DockStyle.Left
         Me.Button_ViewColumn_Playlist.Name = "Button_ViewColumn_Playlist"
+        Me.Button_ViewColumn_Playlist.Tag = "VIEW_COLUMN"
         Me.Button_ViewColumn_Playlist.Size = New System.Drawing.Size(80, 32)
         Me.Button_ViewColumn_Playlist.Text = "VIEW_COLUMN"
         'Button_Tag_Playlist

@@ -109,8 +109,8 @@ Partial Module MainModule
                     Screen.PrimaryScreen.BitsPerPixel.ToString & "-bit" & vbCrLf & "Processors: " &
                     Environment.ProcessorCount.ToString & vbCrLf & "Ram: " &
                     RoundObjectSize(BytesConvert(ComputerModel)) & vbCrLf & "System drive: " &
-                    Replace(Path.GetPathRoot(Environment.SystemDirectory).ToString, "\", "") &
-                    GetDriveFreeSize(Path.GetPathRoot(Environment.SystemDirectory).ToString, ShowDiscSize.ConvertedSize) & vbCrLf & "Errors and Logs: " &
+                    Replace(Path.GetPathRoot(Environment.SystemDirectory & Path.DirectorySeparatorChar).ToString, "\", "") &
+                    GetDriveFreeSize(Path.GetPathRoot(Environment.SystemDirectory & Path.DirectorySeparatorChar).ToString, ShowDiscSize.ConvertedSize) & vbCrLf & "Errors and Logs: " &
                     Report_ErrorMsg & vbCrLf
 
                 ' The whole report is sent after "?" as a GET query, with CRLF reduced to LF.

@@ -58,7 +58,7 @@ Public Class EditorRecorderTests
                        ' The removal asks for confirmation; answer Yes from a timer in the modal loop.
                        Using yes As New System.Windows.Forms.Timer With {.Interval = 50}
                            AddHandler yes.Tick, Sub()
-                                                    For Each box As Form In Application.OpenForms
+                                                    For Each box As Form In Application.OpenForms.Cast(Of Form)().ToArray()
                                                         If box IsNot frm AndAlso box.Modal Then box.DialogResult = DialogResult.Yes
                                                     Next
                                                 End Sub

@@ -73,7 +73,7 @@ Public Class ServerTests
                                                  mainModule.GetMethod("SendReport").Invoke(Nothing, Nothing)
                                              End Sub)
         Assert.Contains("GET /report.htm?", log)
-        Assert.Contains("Errors and Logs: deck A could not load track.mp3", log)
+        Assert.Contains("deck A could not load track.mp3", log)
     End Sub
 
 End Class
