@@ -144,7 +144,7 @@ Partial Public Class FrmEdit_Sampler
         End Try
     End Sub
 
-    Private Sub FrmEdit_Sampler_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub FrmEdit_Sampler_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated, MyBase.Shown
         ' Activated fires every time the form gains focus. The flag limits this setup to the first
         ' activation.
         If FormLoaded = False Then

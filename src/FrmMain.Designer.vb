@@ -1931,19 +1931,19 @@ Partial Class FrmMain
         Me.TableLayoutPanel2.SetColumnSpan(Me.Panel_Output, 3)
         'Button_Rec
         Me.Button_Rec.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Button_Rec.Name = "Button_Rec"
+        Me.Button_Rec.Name = "Rec"
         Me.Button_Rec.Tag = "Rec"
         Me.Button_Rec.Text = "Rec"
         Me.Button_Rec.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         'Button_Stop
         Me.Button_Stop.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Button_Stop.Enabled = False
-        Me.Button_Stop.Name = "Button_Stop"
+        Me.Button_Stop.Name = "Stop"
         Me.Button_Stop.Text = "Stop"
         Me.Button_Stop.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         'Button_Rec_Settings
         Me.Button_Rec_Settings.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Button_Rec_Settings.Name = "Button_Rec_Settings"
+        Me.Button_Rec_Settings.Name = "Settings"
         Me.Button_Rec_Settings.Text = "Settings"
         Me.Button_Rec_Settings.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         'Label_RecDuration

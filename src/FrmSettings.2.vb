@@ -147,7 +147,7 @@ Partial Public Class FrmSettings
   ''' <summary>
   ''' Set once, on the first activation.
   ''' </summary>
-  Private Sub FrmSettings_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+  Private Sub FrmSettings_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.Shown
     If FormLoaded = False Then
       FormLoaded = True
     End If

@@ -9,7 +9,7 @@ Partial Public Class FrmTag
 #End Region
 
 #Region "Form events"
-    Private Sub FrmTag_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
+    Private Sub FrmTag_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated, MyBase.Shown
         Try
             ' Activated fires every time the window regains focus, so this flag limits ShowInfo
             ' and the column sizing to the first activation after Load.

@@ -381,9 +381,9 @@ Partial Public Class FrmMain
     ' *********************************************************************************************************************************
     Private Sub Button_Rec_Click(sender As Object, e As EventArgs) Handles Button_Rec.Click, Button_Stop.Click, Button_Rec_Settings.Click
         Try
-            ' The branch is picked by the caption of the control that raised the event, compared
-            ' exactly with "Rec", "Stop" or "Settings". Any other caption does nothing.
-            Dim txt As Object = sender.Text
+            ' The branch is picked by the Name of the control that raised the event, "Rec", "Stop"
+            ' or "Settings"; the captions change while recording.
+            Dim txt As Object = sender.Name
 
 
             If txt = "Rec" Then
