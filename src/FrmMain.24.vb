@@ -252,7 +252,7 @@ Partial Public Class FrmMain
                     fileFrm.InitialDirectory = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyMusic)
                 End If
 
-                fileFrm.Filter = My.Resources.GlobalString.FrmMain_PlayListView_OpenPlaylist_PlaylistFormats & "" & My.Resources.GlobalString.FrmMain_PlayListView_OpenPlaylist_AllFiles & ""
+                fileFrm.Filter = My.Resources.GlobalString.FrmMain_PlayListView_OpenPlaylist_PlaylistFormats & "|*.m3u;*.pls|" & My.Resources.GlobalString.FrmMain_PlayListView_OpenPlaylist_AllFiles & "|*.*"
                 fileFrm.FilterIndex = 1
                 fileFrm.FileName = ""
                 fileFrm.CheckFileExists = True

@@ -91,7 +91,7 @@ Partial Module MainModule
 
     Public dpivalue As Integer = 1
 
-    Public Audio_Input As String = My.Resources.GlobalString.AllSupportedMediaFiles & "" & My.Resources.GlobalString.AudioFiles & "" & My.Resources.GlobalString.VideoFiles & ""
+    Public Audio_Input As String = My.Resources.GlobalString.AllSupportedMediaFiles & "|*.mp3;*.wav;*.ogg;*.flac;*.wma;*.m4a;*.mp4;*.avi;*.wmv|" & My.Resources.GlobalString.AudioFiles & "|*.mp3;*.wav;*.ogg;*.flac;*.wma;*.m4a|" & My.Resources.GlobalString.VideoFiles & "|*.mp4;*.avi;*.wmv"
 
     ''' <summary>
     ''' These start empty; the indexer throws KeyNotFoundException for a key not yet added, so

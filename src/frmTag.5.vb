@@ -10,6 +10,9 @@ Partial Public Class FrmTag
     Private Sub AudioSoundEditor1_SoundLoadingDone(ByVal sender As Object, ByVal e As AudioSoundEditor.SoundLoadingDoneEventArgs)
         Try
             Label_Wait.Visible = False
+            ' ShowInfo disabled the file navigation for the load; which button shows is set below.
+            Button_Previous_File.Enabled = True
+            Button_Next_File.Enabled = True
             ' -1 means the position is not known yet, so the playlist is searched by item Tag.
             If FileIndex = -1 Then
                 Dim f As FrmMain
