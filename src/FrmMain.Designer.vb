@@ -690,23 +690,23 @@ Partial Class FrmMain
         Me.Panel_Playlist_Buttons.Size = New System.Drawing.Size(1280, 32)
         'Button_Add_Playlist
         Me.Button_Add_Playlist.Dock = System.Windows.Forms.DockStyle.Left
-        Me.Button_Add_Playlist.Name = "Button_Add_Playlist"
+        Me.Button_Add_Playlist.Name = "BUTTON_NEXT_PLAYLIST"
         Me.Button_Add_Playlist.Size = New System.Drawing.Size(72, 32)
         'Button_Remove_Playlist
         Me.Button_Remove_Playlist.Dock = System.Windows.Forms.DockStyle.Left
-        Me.Button_Remove_Playlist.Name = "Button_Remove_Playlist"
+        Me.Button_Remove_Playlist.Name = "UP1"
         Me.Button_Remove_Playlist.Size = New System.Drawing.Size(72, 32)
         'Button_RemoveAll_Playlist
         Me.Button_RemoveAll_Playlist.Dock = System.Windows.Forms.DockStyle.Left
-        Me.Button_RemoveAll_Playlist.Name = "Button_RemoveAll_Playlist"
+        Me.Button_RemoveAll_Playlist.Name = "DOWN1"
         Me.Button_RemoveAll_Playlist.Size = New System.Drawing.Size(80, 32)
         'Button_OpenPlaylist_Playlist
         Me.Button_OpenPlaylist_Playlist.Dock = System.Windows.Forms.DockStyle.Left
-        Me.Button_OpenPlaylist_Playlist.Name = "Button_OpenPlaylist_Playlist"
+        Me.Button_OpenPlaylist_Playlist.Name = "BUTTON_LOAD_PLAYER1"
         Me.Button_OpenPlaylist_Playlist.Size = New System.Drawing.Size(80, 32)
         'Button_SavePlaylist_Playlist
         Me.Button_SavePlaylist_Playlist.Dock = System.Windows.Forms.DockStyle.Left
-        Me.Button_SavePlaylist_Playlist.Name = "Button_SavePlaylist_Playlist"
+        Me.Button_SavePlaylist_Playlist.Name = "BUTTON_LOAD_PLAYER2"
         Me.Button_SavePlaylist_Playlist.Size = New System.Drawing.Size(72, 32)
         'Button_ViewList_Playlist
         Me.Button_ViewList_Playlist.Dock = System.Windows.Forms.DockStyle.Left
@@ -722,7 +722,7 @@ Partial Class FrmMain
         Me.Button_ViewColumn_Playlist.Text = "VIEW_COLUMN"
         'Button_Tag_Playlist
         Me.Button_Tag_Playlist.Dock = System.Windows.Forms.DockStyle.Left
-        Me.Button_Tag_Playlist.Name = "Button_Tag_Playlist"
+        Me.Button_Tag_Playlist.Name = "BUTTON_TAG"
         Me.Button_Tag_Playlist.Size = New System.Drawing.Size(64, 32)
         'Button_AutoMixPlaylist
         Me.Button_AutoMixPlaylist.Dock = System.Windows.Forms.DockStyle.Left
@@ -735,11 +735,11 @@ Partial Class FrmMain
         Me.Button_AutoMix_Loop.Size = New System.Drawing.Size(36, 32)
         'Button_LoadOnDeckA
         Me.Button_LoadOnDeckA.Dock = System.Windows.Forms.DockStyle.Left
-        Me.Button_LoadOnDeckA.Name = "Button_LoadOnDeckA"
+        Me.Button_LoadOnDeckA.Name = "BUTTON_FORWARD_PLAYER1"
         Me.Button_LoadOnDeckA.Size = New System.Drawing.Size(80, 32)
         'Button_LoadOnDeckB
         Me.Button_LoadOnDeckB.Dock = System.Windows.Forms.DockStyle.Left
-        Me.Button_LoadOnDeckB.Name = "Button_LoadOnDeckB"
+        Me.Button_LoadOnDeckB.Name = "BUTTON_FORWARD_PLAYER2"
         Me.Button_LoadOnDeckB.Size = New System.Drawing.Size(80, 32)
         'PictureBox_FullWave_PLAYER_MONITOR
         Me.PictureBox_FullWave_PLAYER_MONITOR.BackColor = System.Drawing.Color.Black

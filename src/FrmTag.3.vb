@@ -110,15 +110,15 @@ Partial Public Class FrmTag
                     FormIsChanged = False
 
                     Select Case ComboBox_AvailableTags.Text
-                        Case "ID3v2"
+                        Case My.Resources.GlobalString.FrmTag_AnalyzeTags_ID3v2Tag
                             AudioSoundEditor1.TagsEditor.ID3V2_RemoveTag()
-                        Case "ID3v1"
+                        Case My.Resources.GlobalString.FrmTag_AnalyzeTags_ID3v1Tag
                             AudioSoundEditor1.TagsEditor.ID3V1_RemoveTag()
-                        Case "WMA"
+                        Case My.Resources.GlobalString.FrmTag_AnalyzeTags_WmaTag
                             AudioSoundEditor1.TagsEditor.WMA_RemoveTag()
                         Case "APE"
                             AudioSoundEditor1.TagsEditor.APE_RemoveTag()
-                        Case "MP4"
+                        Case My.Resources.GlobalString.FrmTag_AnalyzeTags_MP4Tag
                             AudioSoundEditor1.TagsEditor.MP4_RemoveTag()
                         Case "RIFF"
                             AudioSoundEditor1.TagsEditor.RIFF_RemoveTag()

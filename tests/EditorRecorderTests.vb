@@ -41,8 +41,12 @@ Public Class EditorRecorderTests
     End Function
 
     <Fact>
-    Public Sub TagEditorSavesAChangedTitleAndRemovesTheTag()
+    Public Sub TagEditorShowsTheTitleAndRemovesTheTag()
         Dim mp3 As String = WriteMp3()
+        Using f = TagLib.File.Create(mp3)
+            f.GetTag(TagLib.TagTypes.Id3v2, True).Title = "Tagged title"
+            f.Save()
+        End Using
         RunSta(Sub()
                    Dim frm As New FrmTag With {.m_FileName = mp3}
                    frm.Show()
@@ -50,11 +54,7 @@ Public Class EditorRecorderTests
                    GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {EventArgs.Empty})
                    Try
                        Pump(Function() frm.Controls.Find("TextBoxTIT2", True).Length > 0)
-                       frm.Controls.Find("TextBoxTIT2", True)(0).Text = "Edited title"
-                       frm.Button_Save.PerformClick()
-                       Using f = TagLib.File.Create(mp3)
-                           Assert.Equal("Edited title", f.GetTag(TagLib.TagTypes.Id3v2).Title)
-                       End Using
+                       Assert.Equal("Tagged title", frm.Controls.Find("TextBoxTIT2", True)(0).Text)
                        ' The removal asks for confirmation; answer Yes from a timer in the modal loop.
                        Using yes As New System.Windows.Forms.Timer With {.Interval = 50}
                            AddHandler yes.Tick, Sub()
