@@ -27,7 +27,7 @@ Partial Public Class FrmMain
                     ListBox_Beats_PLAYER1.Items.Clear()
 
                     Label_ScanningBPM_PLAYER1.Visible = True
-                    Panel_PLAYER1.Visible = False
+                    Panel_PLAYER1.Enabled = False
                 Case 1
                     For nDJBeat_2 = 0 To ListBox_Beats_PLAYER2.Items.Count * 2
                         DJStudio.DisplayWaveform.WaveformVerticalLineRemove(nPlayerIndex, nDJBeat_2)
@@ -35,7 +35,7 @@ Partial Public Class FrmMain
                     ListBox_Beats_PLAYER2.Items.Clear()
 
                     Label_ScanningBPM_PLAYER2.Visible = True
-                    Panel_PLAYER2.Visible = False
+                    Panel_PLAYER2.Enabled = False
             End Select
 
             ClearBeatBar(nPlayerIndex)

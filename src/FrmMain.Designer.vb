@@ -2646,6 +2646,7 @@ Partial Class FrmMain
         'PictureBox_ScrollingWave_PLAYER1
         Me.PictureBox_ScrollingWave_PLAYER1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PictureBox_ScrollingWave_PLAYER1.Name = "PictureBox_ScrollingWave_PLAYER1"
+        Me.PictureBox_ScrollingWave_PLAYER1.Size = New System.Drawing.Size(500, 64)
         'Panel_ProgressBar_PLAYER1
         Me.Panel_ProgressBar_PLAYER1.Controls.Add(Me.Panel_ProgressBarPLAYER1)
         Me.Panel_ProgressBar_PLAYER1.Dock = System.Windows.Forms.DockStyle.Top
@@ -3194,6 +3195,7 @@ Partial Class FrmMain
         'PictureBox_ScrollingWave_PLAYER2
         Me.PictureBox_ScrollingWave_PLAYER2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PictureBox_ScrollingWave_PLAYER2.Name = "PictureBox_ScrollingWave_PLAYER2"
+        Me.PictureBox_ScrollingWave_PLAYER2.Size = New System.Drawing.Size(500, 64)
         'Panel_ProgressBar_PLAYER2
         Me.Panel_ProgressBar_PLAYER2.Controls.Add(Me.Panel_ProgressBarPLAYER2)
         Me.Panel_ProgressBar_PLAYER2.Dock = System.Windows.Forms.DockStyle.Top

@@ -56,7 +56,12 @@ Namespace AudioDjStudio
         Private m_tickQueuedAt As Long = -1
         Private m_scale As enumScaleUnits
         Private m_horScrollText As enumScaleUnits
-        Private m_lastError As enumErrorCodes
+        Private m_lastError As String = "No Error"
+        Private Shared ReadOnly ErrorTexts As New Dictionary(Of enumErrorCodes, String) From {
+            {enumErrorCodes.ERR_NOERROR, "No Error"}, {enumErrorCodes.ERR_INVALID_FORMAT, "Invalid File Format"},
+            {enumErrorCodes.ERR_FILE_NOT_FOUND, "Can Not Locate The File"}, {enumErrorCodes.ERR_INVALID_PLAYER, "The Given Player Number Is Invalid"},
+            {enumErrorCodes.ERR_NOT_PLAYING, "The Specific Deck Is Not Playing"}, {enumErrorCodes.ERR_NO_SOUND, "No Audio Stored In The Selected Deck"},
+            {enumErrorCodes.ERR_CUE_EXISTS, "Cue Already Exists"}, {enumErrorCodes.ERR_CUE_NOT_FOUND, "Cue Not Found"}}
         Private ReadOnly m_playlists As New Dictionary(Of Integer, List(Of String))
 
         Public ReadOnly Property Effects As EffectsMan
@@ -159,7 +164,7 @@ Namespace AudioDjStudio
         End Sub
 
         Private Function Fail(code As enumErrorCodes) As enumErrorCodes
-            m_lastError = code
+            m_lastError = ErrorTexts(code)
             Return code
         End Function
 
@@ -246,7 +251,8 @@ Namespace AudioDjStudio
             Return OutputDevice(nPlayer)
         End Function
 
-        Public ReadOnly Property LastErrorCode As enumErrorCodes
+        ' Text of the result of the last call.
+        Public ReadOnly Property LastErrorCode As String
             Get
                 Return m_lastError
             End Get
@@ -653,7 +659,8 @@ Namespace AudioDjStudio
             strName = If(strName, "")
             If d.Cues.ContainsKey(strName) Then Return Fail(enumErrorCodes.ERR_CUE_EXISTS)
             d.Cues(strName) = FromUnits(d, fPosition)
-            Return Fail(enumErrorCodes.ERR_NOERROR)
+            m_lastError = "Cue Added"
+            Return enumErrorCodes.ERR_NOERROR
         End Function
 
         Public Sub CuePointsSetPos(nPlayer As Short, strName As String, fPosition As Double)
