@@ -1,43 +1,6 @@
-Imports System.Threading
 Imports DJMusicMixer
 
 Public Class DialogsTests
-
-    Private Shared Sub RunSta(body As Action)
-        Dim failure As Exception = Nothing
-        Dim t As New Thread(Sub()
-                                Try
-                                    body()
-                                Catch ex As Exception
-                                    failure = ex
-                                End Try
-                            End Sub)
-        t.SetApartmentState(ApartmentState.STA)
-        t.Start()
-        t.Join()
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
-    End Sub
-
-    Private Shared Sub Pump(until As Func(Of Boolean), Optional ms As Integer = 5000)
-        Dim sw = Diagnostics.Stopwatch.StartNew()
-        Do
-            Application.DoEvents()
-            Thread.Sleep(10)
-        Loop Until until() OrElse sw.ElapsedMilliseconds > ms
-    End Sub
-
-    ' One second of silent MPEG-1 Layer III frames, no tag.
-    Private Shared Function WriteMp3(name As String) As String
-        Dim mp3 As String = Path.Combine(Path.GetTempPath(), name)
-        Dim frame(416) As Byte
-        frame(0) = &HFF : frame(1) = &HFB : frame(2) = &H90
-        Using fs = File.Create(mp3)
-            For i As Integer = 1 To 40
-                fs.Write(frame, 0, frame.Length)
-            Next
-        End Using
-        Return mp3
-    End Function
 
     Private Shared Function OpenSettings() As FrmSettings
         Dim frm As New FrmSettings With {.m_DJStudio = New AudioDjStudio.AudioDjStudio(), .m_AudioRecorder = New AudioSoundRecorder.AudioSoundRecorder()}

@@ -1,30 +1,7 @@
 Imports System.ComponentModel
-Imports System.Reflection
-Imports System.Threading
 Imports DJMusicMixer
 
 Public Class OwnClassesTests
-
-    Private Const Flags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
-
-    Private Shared Sub RunSta(body As Action)
-        Dim failure As Exception = Nothing
-        Dim t As New Thread(Sub()
-                                Try
-                                    body()
-                                Catch ex As Exception
-                                    failure = ex
-                                End Try
-                            End Sub)
-        t.SetApartmentState(ApartmentState.STA)
-        t.Start()
-        t.Join()
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
-    End Sub
-
-    Private Shared Sub CallMember(target As Object, name As String, ParamArray args As Object())
-        target.GetType().GetMethod(name, Flags).Invoke(target, args)
-    End Sub
 
     <Fact>
     Public Sub SamplerSettingsSavedToTheProjectFileComeBackOnLoad()

@@ -1,5 +1,3 @@
-Imports System.Reflection
-Imports System.Threading
 Imports DJMusicMixer
 
 Public Class ServerTests
@@ -18,20 +16,12 @@ Public Class ServerTests
         Dim settings As Object = GetType(FrmMain).Assembly.GetType("DJMusicMixer.My.MySettings").GetProperty("Default").GetValue(Nothing)
         Dim oldLink As String = settings("SendEmailSettingLink")
         settings("SendEmailSettingLink") = "http://127.0.0.1:" & port & "/settings.htm"
-        Dim failure As Exception = Nothing
-        Dim t As New Thread(Sub()
-                                Try
-                                    body()
-                                Catch ex As Exception
-                                    failure = ex
-                                End Try
-                            End Sub)
-        t.SetApartmentState(ApartmentState.STA)
-        t.Start()
-        t.Join()
-        settings("SendEmailSettingLink") = oldLink
-        server.Close()
-        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+        Try
+            RunSta(body)
+        Finally
+            settings("SendEmailSettingLink") = oldLink
+            server.Close()
+        End Try
         Return If(File.Exists(logFile), File.ReadAllText(logFile), "")
     End Function
 
@@ -42,23 +32,11 @@ Public Class ServerTests
                                                  Dim frm As New FrmFeedback()
                                                  frm.Show()
                                                  Dim send As Button = DirectCast(frm.Controls.Find("Button_Send", True)(0), Button)
-                                                 Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
-                                                 AddHandler closer.Tick, Sub()
-                                                                             For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot frm).ToList()
-                                                                                 box.Close()
-                                                                             Next
-                                                                         End Sub
-                                                 Dim wait = Sub()
-                                                                Dim until As Date = Now.AddMilliseconds(600)
-                                                                Do While Now < until : Application.DoEvents() : Thread.Sleep(10) : Loop
-                                                            End Sub
-                                                 wait()
+                                                 Pump(Function() False, 600)
                                                  sendEnabledWhileBlank = send.Enabled
                                                  frm.Controls.Find("TextBox_Like", True)(0).Text = "the crossfader"
-                                                 wait()
-                                                 closer.Start()
-                                                 send.PerformClick()
-                                                 closer.Stop()
+                                                 Pump(Function() False, 600)
+                                                 AnswerModals(frm, DialogResult.Cancel, Sub() send.PerformClick())
                                              End Sub)
         Assert.False(sendEnabledWhileBlank)
         Assert.Contains("GET /feedback.htm?Feedback=", log)
