@@ -29,7 +29,7 @@ Partial Public Class FrmMain
             Do Until Count > CountTotal
                 ' The third argument is the view position, so the engine's order matches the
                 ' on-screen order.
-                DJStudio.PlaylistAddFile(enumTable.tblPlayList, System.IO.Path.GetFileName(Me.PlaylistView.Items(Count).Text), Count)
+                DJStudio.PlaylistAddFile(enumTable.tblPlayList, CStr(Me.PlaylistView.Items(Count).Tag), Count)
 
                 Count += 1
             Loop
@@ -315,10 +315,9 @@ Partial Public Class FrmMain
         Dim Path As String = ""
         Dim LoadStatus As Integer = -1
         Try
-            ' Only the first selected item is loaded, and only its file name is passed to
-            ' AutoLoading.
+            ' Only the first selected item is loaded; its path (Tag) is passed to AutoLoading.
             If PlaylistView.Items.Count > 0 And PlaylistView.SelectedItems.Count > 0 Then
-                Path = System.IO.Path.GetFileName(PlaylistView.SelectedItems(0).Text)
+                Path = CStr(PlaylistView.SelectedItems(0).Tag)
 
                 If Path <> "" Then
                     LoadStatus = AutoLoading(Path)

@@ -28,10 +28,11 @@ Public Class FrmMainTests
                    File.Delete(playlist)
                    Dim frm As FrmMain = ShowMainForm()
                    DJMusicMixer.My.MySettingsProperty.Settings.Current_PlaylistPath = playlist
-                   frm.PlaylistView.Items.Add("frmmain_song.mp3").Tag = Path.Combine(Path.GetTempPath(), "frmmain_song.mp3")
+                   Dim song As String = Path.Combine(Path.GetTempPath(), "frmmain_song.mp3")
+                   frm.PlaylistView.Items.Add("Song title").Tag = song
                    frm.Close()
                    Assert.True(File.Exists(playlist))
-                   Assert.Contains("frmmain_song.mp3", File.ReadAllText(playlist))
+                   Assert.Contains(song, File.ReadAllText(playlist))
                End Sub)
     End Sub
 
