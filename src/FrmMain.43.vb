@@ -249,8 +249,8 @@ Partial Public Class FrmMain
                     tmpVol = CSng(TrackBar_Pitch_PLAYER1.Value / 100)
                     KeyLock = False
                     ' The lock state is read from the button caption, so the text must stay
-                    ' exactly "LOCK ON".
-                    If Button_TempoLock_PLAYER1.Text = "LOCK ON" Then
+                    ' exactly "LOCK", as Button_TempoLock_PLAYER_MouseDown writes it.
+                    If Button_TempoLock_PLAYER1.Text = "LOCK" Then
                         KeyLock = True
                     End If
                     PitchVol_Apply(0, tmpVol, KeyLock)
@@ -258,7 +258,7 @@ Partial Public Class FrmMain
                 Case TrackBar_Pitch_PLAYER2.Name
                     tmpVol = CSng(TrackBar_Pitch_PLAYER2.Value / 100)
                     KeyLock = False
-                    If Button_TempoLock_PLAYER2.Text = "LOCK ON" Then
+                    If Button_TempoLock_PLAYER2.Text = "LOCK" Then
                         KeyLock = True
                     End If
                     PitchVol_Apply(1, tmpVol, KeyLock)
