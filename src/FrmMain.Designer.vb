@@ -2460,6 +2460,7 @@ Partial Class FrmMain
         Me.TrackBar_Effect_PLAYER1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TrackBar_Effect_PLAYER1.MaxValue = 100
         Me.TrackBar_Effect_PLAYER1.Name = "TrackBar_Effect_PLAYER1"
+        Me.TrackBar_Effect_PLAYER1.Data_Retrieve_Value = "Flanger"
         Me.TrackBar_Effect_PLAYER1.Size = New System.Drawing.Size(400, 24)
         Me.TrackBar_Effect_PLAYER1.Value = 50
         'Panel_Loop_PLAYER1

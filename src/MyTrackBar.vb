@@ -88,6 +88,9 @@ Public Class MyTrackBar
         End Set
     End Property
 
+    ''' <summary>Name of the effect the fader drives (read by TrackBar_Effect_PLAYER_Scroll).</summary>
+    Public Property Data_Retrieve_Value() As String = ""
+
     Private ReadOnly Property IsVertical() As Boolean
         Get
             Return Height > Width
