@@ -16,6 +16,7 @@ Partial Public Class FrmMain
                     End If
                     If DJStudio.LoadSound(nPlayerIndex, FilePath) <> AudioDjStudio.enumErrorCodes.ERR_NOERROR Then Return False
                     Dictionary_Input_Format.TryGetValue(Replace(IO.Path.GetExtension(FilePath), ".", "").ToLower, Loaded_File_Format(nPlayerIndex))
+                    If nPlayerIndex <= 1 Then Controls.Find("Label_FileTitle_PLAYER" & (nPlayerIndex + 1), True)(0).Text = IO.Path.GetFileNameWithoutExtension(FilePath)
                     '// A video deck is analysed once its audio is extracted (AudioExtractFromVideoDone); a sound deck at once
                     If nPlayerIndex <= 3 AndAlso Loaded_File_Format(nPlayerIndex) <> "video" Then AnalyzeFullSound(DJStudio.DisplayWaveform, nPlayerIndex, CType(3, AudioDjStudio.enumWaveformResolutions))
                     If AutoPlay Then Return DJStudio.PlaySound(nPlayerIndex) = AudioDjStudio.enumErrorCodes.ERR_NOERROR
