@@ -246,14 +246,14 @@ Partial Public Class FrmMain
         ' back to its off colours.
         If PlaylistView.Items.Count > 0 Then
 
-            If sender.Text = "" Then
-                sender.Text = ""
+            If sender.Tag <> "AutoMixPlaylist is set to ON" Then
+                sender.Tag = "AutoMixPlaylist is set to ON"
                 sender.BackColor = Color.DarkOrange
                 sender.ForeColor = Color.Black
 
                 Playlist_AutoMix(True)
             Else
-                sender.Text = ""
+                sender.Tag = "AutoMixPlaylist is set to OFF"
                 sender.BackColor = Color.FromArgb(255, 64, 64, 64)
                 sender.ForeColor = Color.White
 
@@ -261,7 +261,7 @@ Partial Public Class FrmMain
             End If
         Else
 
-            sender.Text = ""
+            sender.Tag = "AutoMixPlaylist is set to OFF"
             sender.BackColor = Color.FromArgb(255, 64, 64, 64)
             sender.ForeColor = Color.White
 
