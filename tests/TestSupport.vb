@@ -62,9 +62,9 @@ Friend Module TestSupport
         Return frm
     End Function
 
-    '// The main form's deck command on deck 0: fn names a PlayerFunctions value.
-    Friend Function Player(frm As FrmMain, fn As String, file As String, play As Boolean) As Boolean
-        Return CBool(CallMember(frm, "Player", 0S, [Enum].Parse(GetType(FrmMain).GetNestedType("PlayerFunctions", Flags), fn), file, play))
+    '// The main form's deck command on a deck (0 unless given): fn names a PlayerFunctions value.
+    Friend Function Player(frm As FrmMain, fn As String, file As String, play As Boolean, Optional deck As Short = 0S) As Boolean
+        Return CBool(CallMember(frm, "Player", deck, [Enum].Parse(GetType(FrmMain).GetNestedType("PlayerFunctions", Flags), fn), file, play))
     End Function
 
     '// A 16-bit mono WAV of the given length with a 10 ms click on every beat of the given tempo.
