@@ -242,7 +242,7 @@ Partial Public Class FrmMain
                 ' If the saved folder is missing, only the setting is redirected to a folder under
                 ' My Music. The folder is not created here.
                 If My.Computer.FileSystem.DirectoryExists(My.Settings.History_RecordFolder) = False Then
-                    My.Settings.History_RecordFolder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyMusic), My.Resources.GlobalString.frmAudioRecorder_frmAudioRecorder_Activated_Recorded)
+                    My.Settings.History_RecordFolder = Environment.GetFolderPath(Environment.SpecialFolder.MyMusic) & My.Resources.GlobalString.frmAudioRecorder_frmAudioRecorder_Activated_Recorded
                 End If
 
                 Judge_Step = 15

@@ -28,7 +28,7 @@ Partial Module MainModule
     End Function
 
     ''' <summary>
-    ''' Returns the number with one decimal place ("N1") in the current culture. On failure it logs
+    ''' Returns the number with one decimal place ("F1", no thousands separators, so Val reads it whole). On failure it logs
     ''' and returns "0".
     ''' </summary>
     Public Function BytesConvert(ByVal value As String) As String
@@ -39,7 +39,7 @@ Partial Module MainModule
 
             Dim tmp_val As Double = Val(value)
 
-            Return tmp_val.ToString("N1")
+            Return tmp_val.ToString("F1")
         Catch ex As Exception
             LogsForm_Add(ex.Message + " - " + value.ToString + ".")
             Return 0

@@ -273,7 +273,7 @@ Partial Public Class FrmMain
 
     Private Sub AudioSoundRecorder_RecordingSize(sender As Object, e As AudioSoundRecorder.RecordingSizeEventArgs)
         ' Display the output file size
-        Label_RecSize.Text = My.Resources.GlobalString.frmAudioRecorder_Button_Rec_Click_Size & "Size : " & RoundObjectSize(BytesConvert(e.nDataSize))
+        Label_RecSize.Text = My.Resources.GlobalString.frmAudioRecorder_Button_Rec_Click_Size & " : " & RoundObjectSize(BytesConvert(e.nDataSize))
     End Sub
 
     Private Sub AudioSoundRecorder_RecordingStarted(sender As Object, e As EventArgs)

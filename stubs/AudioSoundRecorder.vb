@@ -360,12 +360,13 @@ Namespace AudioSoundRecorder
             m_silenceThreshold = nThreshold
         End Sub
 
-        ' The silent input: zero samples up to the recording clock.
+        ' The silent input: zero samples up to the recording clock. Their peak (0) is below any
+        ' threshold above 0, so with DiscardSilenceMode on they are taken in but not written.
         Private Sub WriteSilence()
             Dim nDue = CLng(m_clock.Elapsed.TotalSeconds * m_format.SampleRate) - m_frames
             If nDue <= 0 Then Return
             Dim buffer(CInt(nDue) * m_format.BlockAlign - 1) As Byte
-            m_writer.Write(buffer, 0, buffer.Length)
+            If Not (DiscardSilenceMode And m_silenceThreshold > 0) Then m_writer.Write(buffer, 0, buffer.Length)
             m_writer.Flush()
             m_frames += nDue
         End Sub

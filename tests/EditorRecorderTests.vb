@@ -27,7 +27,28 @@ Public Class EditorRecorderTests
 
     <Fact>
     Public Sub RecordingLeavesAFileOfTheReportedSize()
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "editrec_records")
+        RecordFromDeck("editrec_records", False, Sub(frm, recorded, reported)
+                                                     Assert.True(reported > 44)
+                                                     Assert.Equal(New FileInfo(recorded).Length, reported)
+                                                     ' The size label gives the file's size once captioned: "Size : n.n KB".
+                                                     Dim text As String = frm.Label_RecSize.Text
+                                                     Assert.Matches("^Size : [0-9]+\.[0-9] KB$", text)
+                                                     Assert.InRange(Val(text.Substring(7)), reported / 1024 - 1, reported / 1024)
+                                                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DiscardSilenceLeavesTheFileEmptyOfSamples()
+        RecordFromDeck("editrec_silence", True, Sub(frm, recorded, reported)
+                                                    Using r As New NAudio.Wave.WaveFileReader(recorded)
+                                                        Assert.Equal(0L, r.Length)
+                                                    End Using
+                                                End Sub)
+    End Sub
+
+    '// Records the silent input for 300 ms while deck 1 plays, through the recorder tab's Rec and Stop.
+    Private Sub RecordFromDeck(folderName As String, discardSilence As Boolean, check As Action(Of FrmMain, String, Long))
+        Dim folder As String = Path.Combine(Path.GetTempPath(), folderName)
         Directory.CreateDirectory(folder)
         Dim wav As String = WriteWav("editrec_deck.wav", 5, 120)
         RunSta(Sub()
@@ -37,6 +58,7 @@ Public Class EditorRecorderTests
                        Dim reported As Long = -1
                        AddHandler recorder.RecordingSize, Sub(s, e) reported = e.nDataSize
                        DJMusicMixer.My.MySettingsProperty.Settings.History_RecordFolder = folder
+                       frm.CheckBox_DiscardSilence.Checked = discardSilence
                        frm.DJStudio.LoadSound(0S, wav)
                        frm.DJStudio.PlaySound(0S)
                        Dim click = Sub(name As String) CallMember(frm, "Button_Rec_Click", frm.Controls.Find(name, True)(0), EventArgs.Empty)
@@ -46,8 +68,7 @@ Public Class EditorRecorderTests
                        click("Stop")
                        Dim recorded As String = CStr(frm.Label_RecFile.Tag)
                        Assert.True(File.Exists(recorded))
-                       Assert.True(reported > 44)
-                       Assert.Equal(New FileInfo(recorded).Length, reported)
+                       check(frm, recorded, reported)
                    End Using
                End Sub)
     End Sub
