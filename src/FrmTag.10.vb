@@ -29,7 +29,7 @@ Partial Public Class FrmTag
                     FileEmbeddedPictureAdd = Nothing
                     ' The count is read back from the tag instead of being incremented, so it
                     ' matches what the editor holds after the add.
-                    m_nAvailablePictures = AudioSoundEditor1.TagsEditor.ID3V2_GetFramesCount("")
+                    m_nAvailablePictures = AudioSoundEditor1.TagsEditor.ID3V2_GetFramesCount("APIC")
                     If m_nAvailablePictures > 0 Then
                         DisplayPicture(My.Resources.GlobalString.FrmTag_AnalyzeTags_ID3v2Tag)
                     End If
@@ -115,7 +115,7 @@ Partial Public Class FrmTag
             'A tag that is already displayed is not created twice :
             If FlowLayoutPanel_Tag.Controls.Count > 0 Then
                 For nIndex = 0 To FlowLayoutPanel_Tag.Controls.Count - 1
-                    If VB.LCase(FlowLayoutPanel_Tag.Controls(nIndex).Tag) = TagName Then : Exit Sub : End If
+                    If VB.LCase(FlowLayoutPanel_Tag.Controls(nIndex).Tag) = VB.LCase(TagName) Then : Exit Sub : End If
                 Next
             End If
 
@@ -170,7 +170,7 @@ Partial Public Class FrmTag
 
                 Case "", ""
 
-                Case ""
+                Case "COMM"
                     Panel_Comments.Visible = True
                     FlowLayoutPanel_Tag.Controls.Add(Panel_Comments)
 

@@ -89,7 +89,15 @@ Partial Public Class FrmTag
                     ' pictures remain, so the view restarts at the first picture.
                     m_nPictureIndex = 0
 
-                    DisplayPicture(ComboBox_AvailableTags.SelectedItem)
+                    ' With no picture left, the deleted one's handle is dropped and the box cleared.
+                    If m_nAvailablePictures > 0 Then
+                        DisplayPicture(ComboBox_AvailableTags.SelectedItem)
+                    Else
+                        m_hBitmapPicture = IntPtr.Zero
+                        PictureBox_CoverArt.Refresh()
+                        Label_DisplayedPicture.Text = "0/0"
+                        Label_PictureDesc.Text = ""
+                    End If
 
                     ' After a delete the index is always 0, so these checks only switch buttons
                     ' off. With one picture left, 0 >= 0 disables Next; with none left, 0 >= -1

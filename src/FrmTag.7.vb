@@ -15,7 +15,7 @@ Partial Public Class FrmTag
     ''' <summary>
     ''' Rebuilds the tag list for the standard named in ComboBox_AvailableTags. Only the ID3v2,
     ''' FLAC, iTunes and WMA branches unlock the cover art panel again, so ID3v1 and Ogg Vorbis
-    ''' leave it disabled. Panel_Comments is never unlocked in this method.
+    ''' leave it disabled. Panel_Comments is shown only by the ID3v2 branch, through its COMM row.
     ''' </summary>
     Private Sub ShowTag()
 
@@ -128,6 +128,7 @@ Partial Public Class FrmTag
 
                     ' The APIC row is added whether or not any pictures were found.
                     CreateTag("APIC", "", "") ' No Information are Available for the Picture
+                    CreateTag("COMM", "", "") ' Shows the comments panel in the tag list
                     m_nAvailableComments = AudioSoundEditor1.TagsEditor.ID3V2_GetFrameCount("COMM")
 
                     If m_nAvailableComments > 0 Then

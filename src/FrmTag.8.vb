@@ -29,7 +29,8 @@ Partial Public Class FrmTag
             ' The GDI handle is released only when present and is zeroed right after, so a second
             ' reset never deletes it twice.
             If m_hBitmapPicture <> IntPtr.Zero Then
-                DeleteObject(m_hBitmapPicture)
+                ' gdi32 is missing outside Windows; its failure must not stop the reset.
+                Try : DeleteObject(m_hBitmapPicture) : Catch : End Try
                 m_hBitmapPicture = IntPtr.Zero
                 ' Repaints the cover box once the handle is gone.
                 PictureBox_CoverArt.Refresh()

@@ -142,6 +142,8 @@ Partial Class FrmTag
       ' 
       FlowLayoutPanel_Tag.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
       FlowLayoutPanel_Tag.AutoScroll = True
+      FlowLayoutPanel_Tag.FlowDirection = FlowDirection.TopDown
+      FlowLayoutPanel_Tag.WrapContents = False
       FlowLayoutPanel_Tag.Location = New Point(0, 44)
       FlowLayoutPanel_Tag.Name = "FlowLayoutPanel_Tag"
       FlowLayoutPanel_Tag.Size = New Size(487, 342)
