@@ -28,8 +28,8 @@ Partial Module MainModule
     End Function
 
     ''' <summary>
-    ''' Returns the number with one decimal place ("F1", no thousands separators, so Val reads it whole). On failure it logs
-    ''' and returns "0".
+    ''' Returns the number with one decimal place and no thousands separators ("F1"), so Val
+    ''' reads it whole. On failure it logs and returns "0".
     ''' </summary>
     Public Function BytesConvert(ByVal value As String) As String
         Try
