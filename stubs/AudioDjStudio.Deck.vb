@@ -21,7 +21,7 @@ Namespace AudioDjStudio
         Public ReadOnly Cues As New Dictionary(Of String, Double)
         Public RangeStart As Double, RangeEnd As Double = -1, LoopsLeft As Integer = 1
         Public Device As Short
-        Public Volume As Single = 100, Fade As Single = 100, StreamVolume As Single = 100
+        Public Volume As Single = 100, StreamVolume As Single = 100
         Public Tempo As Single, Rate As Single, Pitch As Single, PlayRate As Integer, Jog As Double = 1
         Public Reverse As Boolean
         Public EqOn As Boolean

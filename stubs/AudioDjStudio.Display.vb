@@ -298,26 +298,28 @@ Namespace AudioDjStudio
 
     Public Class VUMeter
         Private ReadOnly m_windows As New Dictionary(Of Integer, IntPtr)
-        Private ReadOnly m_last As New Dictionary(Of Integer, Integer)
+        ' Silent updates each meter still has to report (a sound level sets it anew).
+        Private ReadOnly m_quiet As New Dictionary(Of Integer, Integer)
 
         ' The meter of a player reports its peaks through VUMeterValueChange and draws them into the window.
         Public Function Create(nPlayer As Short, hWnd As IntPtr) As enumErrorCodes
             m_windows(nPlayer) = hWnd
-            m_last(nPlayer) = -1
+            m_quiet(nPlayer) = 1
             Return enumErrorCodes.ERR_NOERROR
         End Function
 
         Friend Sub Update(engine As AudioDjStudio, d As Deck)
-            If Not m_last.ContainsKey(d.Index) Then Return
+            If Not m_quiet.ContainsKey(d.Index) Then Return
             Dim l = 0, r = 0
             If d.Status = enumPlayerStatus.SOUND_PLAYING Then
                 d.PeakAt(50, l, r)
-                Dim gain = d.Volume * d.Fade * d.StreamVolume / 1000000.0
+                Dim gain = d.Volume * d.StreamVolume / 10000.0
                 l = CInt(l * gain)
                 r = CInt(r * gain)
             End If
-            If l + r = 0 AndAlso m_last(d.Index) = 0 Then Return
-            m_last(d.Index) = l + r
+            If l + r = 0 AndAlso m_quiet(d.Index) = 0 Then Return
+            ' Silence is reported for the 13 updates a bar with automatic drop takes to fall from full to zero.
+            m_quiet(d.Index) = If(l + r > 0, 13, m_quiet(d.Index) - 1)
             Draw(m_windows(d.Index), l, r)
             engine.RaiseVU(d.Index, l, r)
         End Sub

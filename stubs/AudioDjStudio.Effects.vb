@@ -34,7 +34,7 @@ Namespace AudioDjStudio
 #Region "tempo, pitch, rate, volume"
         Public Sub PlaybackTempoSet(nPlayer As Short, fPercent As Single)
             Dim p = D(nPlayer)
-            If p IsNot Nothing Then p.SetSpeed(Sub() p.Tempo = fPercent)
+            If p IsNot Nothing Then m_engine.SetTempo(p, fPercent)
         End Sub
 
         Public Sub PlaybackPitchSet(nPlayer As Integer, fSemitones As Single)
@@ -50,12 +50,13 @@ Namespace AudioDjStudio
             If p IsNot Nothing Then p.SetSpeed(Sub() p.Rate = fPercent)
         End Sub
 
+        ' The player's tempo change in percent, as the pitch slider gives it.
         Public Property PlayerVolume(nPlayer As Integer) As Single
             Get
-                Return If(D(nPlayer) Is Nothing, 0, D(nPlayer).Volume)
+                Return If(D(nPlayer) Is Nothing, 0, D(nPlayer).Tempo)
             End Get
             Set(value As Single)
-                m_engine.SetPlayerVolume(nPlayer, value, enumVolumeScales.SCALE_LINEAR)
+                PlaybackTempoSet(CShort(nPlayer), value)
             End Set
         End Property
 #End Region

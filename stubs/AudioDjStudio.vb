@@ -128,7 +128,7 @@ Namespace AudioDjStudio
                 d.PosMs = If(forward, first + (pos - last) Mod (last - first), last - (first - pos) Mod (last - first))
                 Post(Sub() RaiseEvent TriggerReached(Me, New TriggerReachedEventArgs(d.Index)))
             Else
-                d.Status = enumPlayerStatus.SOUND_STOPPED
+                d.Hold(enumPlayerStatus.SOUND_STOPPED)
                 d.ResetRange()
                 d.PosMs = 0
                 Post(Sub() RaiseEvent SoundDone(Me, New PlayerEventArgs(d.Index)))
@@ -590,7 +590,7 @@ Namespace AudioDjStudio
 
         Public Sub SetVolume(nPlayer As Integer, fVolume As Single, nScale As enumVolumeScales)
             Dim d = Deck(nPlayer)
-            If d IsNot Nothing Then d.Fade = Level(fVolume)
+            If d IsNot Nothing Then d.Volume = Level(fVolume)
         End Sub
 
         Public Sub SetPlayerVolume(nPlayer As Integer, fVolume As Single, nScale As enumVolumeScales)
@@ -753,7 +753,13 @@ Namespace AudioDjStudio
             Dim d = Loaded(nPlayer), s = Loaded(nSource)
             If d Is Nothing OrElse s Is Nothing OrElse d Is s OrElse d.Bpm <= 0 OrElse s.Bpm <= 0 Then Return
             Dim rest = Math.Abs(d.Speed()) / (1 + d.Tempo / 100)
-            d.SetSpeed(Sub() d.Tempo = CSng((s.Bpm * Math.Abs(s.Speed()) / (d.Bpm * rest) - 1) * 100))
+            SetTempo(d, CSng((s.Bpm * Math.Abs(s.Speed()) / (d.Bpm * rest) - 1) * 100))
+        End Sub
+
+        ' Changes the tempo of a player and reports the BPM heard at its new speed.
+        Friend Sub SetTempo(d As Deck, fPercent As Single)
+            d.SetSpeed(Sub() d.Tempo = fPercent)
+            If d.Bpm > 0 Then RaiseEvent BPMAvailable(Me, New BPMAvailableEventArgs(d.Index, CSng(Math.Round(d.Bpm * Math.Abs(d.Speed()), 1))))
         End Sub
 
         Public Function Player_GetSelectedThreadIndex(nPlayer As Integer) As Short

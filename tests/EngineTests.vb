@@ -54,4 +54,54 @@ Public Class EngineTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PitchSliderSetsTheSpeedAndBpmThatSyncMatches()
+        Dim slow As String = WriteWav("engine_tempo120.wav", 8, 120)
+        Dim fast As String = WriteWav("engine_tempo128.wav", 8, 128)
+        RunSta(Sub()
+                   Using frm As FrmMain = ShowMainForm()
+                       Assert.True(Player(frm, "Load", slow, False))
+                       Assert.True(Player(frm, "Load", fast, False, 1S))
+                       Pump(Function() frm.Label_BPM_PLAYER1.Text <> "" AndAlso frm.Label_BPM_PLAYER2.Text <> "")
+                       Dim volume As Single = frm.DJStudio.GetPlayerVolume(0, AudioDjStudio.enumVolumeScales.SCALE_LINEAR)
+                       frm.TrackBar_Pitch_PLAYER1.Value = 500
+                       CallMember(frm, "TimerHighRes_Tick", frm, EventArgs.Empty)
+                       Assert.Equal(8000 / 1.05, Val(frm.Label_RemainTime_PLAYER1.Tag), 0)
+                       Assert.Equal(126.0, Val(frm.Label_BPM_PLAYER1.Text), 1)
+                       Assert.Equal(volume, frm.DJStudio.GetPlayerVolume(0, AudioDjStudio.enumVolumeScales.SCALE_LINEAR))
+                       frm.TrackBar_Pitch_PLAYER1.Value = 0
+                       CallMember(frm.Button_Sync_PLAYER2, "OnClick", EventArgs.Empty)
+                       Assert.InRange(Val(frm.Label_BPM_PLAYER2.Text), 119.0, 121.0)
+                       Assert.InRange(frm.TrackBar_Pitch_PLAYER2.Value, -630, -600)
+                       ' The other way, A climbs towards 128 until its slider meets the range limit (6 %).
+                       frm.TrackBar_Pitch_PLAYER2.Value = 0
+                       CallMember(frm.Button_Sync_PLAYER1, "OnClick", EventArgs.Empty)
+                       Assert.Equal(frm.TrackBar_Pitch_PLAYER1.MaxValue, frm.TrackBar_Pitch_PLAYER1.Value)
+                       Assert.Equal(120.0 * (1 + frm.TrackBar_Pitch_PLAYER1.MaxValue / 10000), Val(frm.Label_BPM_PLAYER1.Text), 1)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeckClockStopsAtTheTrackEnd()
+        Dim wav As String = WriteWav("engine_end.wav", 1, 120)
+        RunSta(Sub()
+                   Using frm As FrmMain = ShowMainForm()
+                       Dim done As Boolean = False
+                       AddHandler frm.DJStudio.SoundDone, Sub(s, e) done = done OrElse e.nPlayerIndex = 0
+                       Assert.True(Player(frm, "Load", wav, True))
+                       Pump(Function() done)
+                       Pump(Function() False, 500)
+                       CallMember(frm, "TimerHighRes_Tick", frm, EventArgs.Empty)
+                       Assert.Equal("00:00.00", frm.Label_ElapsedTime_PLAYER1.Text)
+                       Assert.True(Player(frm, "Play", "", False))
+                       Pump(Function() False, 300)
+                       Dim pos As Double
+                       frm.DJStudio.SoundPositionGet(0S, pos, False)
+                       Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_PLAYING, frm.DJStudio.GetPlayerStatus(0S))
+                       Assert.InRange(pos, 200.0, 700.0)
+                   End Using
+               End Sub)
+    End Sub
+
 End Class
