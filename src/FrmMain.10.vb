@@ -171,7 +171,7 @@ Partial Public Class FrmMain
       ClearAll_CUEs(1)
       breakingPoint = 14
 
-      ' Both decks start with a 4-beat loop length and looping off.
+      ' Both decks start at entry 4 of LOOP_BeatTimeArray (half a beat) with looping off.
       LOOP_BeatTime(0) = 4
       LOOP_BeatTime(1) = 4
       LOOP_Status(0) = False

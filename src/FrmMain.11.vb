@@ -200,6 +200,7 @@ Partial Public Class FrmMain
         If PlayerIndex = 0 Then
             'Check and display the picture(after the sound is loaded) appropriate to the type
             CheckPictureAvailability(e.nPlayerIndex)
+            Label_Artist_PLAYER1.Text = DJStudio.TagsReader.ID3V2_TextFrameGet(ID3V2_TextFrames.LeadArtist)
             LoadingProgress(Panel_ProgressBar_PLAYER1, 0, False, 100)
             If Loaded_File_Format(e.nPlayerIndex) = "video" Then
                 ' Only one index is kept, so the extract timer acts on the deck whose video was
@@ -210,6 +211,7 @@ Partial Public Class FrmMain
         ElseIf PlayerIndex = 1 Then
             'Check and display the picture(after the sound is loaded) appropriate to the type
             CheckPictureAvailability(e.nPlayerIndex)
+            Label_Artist_PLAYER2.Text = DJStudio.TagsReader.ID3V2_TextFrameGet(ID3V2_TextFrames.LeadArtist)
             LoadingProgress(Panel_ProgressBar_PLAYER2, 0, False, 100)
             If Loaded_File_Format(e.nPlayerIndex) = "video" Then
                 ExtractAudioPlayerIndex = e.nPlayerIndex

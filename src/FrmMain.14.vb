@@ -253,9 +253,9 @@ Partial Public Class FrmMain
         Dim hDC As IntPtr
 
         Try
-            ' Nothing is drawn for a stopped deck, so the picture box keeps whatever it showed
-            ' before.
-            If DJStudio.Player_GetState(nPlayerIndex) <> AudioDjStudio.enumPlayerStatus.STATUS_STOPPED Then
+            ' Nothing is drawn for a deck without a sound, so the picture box keeps whatever it
+            ' showed before.
+            If DJStudio.Player_GetState(nPlayerIndex) <> AudioDjStudio.enumPlayerStatus.SOUND_NONE Then
 
                 Select Case nPlayerIndex
 

@@ -167,25 +167,25 @@ Partial Public Class FrmMain
             If (enTagAvailable And 2) <> 0 Then
                 If DJStudio.TagsReader.ID3V2_FrameCountGet("PICTURE_FRAME") > 0 Then
                     DJStudio.TagsReader.ID3V2_PictureFrameBitmapGet(0, Bitmap, Left, Top, Width, Height)
-                    PictureBox_Cover.Image = Image.FromHbitmap(CType(Bitmap.ToInt32(), IntPtr))
+                    PictureBox_Cover.Image = Image.FromHbitmap(Bitmap)
                 End If
 
             ElseIf (enTagAvailable And 16) <> 0 Then
                 If DJStudio.TagsReader.WMA_PictureFrameCountGet() > 0 Then
                     DJStudio.TagsReader.WMA_PictureFrameBitmapGet(0, Bitmap, Left, Top, Width, Height)
-                    PictureBox_Cover.Image = Image.FromHbitmap(CType(Bitmap.ToInt32(), IntPtr))
+                    PictureBox_Cover.Image = Image.FromHbitmap(Bitmap)
                 End If
 
             ElseIf (enTagAvailable And 32) <> 0 Then
                 If DJStudio.TagsReader.MP4_PictureFrameCountGet() > 0 Then
                     DJStudio.TagsReader.MP4_PictureFrameBitmapGet(0, Bitmap, Left, Top, Width, Height)
-                    PictureBox_Cover.Image = Image.FromHbitmap(CType(Bitmap.ToInt32(), IntPtr))
+                    PictureBox_Cover.Image = Image.FromHbitmap(Bitmap)
                 End If
 
             ElseIf (enTagAvailable And 256) <> 0 Then
                 If DJStudio.TagsReader.FLAC_PictureFrameCountGet() > 0 Then
                     DJStudio.TagsReader.FLAC_PictureFrameBitmapGet(0, Bitmap, Left, Top, Width, Height)
-                    PictureBox_Cover.Image = Image.FromHbitmap(CType(Bitmap.ToInt32(), IntPtr))
+                    PictureBox_Cover.Image = Image.FromHbitmap(Bitmap)
                 End If
 
             End If
@@ -205,27 +205,27 @@ Partial Public Class FrmMain
             Select Case sButton
 
                 Case "BUTTON_STOP_PLAYER1"
-                    ' The Pause button's Tag holds the deck state, and its value picks between
-                    ' pausing and stopping.
-                    If Button_Pause_PLAYER1.Tag = "Pause" Then
+                    ' The Pause button's Tag holds the deck state: a deck that is not paused is
+                    ' paused, a paused one is stopped.
+                    If Button_Pause_PLAYER1.Tag <> "TAG_STATE_C" Then
                         Player(0, PlayerFunctions.Pause, "", False)
                         Button_Pause_PLAYER1.Tag = "TAG_STATE_C"
                     Else
                         Player(0, PlayerFunctions.StopPlayer, "", False)
-                        Button_Pause_PLAYER1.Tag = "Pause"
+                        Button_Pause_PLAYER1.Tag = "TAG_STATE_A"
                     End If
 
                 Case "BUTTON_STOP_PLAYER2"
-                    If Button_Pause_PLAYER2.Tag = "Pause" Then
+                    If Button_Pause_PLAYER2.Tag <> "TAG_STATE_D" Then
                         Player(1, PlayerFunctions.Pause, "", False)
                         Button_Pause_PLAYER2.Tag = "TAG_STATE_D"
                     Else
                         Player(1, PlayerFunctions.StopPlayer, "", False)
-                        Button_Pause_PLAYER2.Tag = "Pause"
+                        Button_Pause_PLAYER2.Tag = "TAG_STATE_B"
                     End If
 
                 Case "BUTTON_PLAY_PLAYER1"
-                    If Button_Pause_PLAYER1.Tag = "TAG_STATE_A" Then
+                    If Button_Pause_PLAYER1.Tag <> "TAG_STATE_C" Then
                         Player(0, PlayerFunctions.Play, "", False)
                     Else
                         Player(0, PlayerFunctions.PauseResume, "", False)
@@ -233,7 +233,7 @@ Partial Public Class FrmMain
                     End If
 
                 Case "BUTTON_PLAY_PLAYER2"
-                    If Button_Pause_PLAYER2.Tag = "TAG_STATE_B" Then
+                    If Button_Pause_PLAYER2.Tag <> "TAG_STATE_D" Then
                         Player(1, PlayerFunctions.Play, "", False)
                     Else
                         Player(1, PlayerFunctions.PauseResume, "", False)

@@ -6,9 +6,9 @@ Partial Public Class FrmMain
             ' Index 1 is the second deck. Markers do nothing while it holds no song.
             If (DJStudio.Player_GetStatus(1) <> AudioDjStudio.enumPlayerStatus.SOUND_NONE) Then
                 Dim Temp_Button_Cue_Point As New Button
-                Temp_Button_Cue_Point.Text = sender.Tag
+                Temp_Button_Cue_Point.Tag = sender.Tag
                 ' ManageCuePoint takes a Button, so a throwaway button carries the clicked
-                ' marker's Tag as its Text.
+                ' marker's Tag.
                 ManageCuePoint(1, Temp_Button_Cue_Point, CueOperation.SeekCue, -1)
                 ' Disposed right after the seek, since it only exists to pass the Tag.
                 Temp_Button_Cue_Point.Dispose()

@@ -21,9 +21,9 @@ Partial Public Class FrmMain
     Private LOOP_BeatTime(1) As Integer  'Beat Milisec value for both the players
     Private LOOP_Status(1) As Boolean    'LOOP Status ON/OFF
     ''' <summary>
-    ''' Eleven entries, indices 0 to 10, all starting empty.
+    ''' Eleven loop lengths, indices 0 to 10, from 1/32 beat up to 32 beats.
     ''' </summary>
-    Private LOOP_BeatTimeArray() As String = {"", "", "", "", "", "", "", "", "", "", ""}    'Beat time array
+    Private LOOP_BeatTimeArray() As String = {My.Resources.GlobalString.ComboBox3_Items_1_32, My.Resources.GlobalString.ComboBox3_Items_1_16, My.Resources.GlobalString.ComboBox3_Items_1_8, My.Resources.GlobalString.ComboBox3_Items_1_4, My.Resources.GlobalString.ComboBox3_Items_HalfBeat, My.Resources.GlobalString.ComboBox3_Items_Beat, My.Resources.GlobalString.ComboBox3_Items_Beats_2, My.Resources.GlobalString.ComboBox3_Items_Beats_4, My.Resources.GlobalString.ComboBox3_Items_Beats_8, My.Resources.GlobalString.ComboBox3_Items_Beats_16, My.Resources.GlobalString.ComboBox3_Items_Beats_32}    'Beat time array
     Private LOOP_InPosition(1) As Double    'Position of LOOP start
     Private LOOP_OutPosition(1) As Double   'Position of LOOP Stop
     Private LOOP_BeatSize As Double = 1000      'Calculated based on the Loop Size expected in terms of beats 

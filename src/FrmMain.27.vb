@@ -130,8 +130,8 @@ Partial Public Class FrmMain
 
 
     ''' <summary>
-    ''' Unlike the minus and plus buttons, a bounce always calls Loop_Play with True. It passes a
-    ''' BOUNCE_n command in place of an entry from LOOP_BeatTimeArray.
+    ''' Unlike the minus and plus buttons, a bounce always calls Loop_Play with True. It passes the
+    ''' loop length its button shows, one of the entries of LOOP_BeatTimeArray.
     ''' </summary>
     Private Sub Button_LoopBounceDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button_LoopBounce1_PLAYER1.MouseDown, Button_LoopBounce2_PLAYER1.MouseDown, Button_LoopBounce4_PLAYER1.MouseDown, Button_LoopBounce12_PLAYER1.MouseDown, Button_LoopBounce14_PLAYER1.MouseDown, Button_LoopBounce18_PLAYER1.MouseDown, Button_LoopBounce116_PLAYER1.MouseDown, Button_LoopBounce132_PLAYER1.MouseDown, Button_LoopBounce1_PLAYER2.MouseDown, Button_LoopBounce2_PLAYER2.MouseDown, Button_LoopBounce4_PLAYER2.MouseDown, Button_LoopBounce12_PLAYER2.MouseDown, Button_LoopBounce14_PLAYER2.MouseDown, Button_LoopBounce18_PLAYER2.MouseDown, Button_LoopBounce116_PLAYER2.MouseDown, Button_LoopBounce132_PLAYER2.MouseDown
         Try
@@ -140,52 +140,52 @@ Partial Public Class FrmMain
 
             Select Case sender.Name
                 Case "Button_LoopBounce1_PLAYER1"
-                    CMD = "BOUNCE_1"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_Beat
                     Player = 0
                 Case "Button_LoopBounce2_PLAYER1"
-                    CMD = "BOUNCE_2"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_Beats_2
                     Player = 0
                 Case "Button_LoopBounce3_PLAYER1"
-                    CMD = "BOUNCE_3"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_HalfBeat
                     Player = 0
                 Case "Button_LoopBounce4_PLAYER1"
-                    CMD = "BOUNCE_4"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_Beats_4
                     Player = 0
                 Case "Button_LoopBounce5_PLAYER1"
-                    CMD = "BOUNCE_5"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_1_4
                     Player = 0
                 Case "Button_LoopBounce6_PLAYER1"
-                    CMD = "BOUNCE_6"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_1_8
                     Player = 0
                 Case "Button_LoopBounce7_PLAYER1"
-                    CMD = "BOUNCE_7"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_1_16
                     Player = 0
                 Case "Button_LoopBounce8_PLAYER1"
-                    CMD = "BOUNCE_8"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_1_32
                     Player = 0
                 Case "Button_LoopBounce1_PLAYER2"
-                    CMD = "BOUNCE_1"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_Beat
                     Player = 1
                 Case "Button_LoopBounce2_PLAYER2"
-                    CMD = "BOUNCE_2"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_Beats_2
                     Player = 1
                 Case "Button_LoopBounce3_PLAYER2"
-                    CMD = "BOUNCE_3"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_HalfBeat
                     Player = 1
                 Case "Button_LoopBounce4_PLAYER2"
-                    CMD = "BOUNCE_4"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_Beats_4
                     Player = 1
                 Case "Button_LoopBounce5_PLAYER2"
-                    CMD = "BOUNCE_5"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_1_4
                     Player = 1
                 Case "Button_LoopBounce6_PLAYER2"
-                    CMD = "BOUNCE_6"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_1_8
                     Player = 1
                 Case "Button_LoopBounce7_PLAYER2"
-                    CMD = "BOUNCE_7"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_1_16
                     Player = 1
                 Case "Button_LoopBounce8_PLAYER2"
-                    CMD = "BOUNCE_8"
+                    CMD = My.Resources.GlobalString.ComboBox3_Items_1_32
                     Player = 1
             End Select
 

@@ -122,7 +122,7 @@ Partial Public Class FrmMain
                             Button_LoopOnOff_PLAYER1.ForeColor = Color_ButtonPressed_PLAYER1_ForeColor
 
                             ''PLAY LOOP
-                            Loop_Play(0, "PLAY", True)
+                            Loop_Play(0, My.Resources.GlobalString.CHOOSE_BEAT_TIME_01_32, True)
                         End If
 
                     Case "IN1"
@@ -149,7 +149,7 @@ Partial Public Class FrmMain
                             Button_LoopOnOff_PLAYER2.ForeColor = Color_ButtonPressed_PLAYER2_ForeColor
 
                             ''PLAY LOOP
-                            Loop_Play(1, "PLAY", True)
+                            Loop_Play(1, My.Resources.GlobalString.CHOOSE_BEAT_TIME_01_32, True)
                         End If
                 End Select
             End With

@@ -84,27 +84,26 @@ Partial Public Class FrmMain
                 Case 0
                     Select Case BoxNumber
                         Case 1
-                            ' The number comes from the label Text, and the Tag written by
-                            ' SetBeatBarShow is not read here.
-                            tmp_MyNumber = Trim(Label_Beat1_PLAYER1.Text)
+                            ' The position comes from the Tag written by SetBeatBarShow.
+                            tmp_MyNumber = Trim(Label_Beat1_PLAYER1.Tag)
                         Case 2
-                            tmp_MyNumber = Trim(Label_Beat2_PLAYER1.Text)
+                            tmp_MyNumber = Trim(Label_Beat2_PLAYER1.Tag)
                         Case 3
-                            tmp_MyNumber = Trim(Label_Beat3_PLAYER1.Text)
+                            tmp_MyNumber = Trim(Label_Beat3_PLAYER1.Tag)
                         Case 4
-                            tmp_MyNumber = Trim(Label_Beat4_PLAYER1.Text)
+                            tmp_MyNumber = Trim(Label_Beat4_PLAYER1.Tag)
                     End Select
 
                 Case 1
                     Select Case BoxNumber
                         Case 1
-                            tmp_MyNumber = Trim(Label_Beat1_PLAYER2.Text)
+                            tmp_MyNumber = Trim(Label_Beat1_PLAYER2.Tag)
                         Case 2
-                            tmp_MyNumber = Trim(Label_Beat2_PLAYER2.Text)
+                            tmp_MyNumber = Trim(Label_Beat2_PLAYER2.Tag)
                         Case 3
-                            tmp_MyNumber = Trim(Label_Beat3_PLAYER2.Text)
+                            tmp_MyNumber = Trim(Label_Beat3_PLAYER2.Tag)
                         Case 4
-                            tmp_MyNumber = Trim(Label_Beat4_PLAYER2.Text)
+                            tmp_MyNumber = Trim(Label_Beat4_PLAYER2.Tag)
                     End Select
             End Select
 
@@ -122,8 +121,7 @@ Partial Public Class FrmMain
                 ' chosen and active again after. Otherwise only the selection changes.
                 If DJStudio.PlayerGetStatus(nPlayerIndex) = 1 Then
                     DJStudio.DisplayVideoPlayer.CuePoint_SetInactive(nPlayerIndex)
-                    ' Cue points are selected one above the box number, so text "3" selects cue
-                    ' point 4.
+                    ' Points are counted from 1, so the Tag's position 1500 selects point 1501.
                     DJStudio.DisplayVideoPlayer.CuePoint_SetSelectPoint(nPlayerIndex, CUInt(tmp_MyNumber) + 1)
                     DJStudio.DisplayVideoPlayer.CuePoint_SetActive(nPlayerIndex)
                 Else

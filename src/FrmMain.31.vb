@@ -81,10 +81,10 @@ Partial Public Class FrmMain
 
     Private Sub Label_Beat_PLAYER1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_Beat1_PLAYER1.MouseDown, Label_Beat2_PLAYER1.MouseDown, Label_Beat3_PLAYER1.MouseDown, Label_Beat4_PLAYER1.MouseDown
         Try
-            ' An empty Tag exits; tags other than "_1" to "_4" do nothing.
+            ' An empty Tag exits; the box number is the digit in the label's name.
             If sender.Tag = "" Then Exit Sub
 
-            Dim LabelSelect As Object = sender.Tag
+            Dim LabelSelect As Object = "_" & Mid(sender.Name, 11, 1)
 
             If LabelSelect = "_1" Then
                 SelectBeatBar(0, 1)
@@ -111,7 +111,7 @@ Partial Public Class FrmMain
         Try
             If sender.Tag = "" Then Exit Sub
 
-            Dim LabelSelect As Object = sender.Tag
+            Dim LabelSelect As Object = "_" & Mid(sender.Name, 11, 1)
 
             If LabelSelect = "_1" Then
                 SelectBeatBar(1, 1)
@@ -214,7 +214,7 @@ Partial Public Class FrmMain
 
                 ' Runs backwards so a removal never shifts an index that has not been checked yet.
                 For nCount = ListBox.Items.Count - 1 To 0 Step -1
-                    If ListBox.Items(nCount) = "DEL" Then
+                    If CStr(ListBox.Items(nCount)) = "DEL" Then
                         ListBox.Items.RemoveAt(nCount)
                     End If
                 Next

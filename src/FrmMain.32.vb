@@ -28,10 +28,8 @@ Partial Public Class FrmMain
 
                 For t = 0 To nLastIndex
 
-                    ' Each marker holds its start position second from the end, so this finds the
-                    ' interval [beat t, beat t+1); the next marker is read at the same index, so
-                    ' all markers must share one layout.
-                    If (SoundPosition >= CDbl(BeatList.Items(t)(BeatList.Items(t).Length - 2))) And (SoundPosition < CDbl(BeatList.Items(t + 1)(BeatList.Items(t).Length - 2))) Then
+                    ' Each marker is "position_box", so this finds the interval [beat t, beat t+1).
+                    If (SoundPosition >= CDbl(Split(BeatList.Items(t), "_")(0))) And (SoundPosition < CDbl(Split(BeatList.Items(t + 1), "_")(0))) Then
 
                         nPlayerIndex_Changed = t
 
@@ -54,10 +52,10 @@ Partial Public Class FrmMain
                         If SoundPosition <> SoundPosition_RateChanged Then
                             Beat_CurrentPosition_PLAYER1 = SoundPosition_RateChanged
                         Else
-                            Beat_CurrentPosition_PLAYER1 = BeatList.Items(nPlayerIndex_Changed)(BeatList.Items(nPlayerIndex_Changed).Length - 2)
+                            Beat_CurrentPosition_PLAYER1 = Split(BeatList.Items(nPlayerIndex_Changed), "_")(0)
                         End If
 
-                        Dim ctrl_PB_ImageBorder_nWIDTH As Integer = BeatList.Items(nPlayerIndex_Changed)(1)
+                        Dim ctrl_PB_ImageBorder_nWIDTH As Integer = Split(BeatList.Items(nPlayerIndex_Changed), "_")(1)
                         BeatList.SelectedIndex = nPlayerIndex_Changed
 
                         Beat_CurrentIndex_PLAYER1 = nPlayerIndex_Changed
@@ -87,10 +85,10 @@ Partial Public Class FrmMain
                         If SoundPosition <> SoundPosition_RateChanged Then
                             Beat_CurrentPosition_PLAYER2 = SoundPosition_RateChanged
                         Else
-                            Beat_CurrentPosition_PLAYER2 = BeatList.Items(nPlayerIndex_Changed)(BeatList.Items(nPlayerIndex_Changed).Length - 2)
+                            Beat_CurrentPosition_PLAYER2 = Split(BeatList.Items(nPlayerIndex_Changed), "_")(0)
                         End If
 
-                        Dim ctrl_PB_ImageBorder_nWIDTH As Integer = BeatList.Items(nPlayerIndex_Changed)(1)
+                        Dim ctrl_PB_ImageBorder_nWIDTH As Integer = Split(BeatList.Items(nPlayerIndex_Changed), "_")(1)
                         BeatList.SelectedIndex = nPlayerIndex_Changed
 
                         Beat_CurrentIndex_PLAYER2 = nPlayerIndex_Changed

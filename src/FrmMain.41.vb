@@ -161,6 +161,7 @@ Partial Public Class FrmMain
                     ' Brake works as a toggle. The first call starts the ramp, and a call made
                     ' while the timer runs stops it and restores the deck.
                     If Not Timer_Brake.Enabled Then
+                        n_BrakeEffect_PlayerIndex = nPlayerIndex
                         status = DJStudio.GetPlayerStatus(CShort(nPlayerIndex))
                         ' The current rate and sample rate are saved before the status branch. The
                         ' restore below depends on these saved values.

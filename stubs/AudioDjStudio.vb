@@ -686,10 +686,10 @@ Namespace AudioDjStudio
             Return CuePointsGetPos(CShort(nPlayer), strName)
         End Function
 
-        ' Jumps to detected beat number nPoint (counted from 1).
+        ' Jumps to point nPoint, counted from 1: the position nPoint - 1 in ms (the caller passes a beat box's position + 1).
         Public Sub CuePoint_SetSelectPoint(nPlayer As Integer, nPoint As Long)
             Dim d = Loaded(nPlayer)
-            If d IsNot Nothing AndAlso nPoint >= 1 AndAlso nPoint <= d.Beats.Count Then d.PosMs = d.Beats(CInt(nPoint) - 1)
+            If d IsNot Nothing AndAlso nPoint >= 1 Then d.PosMs = Math.Min(nPoint - 1, d.DurationMs)
         End Sub
 #End Region
 
