@@ -133,4 +133,180 @@ Public Class DeckJobsTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub CoveredMp3ShowsItsCoverAndArtistOnTheDeck()
+        Dim mp3 As String = WriteMp3("deck_covered.mp3")
+        Dim jpg As String = Path.Combine(Path.GetTempPath(), "deck_cover.jpg")
+        Using bmp As New Bitmap(40, 40)
+            Graphics.FromImage(bmp).Clear(Color.Red)
+            bmp.Save(jpg, Imaging.ImageFormat.Jpeg)
+        End Using
+        Using tagged = TagLib.File.Create(mp3)
+            tagged.Tag.Performers = {"The Artist"}
+            tagged.Tag.Pictures = {New TagLib.Picture(jpg)}
+            tagged.Save()
+        End Using
+        RunSta(Sub()
+                   Using frm As FrmMain = ShowMainForm()
+                       Assert.True(Player(frm, "Load", mp3, False, 1S))
+                       Pump(Function() frm.Label_Artist_PLAYER2.Text <> "")
+                       Assert.Equal("The Artist", frm.Label_Artist_PLAYER2.Text)
+                       Assert.NotNull(frm.PictureBox_Cover_PLAYER2.Image)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LoadedDeckShowsItsFullWaveformBeforePlay()
+        Dim wav As String = WriteWav("deck_wave.wav", 4, 120)
+        RunSta(Sub()
+                   Using frm As FrmMain = ShowMainForm()
+                       Dim box As PictureBox = frm.PictureBox_FullWave_PLAYER1
+                       Dim lit = Function() As Integer
+                                     Dim r As Rectangle = box.RectangleToScreen(box.ClientRectangle)
+                                     Using shot As New Bitmap(r.Width, r.Height)
+                                         Graphics.FromImage(shot).CopyFromScreen(r.Location, Point.Empty, r.Size)
+                                         Return Enumerable.Range(0, r.Width).Count(Function(x) shot.GetPixel(x, r.Height \ 2).ToArgb() <> Color.Black.ToArgb())
+                                     End Using
+                                 End Function
+                       Assert.True(Player(frm, "Load", wav, False))
+                       Pump(Function() lit() > 0)
+                       Assert.True(lit() > 0)
+                       Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_STOPPED, frm.DJStudio.GetPlayerStatus(0S))
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PauseHoldsPlayResumesAndASecondPauseStopsOnBothDecks()
+        Dim wav As String = WriteWav("deck_pause.wav", 8, 120)
+        RunSta(Sub()
+                   Using frm As FrmMain = ShowMainForm()
+                       Dim engine As AudioDjStudio.AudioDjStudio = frm.DJStudio
+                       For Each n As Short In {0S, 1S}
+                           Dim play As Button = If(n = 0, frm.Button_Play_PLAYER1, frm.Button_Play_PLAYER2)
+                           Dim pause As Button = If(n = 0, frm.Button_Pause_PLAYER1, frm.Button_Pause_PLAYER2)
+                           Dim pos As Double, held As Double
+                           Assert.True(Player(frm, "Load", wav, False, n))
+                           CallMember(play, "OnClick", EventArgs.Empty)
+                           Pump(Function() False, 300)
+                           CallMember(pause, "OnClick", EventArgs.Empty)
+                           Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_PAUSED, engine.GetPlayerStatus(n))
+                           engine.SoundPositionGet(n, held, False)
+                           Assert.True(held > 0)
+                           CallMember(play, "OnClick", EventArgs.Empty)
+                           Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_PLAYING, engine.GetPlayerStatus(n))
+                           engine.SoundPositionGet(n, pos, False)
+                           Assert.True(pos >= held)
+                           CallMember(pause, "OnClick", EventArgs.Empty)
+                           CallMember(pause, "OnClick", EventArgs.Empty)
+                           Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_STOPPED, engine.GetPlayerStatus(n))
+                           CallMember(play, "OnClick", EventArgs.Empty)
+                           Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_PLAYING, engine.GetPlayerStatus(n))
+                           engine.StopSound(n)
+                       Next
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BeatBoxesLightInTurnAndAClickJumpsToThatBeat()
+        Dim wav As String = WriteWav("deck_beats.wav", 8, 120)
+        RunSta(Sub()
+                   Using frm As FrmMain = ShowMainForm()
+                       Dim engine As AudioDjStudio.AudioDjStudio = frm.DJStudio
+                       Dim boxes As Label() = {frm.Label_Beat1_PLAYER1, frm.Label_Beat2_PLAYER1, frm.Label_Beat3_PLAYER1, frm.Label_Beat4_PLAYER1}
+                       Dim seen As New List(Of Integer)
+                       Assert.True(Player(frm, "Load", wav, False))
+                       Pump(Function() frm.Panel_PLAYER1.Enabled AndAlso frm.Label_BPM_PLAYER1.Text <> "")
+                       Assert.True(Player(frm, "Play", "", False))
+                       Pump(Function()
+                                Dim lit As Integer = Array.FindIndex(boxes, Function(b) b.BackColor = Color.DodgerBlue)
+                                If lit >= 0 AndAlso (seen.Count = 0 OrElse seen.Last() <> lit) Then seen.Add(lit)
+                                Return seen.Count >= 5
+                            End Function, 4000)
+                       Assert.Equal(5, seen.Count)
+                       For i As Integer = 1 To 4
+                           Assert.Equal((seen(i - 1) + 1) Mod 4, seen(i))
+                       Next
+                       ' Box 3 keeps where its beat lit: a beat of 500 ms past the first one.
+                       Dim beat3 As Double = CDbl(frm.Label_Beat3_PLAYER1.Tag)
+                       Assert.InRange(Math.Abs(beat3 - 500 * Math.Round(beat3 / 500)), 0, 100)
+                       Assert.True(beat3 > 600)
+                       Press(frm.Label_Beat3_PLAYER1, MouseButtons.Left)
+                       Dim pos As Double
+                       engine.SoundPositionGet(0S, pos, False)
+                       Assert.InRange(pos, beat3, beat3 + 100)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LoopInOutAndBounceButtonsLoopTheirLengths()
+        Dim wav As String = WriteWav("deck_loop.wav", 10, 120)
+        RunSta(Sub()
+                   Using frm As FrmMain = ShowMainForm()
+                       Dim engine As AudioDjStudio.AudioDjStudio = frm.DJStudio
+                       Dim range = Function() New Double() {CDbl(DeckField(frm, 0, "RangeStart")), CDbl(DeckField(frm, 0, "RangeEnd"))}
+                       Assert.True(Player(frm, "Load", wav, False))
+                       Pump(Function() frm.Panel_PLAYER1.Enabled AndAlso frm.Label_BPM_PLAYER1.Text <> "")
+                       Assert.True(Player(frm, "Play", "", False))
+                       Assert.True(Player(frm, "Pause", "", False))
+                       engine.SeekSound(0S, 2000)
+                       Pump(Function() False, 300)
+                       CallMember(frm.Button_LoopIn_PLAYER1, "OnClick", EventArgs.Empty)
+                       engine.SeekSound(0S, 4000)
+                       Pump(Function() False, 300)
+                       CallMember(frm.Button_LoopOut_PLAYER1, "OnClick", EventArgs.Empty)
+                       Assert.Equal({2000.0, 4000.0}, range())
+                       Press(frm.Button_LoopOnOff_PLAYER1, MouseButtons.Left)
+                       engine.SeekSound(0S, 5100)
+                       Pump(Function() False, 300)
+                       Press(frm.Button_LoopBounce1_PLAYER1, MouseButtons.Left)
+                       Assert.Equal({5000.0, 5500.0}, range())
+                       CallMember(frm.Button_LoopBounce1_PLAYER1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                       Press(frm.Button_LoopBounce4_PLAYER1, MouseButtons.Left)
+                       Assert.Equal({5000.0, 7000.0}, range())
+                       CallMember(frm.Button_LoopBounce4_PLAYER1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                       Press(frm.Button_LoopPlus_PLAYER1, MouseButtons.Left)
+                       Assert.EndsWith("(1)", frm.Button_LoopOnOff_PLAYER1.Text)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CueMarkerOnDeckBJumpsToItsCue()
+        Dim wav As String = WriteWav("deck_cue_b.wav", 4, 120)
+        RunSta(Sub()
+                   Using frm As FrmMain = ShowMainForm()
+                       Dim engine As AudioDjStudio.AudioDjStudio = frm.DJStudio
+                       Dim length, pos As Double
+                       Assert.True(Player(frm, "Load", wav, False, 1S))
+                       engine.SoundDurationGet(1S, length, False)
+                       engine.SeekSound(1S, length / 4)
+                       Press(frm.Button_Cue3_PLAYER2, MouseButtons.Left)
+                       engine.SeekSound(1S, length * 3 / 4)
+                       Press(frm.PictureBox_CuePoint3_PLAYER2, MouseButtons.Left)
+                       engine.SoundPositionGet(1S, pos, False)
+                       Assert.Equal(length / 4, pos, 3)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BrakeOnDeckBStopsDeckBOnly()
+        Dim wav As String = WriteWav("deck_brake.wav", 10, 120)
+        RunSta(Sub()
+                   Using frm As FrmMain = ShowMainForm()
+                       Dim engine As AudioDjStudio.AudioDjStudio = frm.DJStudio
+                       Assert.True(Player(frm, "Load", wav, True))
+                       Assert.True(Player(frm, "Load", wav, True, 1S))
+                       CallMember(frm.Button_Effect12_PLAYER2, "OnClick", EventArgs.Empty)
+                       Pump(Function() engine.GetPlayerStatus(1S) <> AudioDjStudio.enumPlayerStatus.SOUND_PLAYING)
+                       Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_PAUSED, engine.GetPlayerStatus(1S))
+                       Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_PLAYING, engine.GetPlayerStatus(0S))
+                   End Using
+               End Sub)
+    End Sub
+
 End Class
