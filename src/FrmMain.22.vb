@@ -34,6 +34,9 @@ Partial Public Class FrmMain
 
             Player1Stus = DJStudio.GetPlayerStatus(0)
             Player2Stus = DJStudio.GetPlayerStatus(1)
+            ' An empty deck counts as stopped.
+            If Player1Stus = AudioDjStudio.enumPlayerStatus.SOUND_NONE Then Player1Stus = AudioDjStudio.enumPlayerStatus.SOUND_STOPPED
+            If Player2Stus = AudioDjStudio.enumPlayerStatus.SOUND_NONE Then Player2Stus = AudioDjStudio.enumPlayerStatus.SOUND_STOPPED
 
             Player1Wave = Timer_WavePulse_PLAYER1.Enabled
             Player2Wave = Timer_WavePulse_PLAYER2.Enabled

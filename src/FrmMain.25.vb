@@ -208,9 +208,9 @@ Partial Public Class FrmMain
 
             If PlaylistView.Items.Count > 0 Then
                 If PlaylistView.SelectedItems.Count = 1 Then
-                    ' With one selection, the focused item's 1-based position is shown, for
+                    ' With one selection, the selected item's 1-based position is shown, for
                     ' example "4. 12 Items".
-                    SelectedItemsCounter = CStr(Me.PlaylistView.FocusedItem.Index + 1) & ". "
+                    SelectedItemsCounter = CStr(Me.PlaylistView.SelectedItems(0).Index + 1) & ". "
 
                     Label_Playlist_TotalItems.Text = SelectedItemsCounter & Items
                     Label_Playlist_SelectedItemsTime.Text = ""

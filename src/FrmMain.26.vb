@@ -108,7 +108,7 @@ Partial Public Class FrmMain
                 If PlaylistView.Items().Item(nPlayerNo).ImageIndex = nPlayerTag Then
 
                     sTempText = ""
-                    MainModule.Dictionary_Input_Format.TryGetValue(Replace(Path.GetExtension(Trim(PlaylistView.Items().Item(nPlayerNo).Text)).ToLower(), "EXT_SEPARATOR", ""), sTempText)
+                    MainModule.Dictionary_Input_Format.TryGetValue(Replace(Path.GetExtension(CStr(PlaylistView.Items().Item(nPlayerNo).Tag)).ToLower(), "EXT_SEPARATOR", ""), sTempText)
 
                     If sTempText = "FORMAT_1" Then
 
@@ -187,6 +187,7 @@ Partial Public Class FrmMain
             ' The sender was just unchecked above, so this always sets it True. Exactly one view
             ' item ends up checked.
             sender.Checked = Not sender.Checked
+            PlaylistView.View = If(PlaylistContextMenu_View.Items.IndexOf(sender) = 0, View.Details, View.List)
 
         Catch ex As Exception
             LogsForm_Add(ex.StackTrace & "PlaylistTypeView_Click_Error")

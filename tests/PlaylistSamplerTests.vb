@@ -43,10 +43,12 @@ Public Class PlaylistSamplerTests
                        frm.PlaylistView.Items(0).Selected = True
                        frm.Button_Remove_Playlist.PerformClick()
                        Assert.Equal({second}, Paths(frm))
+                       Assert.Equal("1. 1 Item", frm.Label_Playlist_TotalItems.Text)
                        AnswerModals(frm, DialogResult.No, AddressOf frm.Button_RemoveAll_Playlist.PerformClick)
                        Assert.Equal(1, frm.PlaylistView.Items.Count)
                        Assert.True(AnswerModals(frm, DialogResult.Yes, AddressOf frm.Button_RemoveAll_Playlist.PerformClick))
                        Assert.Equal(0, frm.PlaylistView.Items.Count)
+                       Assert.Equal("0 Items", frm.Label_Playlist_TotalItems.Text)
                        Assert.EndsWith(" 0:00:00", frm.Label_Playlist_TimeInfo.Text)
                    End Using
                End Sub)
@@ -117,6 +119,34 @@ Public Class PlaylistSamplerTests
                            Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_PLAYING, frm.DJStudio.GetPlayerStatus(1S))
                            Assert.Equal(frm.TrackBar_CrossFade.MaxValue, frm.TrackBar_CrossFade.Value)
                            Assert.Equal(3, frm.PlaylistView.Items(1).ImageIndex)
+                       End Using
+                   Finally
+                       settings.AutoMix_TriggerEndofSongMS = trigger
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AutoMixFromEmptyDecksPlaysEachRowInTurnAndWrapsToTheFirst()
+        Dim rows As String() = {WriteWav("list_wrap1.wav", 4, 120), WriteWav("list_wrap2.wav", 4, 120), WriteWav("list_wrap3.wav", 4, 120)}
+        Dim settings = DJMusicMixer.My.MySettingsProperty.Settings
+        Dim trigger As Integer = settings.AutoMix_TriggerEndofSongMS
+        settings.AutoMix_TriggerEndofSongMS = 3000
+        RunSta(Sub()
+                   Try
+                       Using frm As FrmMain = ShowEmptyMain()
+                           For Each row As String In rows
+                               CallMember(frm, "PlayListView_Add", row)
+                           Next
+                           frm.Timer_CrossFade.Interval = 10
+                           frm.Button_AutoMixPlaylist.PerformClick()
+                           For Each turn In {(0S, 0), (1S, 1), (0S, 2), (1S, 0)}
+                               Pump(Function() frm.DJStudio.GetLoadedSoundFile(turn.Item1) = rows(turn.Item2) AndAlso frm.DJStudio.GetPlayerStatus(turn.Item1) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING, 8000)
+                               Assert.Equal(rows(turn.Item2), frm.DJStudio.GetLoadedSoundFile(turn.Item1))
+                               Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_PLAYING, frm.DJStudio.GetPlayerStatus(turn.Item1))
+                           Next
+                           Assert.Equal(frm.TrackBar_CrossFade.MaxValue, frm.TrackBar_CrossFade.Value)
+                           frm.Button_AutoMixPlaylist.PerformClick()
                        End Using
                    Finally
                        settings.AutoMix_TriggerEndofSongMS = trigger
