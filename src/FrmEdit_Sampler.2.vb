@@ -61,7 +61,7 @@ Partial Public Class FrmEdit_Sampler
                            My.Resources.GlobalImage.Button_Sampler_Video_Large_Black.FromImageToString, _
                            "-1", _
                            "-1", _
-                           CStr(Color.Black.ToArgb))
+                           "-1")
     End Sub
 
     Private Sub Button_OK_Click(sender As Object, e As EventArgs) Handles Button_OK.Click, Button_Cancel.Click, Button_Browse.Click
@@ -116,11 +116,11 @@ Partial Public Class FrmEdit_Sampler
                                        CStr(Label_FileName.Tag), _
                                        TextBox_Name.Text, _
                                        SelectedColor.ToString(), _
-                                       CStr(Button_Play.Tag), _
+                                       "-1", _
                                        My.Resources.GlobalImage.Button_Play_Large_Stop.FromImageToString, _
-                                       CStr(Button_Remove.Tag), _
+                                       "0", _
                                        Sampler.ToString(), _
-                                       Button_Remove.Tag)
+                                       "100")
 
                     m_DJStudio.CloseSound(4)
                     ' Leaving here skips Close() below, so the dialog stays open after a file is

@@ -239,9 +239,8 @@ Partial Public Class FrmEdit_Sampler
                 ' and leaves the pad as it was.
                 Button.BackColor = Drawing.Color.FromArgb(150, SAMPLER_ColorArray(CInt(Color) - 1).R, SAMPLER_ColorArray(CInt(Color) - 1).G, SAMPLER_ColorArray(CInt(Color) - 1).B)
             Else
-                ' A missing file replaces the four-field tag with a single field, so SelectButton
-                ' cannot read a file or colour for this pad and only logs the failed index.
-                Button.Tag = Name & "_RUNNING"
+                ' A missing file leaves the pad an empty record that keeps only its first field.
+                Button.Tag = Name & ";;;;;;;"
                 Button.Text = ""
                 Button.BackColor = Drawing.Color.FromArgb(255, 80, 80, 80)
             End If

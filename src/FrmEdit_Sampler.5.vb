@@ -102,7 +102,7 @@ Partial Public Class FrmEdit_Sampler
                 AdjustDpiScale.AdjustButtonImageDpiScale(Button_Play)
             End If
             CurrentButton = CType(Me.Controls.Find(SelectedButton, True)(0), Button)
-            Sampler_SetupButton(CurrentButton, "")
+            Sampler_SetupButton(CurrentButton, Split(CurrentButton.Tag, ";")(0) & ";;;;;;;")
             Label_FileName.Text = ""
             Label_FileName.Tag = ""
             TextBox_Name.Text = ""

@@ -169,9 +169,9 @@ Partial Public Class FrmMain
             If sender.Tag.ToString <> "" Then
 
                 Dim str As String
-                ' The second Tag field holds the loaded file; a Tag without a comma throws and is
-                ' logged.
-                str = DirectCast(sender.Tag.ToString.Split(","), String())(1)
+                ' The second "|"-separated Tag field holds the loaded file; a Tag without a "|" throws
+                ' and is logged.
+                str = DirectCast(sender.Tag.ToString.Split("|"), String())(1)
 
                 If str = "" Then
 
@@ -197,7 +197,7 @@ Partial Public Class FrmMain
             If sender.Tag.ToString <> "" Then
 
                 Dim str As String
-                str = DirectCast(sender.Tag.ToString.Split(","), String())(1)
+                str = DirectCast(sender.Tag.ToString.Split("|"), String())(1)
 
                 ' Text is cleared only on empty pads, so a loaded pad keeps its label.
                 If str = "" Then

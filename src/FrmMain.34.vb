@@ -5,13 +5,13 @@ Partial Public Class FrmMain
 
         Try
 
-            ' This is a late-bound access on sender. A control without a ContextMenuStrip or
-            ' Tag throws here or below, and the error goes to the log.
-            If sender.ContextMenuStrip.Name = "" Then
+            ' This is a late-bound access on sender. A control without a Tag throws here, and
+            ' the error goes to the log.
+            If sender.Tag.ToString <> "" Then
 
-                ' Only the first "|"-separated field of the Tag is used.
+                ' Only the first "|"-separated field of the Tag, the pad id "Sampler<n>", is used.
                 Dim _MixerToPlay() As String = sender.Tag.ToString.Split("|")
-                Dim _Function As String = _MixerToPlay(0)
+                Dim _Function As String = Replace(_MixerToPlay(0), "Sampler", "Sampler_")
 
                 Dim _MixerNumber As Integer
                 Dim _SamplerNumber As Integer
@@ -92,7 +92,7 @@ Partial Public Class FrmMain
 
                 ' The pad number is parsed from the same field independently of the Select. A
                 ' non-numeric suffix throws and is logged by the Catch.
-                _SamplerNumber = CInt(Replace(_MixerToPlay(0), "Sampler_", ""))
+                _SamplerNumber = CInt(Replace(_MixerToPlay(0), "Sampler", ""))
                 _MixerNumberPlayed = False
 
                 ' Pads are grouped in banks of eight, each with its own setting. Mode 3 is

@@ -89,7 +89,7 @@ Partial Public Class FrmMain
             End If
 
             PanelControl.Controls(Replace(PanelControl.Name, "Panel_Sampler", "Sampler_Effect_Panel_")).BackColor = ColorPanel
-            LoadingProgress(CType(PanelControl.Controls(Replace(PanelControl.Name, "Panel_Sampler", "Sampler_Label_Sampler_NAME")), Panel), 0, False, 100)
+            LoadingProgress(CType(PanelControl.Controls(Replace(PanelControl.Name, "Panel_Sampler", "ProgressBar_Sampler")), Panel), 0, False, 100)
         Catch ex As Exception
             LogsForm_Add(ex.Message + " [Sampler_DoneStop]")
         End Try
@@ -194,8 +194,8 @@ Partial Public Class FrmMain
                 ColorNumber = ""
             End If
             AudioSetup_LoadSetup(ButtonPanel, ButtonSetting)
-            If Not (My.Computer.FileSystem.FileExists(Replace(FilePath, "", "")) Or Strings.Left(FilePath, 1) = "") Then
-                ButtonPanel.Tag = EffectName + "_Effect_"
+            If Not (My.Computer.FileSystem.FileExists(Replace(FilePath, "", "")) Or Strings.Left(FilePath, 1) = DJStudio_LibMediaIndicator) Then
+                AudioSetup_LoadSetup(ButtonPanel, Replace(ButtonPanel.Name, "Panel_Sampler", "START_POS") & ";;;;;;;")
                 ButtonPanel.Controls(Replace(ButtonPanel.Name, "Panel_Sampler", "Sampler_Label_Sampler_NAME")).Text = ""
                 ButtonPanel.Controls(Replace(ButtonPanel.Name, "Panel_Sampler", "Sampler_Effect_Panel_")).BackColor = Color.FromArgb(255, 80, 80, 80)
             Else
@@ -228,9 +228,9 @@ Partial Public Class FrmMain
     Private Sub Sampler_InitAllButtons()
         Try
             Dim Counter As Integer = 1
-            ' The loop covers pads 1 to 32, so pad 5 gets the tag "Sampler_Label_Sampler_NAME5_".
+            ' The loop covers pads 1 to 32, so pad 5 gets the empty record "START_POS5;;;;;;;".
             While Counter <> 33
-                CType(Me.Controls.Find("Panel_Sampler" & Counter, True)(0), Panel).Tag = "Sampler_Label_Sampler_NAME" + Counter.ToString + "_"
+                AudioSetup_LoadSetup(CType(Me.Controls.Find("Panel_Sampler" & Counter, True)(0), Panel), "START_POS" + Counter.ToString + ";;;;;;;")
                 Counter += 1
             End While
             Label_Sampler_NAME1.Text = ""

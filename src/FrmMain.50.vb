@@ -64,13 +64,15 @@ Partial Public Class FrmMain
         Next
     End Sub
 
-    '// A sampler pad keeps its ';'-separated setting in its Tag (see Sampler_CloseAll)
+    '// A sampler pad keeps its ';'-separated setting in its Tag (see Sampler_CloseAll); its button gets the '|' Tag
+    '// Button_Sampler_MouseDown reads: id "Sampler<n>", path, name, colour, start, end, volume
     Private Sub AudioSetup_LoadSetup(ByVal ButtonPanel As Panel, ByVal ButtonSetting As String)
         ButtonPanel.Tag = ButtonSetting
+        ButtonPanel.Controls(Replace(ButtonPanel.Name, "Panel_", "Button_")).Tag = Replace(ButtonPanel.Name, "Panel_", "") & "|" & String.Join("|", ButtonSetting.Split(";"c), 1, 6)
     End Sub
 
     Private Function AudioSetup_SaveSetup(ByVal ButtonPanel As Panel) As String
-        Return CStr(ButtonPanel.Tag) & ";;;;;;;"
+        Return CStr(ButtonPanel.Tag)
     End Function
 
 End Class

@@ -860,8 +860,7 @@ Partial Class FrmMain
         'Panel_Sampler1
         Me.Panel_Sampler1.Controls.Add(Me.Button_Sampler1)
         Me.Panel_Sampler1.Controls.Add(Me.ProgressBar_Sampler1)
-        Me.Panel_Sampler1.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME1", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler1.Controls("Sampler_Label_Sampler_NAME1").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler1.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME1", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler1.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_1", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler1.AllowDrop = True
         Me.Panel_Sampler1.Dock = System.Windows.Forms.DockStyle.Fill
@@ -883,8 +882,7 @@ Partial Class FrmMain
         'Panel_Sampler2
         Me.Panel_Sampler2.Controls.Add(Me.Button_Sampler2)
         Me.Panel_Sampler2.Controls.Add(Me.ProgressBar_Sampler2)
-        Me.Panel_Sampler2.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME2", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler2.Controls("Sampler_Label_Sampler_NAME2").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler2.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME2", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler2.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_2", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler2.AllowDrop = True
         Me.Panel_Sampler2.Dock = System.Windows.Forms.DockStyle.Fill
@@ -906,8 +904,7 @@ Partial Class FrmMain
         'Panel_Sampler3
         Me.Panel_Sampler3.Controls.Add(Me.Button_Sampler3)
         Me.Panel_Sampler3.Controls.Add(Me.ProgressBar_Sampler3)
-        Me.Panel_Sampler3.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME3", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler3.Controls("Sampler_Label_Sampler_NAME3").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler3.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME3", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler3.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_3", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler3.AllowDrop = True
         Me.Panel_Sampler3.Dock = System.Windows.Forms.DockStyle.Fill
@@ -929,8 +926,7 @@ Partial Class FrmMain
         'Panel_Sampler4
         Me.Panel_Sampler4.Controls.Add(Me.Button_Sampler4)
         Me.Panel_Sampler4.Controls.Add(Me.ProgressBar_Sampler4)
-        Me.Panel_Sampler4.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME4", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler4.Controls("Sampler_Label_Sampler_NAME4").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler4.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME4", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler4.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_4", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler4.AllowDrop = True
         Me.Panel_Sampler4.Dock = System.Windows.Forms.DockStyle.Fill
@@ -952,8 +948,7 @@ Partial Class FrmMain
         'Panel_Sampler5
         Me.Panel_Sampler5.Controls.Add(Me.Button_Sampler5)
         Me.Panel_Sampler5.Controls.Add(Me.ProgressBar_Sampler5)
-        Me.Panel_Sampler5.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME5", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler5.Controls("Sampler_Label_Sampler_NAME5").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler5.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME5", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler5.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_5", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler5.AllowDrop = True
         Me.Panel_Sampler5.Dock = System.Windows.Forms.DockStyle.Fill
@@ -975,8 +970,7 @@ Partial Class FrmMain
         'Panel_Sampler6
         Me.Panel_Sampler6.Controls.Add(Me.Button_Sampler6)
         Me.Panel_Sampler6.Controls.Add(Me.ProgressBar_Sampler6)
-        Me.Panel_Sampler6.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME6", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler6.Controls("Sampler_Label_Sampler_NAME6").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler6.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME6", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler6.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_6", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler6.AllowDrop = True
         Me.Panel_Sampler6.Dock = System.Windows.Forms.DockStyle.Fill
@@ -998,8 +992,7 @@ Partial Class FrmMain
         'Panel_Sampler7
         Me.Panel_Sampler7.Controls.Add(Me.Button_Sampler7)
         Me.Panel_Sampler7.Controls.Add(Me.ProgressBar_Sampler7)
-        Me.Panel_Sampler7.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME7", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler7.Controls("Sampler_Label_Sampler_NAME7").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler7.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME7", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler7.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_7", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler7.AllowDrop = True
         Me.Panel_Sampler7.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1021,8 +1014,7 @@ Partial Class FrmMain
         'Panel_Sampler8
         Me.Panel_Sampler8.Controls.Add(Me.Button_Sampler8)
         Me.Panel_Sampler8.Controls.Add(Me.ProgressBar_Sampler8)
-        Me.Panel_Sampler8.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME8", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler8.Controls("Sampler_Label_Sampler_NAME8").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler8.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME8", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler8.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_8", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler8.AllowDrop = True
         Me.Panel_Sampler8.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1064,8 +1056,7 @@ Partial Class FrmMain
         'Panel_Sampler9
         Me.Panel_Sampler9.Controls.Add(Me.Button_Sampler9)
         Me.Panel_Sampler9.Controls.Add(Me.ProgressBar_Sampler9)
-        Me.Panel_Sampler9.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME9", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler9.Controls("Sampler_Label_Sampler_NAME9").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler9.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME9", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler9.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_9", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler9.AllowDrop = True
         Me.Panel_Sampler9.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1087,8 +1078,7 @@ Partial Class FrmMain
         'Panel_Sampler10
         Me.Panel_Sampler10.Controls.Add(Me.Button_Sampler10)
         Me.Panel_Sampler10.Controls.Add(Me.ProgressBar_Sampler10)
-        Me.Panel_Sampler10.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME10", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler10.Controls("Sampler_Label_Sampler_NAME10").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler10.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME10", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler10.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_10", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler10.AllowDrop = True
         Me.Panel_Sampler10.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1110,8 +1100,7 @@ Partial Class FrmMain
         'Panel_Sampler11
         Me.Panel_Sampler11.Controls.Add(Me.Button_Sampler11)
         Me.Panel_Sampler11.Controls.Add(Me.ProgressBar_Sampler11)
-        Me.Panel_Sampler11.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME11", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler11.Controls("Sampler_Label_Sampler_NAME11").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler11.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME11", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler11.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_11", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler11.AllowDrop = True
         Me.Panel_Sampler11.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1133,8 +1122,7 @@ Partial Class FrmMain
         'Panel_Sampler12
         Me.Panel_Sampler12.Controls.Add(Me.Button_Sampler12)
         Me.Panel_Sampler12.Controls.Add(Me.ProgressBar_Sampler12)
-        Me.Panel_Sampler12.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME12", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler12.Controls("Sampler_Label_Sampler_NAME12").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler12.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME12", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler12.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_12", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler12.AllowDrop = True
         Me.Panel_Sampler12.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1156,8 +1144,7 @@ Partial Class FrmMain
         'Panel_Sampler13
         Me.Panel_Sampler13.Controls.Add(Me.Button_Sampler13)
         Me.Panel_Sampler13.Controls.Add(Me.ProgressBar_Sampler13)
-        Me.Panel_Sampler13.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME13", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler13.Controls("Sampler_Label_Sampler_NAME13").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler13.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME13", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler13.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_13", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler13.AllowDrop = True
         Me.Panel_Sampler13.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1179,8 +1166,7 @@ Partial Class FrmMain
         'Panel_Sampler14
         Me.Panel_Sampler14.Controls.Add(Me.Button_Sampler14)
         Me.Panel_Sampler14.Controls.Add(Me.ProgressBar_Sampler14)
-        Me.Panel_Sampler14.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME14", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler14.Controls("Sampler_Label_Sampler_NAME14").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler14.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME14", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler14.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_14", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler14.AllowDrop = True
         Me.Panel_Sampler14.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1202,8 +1188,7 @@ Partial Class FrmMain
         'Panel_Sampler15
         Me.Panel_Sampler15.Controls.Add(Me.Button_Sampler15)
         Me.Panel_Sampler15.Controls.Add(Me.ProgressBar_Sampler15)
-        Me.Panel_Sampler15.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME15", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler15.Controls("Sampler_Label_Sampler_NAME15").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler15.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME15", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler15.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_15", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler15.AllowDrop = True
         Me.Panel_Sampler15.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1225,8 +1210,7 @@ Partial Class FrmMain
         'Panel_Sampler16
         Me.Panel_Sampler16.Controls.Add(Me.Button_Sampler16)
         Me.Panel_Sampler16.Controls.Add(Me.ProgressBar_Sampler16)
-        Me.Panel_Sampler16.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME16", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler16.Controls("Sampler_Label_Sampler_NAME16").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler16.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME16", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler16.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_16", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler16.AllowDrop = True
         Me.Panel_Sampler16.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1268,8 +1252,7 @@ Partial Class FrmMain
         'Panel_Sampler17
         Me.Panel_Sampler17.Controls.Add(Me.Button_Sampler17)
         Me.Panel_Sampler17.Controls.Add(Me.ProgressBar_Sampler17)
-        Me.Panel_Sampler17.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME17", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler17.Controls("Sampler_Label_Sampler_NAME17").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler17.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME17", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler17.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_17", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler17.AllowDrop = True
         Me.Panel_Sampler17.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1291,8 +1274,7 @@ Partial Class FrmMain
         'Panel_Sampler18
         Me.Panel_Sampler18.Controls.Add(Me.Button_Sampler18)
         Me.Panel_Sampler18.Controls.Add(Me.ProgressBar_Sampler18)
-        Me.Panel_Sampler18.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME18", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler18.Controls("Sampler_Label_Sampler_NAME18").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler18.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME18", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler18.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_18", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler18.AllowDrop = True
         Me.Panel_Sampler18.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1314,8 +1296,7 @@ Partial Class FrmMain
         'Panel_Sampler19
         Me.Panel_Sampler19.Controls.Add(Me.Button_Sampler19)
         Me.Panel_Sampler19.Controls.Add(Me.ProgressBar_Sampler19)
-        Me.Panel_Sampler19.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME19", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler19.Controls("Sampler_Label_Sampler_NAME19").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler19.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME19", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler19.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_19", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler19.AllowDrop = True
         Me.Panel_Sampler19.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1337,8 +1318,7 @@ Partial Class FrmMain
         'Panel_Sampler20
         Me.Panel_Sampler20.Controls.Add(Me.Button_Sampler20)
         Me.Panel_Sampler20.Controls.Add(Me.ProgressBar_Sampler20)
-        Me.Panel_Sampler20.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME20", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler20.Controls("Sampler_Label_Sampler_NAME20").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler20.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME20", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler20.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_20", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler20.AllowDrop = True
         Me.Panel_Sampler20.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1360,8 +1340,7 @@ Partial Class FrmMain
         'Panel_Sampler21
         Me.Panel_Sampler21.Controls.Add(Me.Button_Sampler21)
         Me.Panel_Sampler21.Controls.Add(Me.ProgressBar_Sampler21)
-        Me.Panel_Sampler21.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME21", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler21.Controls("Sampler_Label_Sampler_NAME21").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler21.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME21", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler21.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_21", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler21.AllowDrop = True
         Me.Panel_Sampler21.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1383,8 +1362,7 @@ Partial Class FrmMain
         'Panel_Sampler22
         Me.Panel_Sampler22.Controls.Add(Me.Button_Sampler22)
         Me.Panel_Sampler22.Controls.Add(Me.ProgressBar_Sampler22)
-        Me.Panel_Sampler22.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME22", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler22.Controls("Sampler_Label_Sampler_NAME22").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler22.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME22", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler22.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_22", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler22.AllowDrop = True
         Me.Panel_Sampler22.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1406,8 +1384,7 @@ Partial Class FrmMain
         'Panel_Sampler23
         Me.Panel_Sampler23.Controls.Add(Me.Button_Sampler23)
         Me.Panel_Sampler23.Controls.Add(Me.ProgressBar_Sampler23)
-        Me.Panel_Sampler23.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME23", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler23.Controls("Sampler_Label_Sampler_NAME23").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler23.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME23", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler23.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_23", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler23.AllowDrop = True
         Me.Panel_Sampler23.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1429,8 +1406,7 @@ Partial Class FrmMain
         'Panel_Sampler24
         Me.Panel_Sampler24.Controls.Add(Me.Button_Sampler24)
         Me.Panel_Sampler24.Controls.Add(Me.ProgressBar_Sampler24)
-        Me.Panel_Sampler24.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME24", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler24.Controls("Sampler_Label_Sampler_NAME24").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler24.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME24", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler24.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_24", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler24.AllowDrop = True
         Me.Panel_Sampler24.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1472,8 +1448,7 @@ Partial Class FrmMain
         'Panel_Sampler25
         Me.Panel_Sampler25.Controls.Add(Me.Button_Sampler25)
         Me.Panel_Sampler25.Controls.Add(Me.ProgressBar_Sampler25)
-        Me.Panel_Sampler25.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME25", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler25.Controls("Sampler_Label_Sampler_NAME25").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler25.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME25", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler25.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_25", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler25.AllowDrop = True
         Me.Panel_Sampler25.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1495,8 +1470,7 @@ Partial Class FrmMain
         'Panel_Sampler26
         Me.Panel_Sampler26.Controls.Add(Me.Button_Sampler26)
         Me.Panel_Sampler26.Controls.Add(Me.ProgressBar_Sampler26)
-        Me.Panel_Sampler26.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME26", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler26.Controls("Sampler_Label_Sampler_NAME26").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler26.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME26", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler26.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_26", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler26.AllowDrop = True
         Me.Panel_Sampler26.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1518,8 +1492,7 @@ Partial Class FrmMain
         'Panel_Sampler27
         Me.Panel_Sampler27.Controls.Add(Me.Button_Sampler27)
         Me.Panel_Sampler27.Controls.Add(Me.ProgressBar_Sampler27)
-        Me.Panel_Sampler27.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME27", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler27.Controls("Sampler_Label_Sampler_NAME27").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler27.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME27", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler27.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_27", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler27.AllowDrop = True
         Me.Panel_Sampler27.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1541,8 +1514,7 @@ Partial Class FrmMain
         'Panel_Sampler28
         Me.Panel_Sampler28.Controls.Add(Me.Button_Sampler28)
         Me.Panel_Sampler28.Controls.Add(Me.ProgressBar_Sampler28)
-        Me.Panel_Sampler28.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME28", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler28.Controls("Sampler_Label_Sampler_NAME28").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler28.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME28", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler28.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_28", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler28.AllowDrop = True
         Me.Panel_Sampler28.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1564,8 +1536,7 @@ Partial Class FrmMain
         'Panel_Sampler29
         Me.Panel_Sampler29.Controls.Add(Me.Button_Sampler29)
         Me.Panel_Sampler29.Controls.Add(Me.ProgressBar_Sampler29)
-        Me.Panel_Sampler29.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME29", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler29.Controls("Sampler_Label_Sampler_NAME29").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler29.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME29", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler29.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_29", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler29.AllowDrop = True
         Me.Panel_Sampler29.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1587,8 +1558,7 @@ Partial Class FrmMain
         'Panel_Sampler30
         Me.Panel_Sampler30.Controls.Add(Me.Button_Sampler30)
         Me.Panel_Sampler30.Controls.Add(Me.ProgressBar_Sampler30)
-        Me.Panel_Sampler30.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME30", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler30.Controls("Sampler_Label_Sampler_NAME30").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler30.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME30", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler30.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_30", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler30.AllowDrop = True
         Me.Panel_Sampler30.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1610,8 +1580,7 @@ Partial Class FrmMain
         'Panel_Sampler31
         Me.Panel_Sampler31.Controls.Add(Me.Button_Sampler31)
         Me.Panel_Sampler31.Controls.Add(Me.ProgressBar_Sampler31)
-        Me.Panel_Sampler31.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME31", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler31.Controls("Sampler_Label_Sampler_NAME31").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler31.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME31", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler31.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_31", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler31.AllowDrop = True
         Me.Panel_Sampler31.Dock = System.Windows.Forms.DockStyle.Fill
@@ -1633,8 +1602,7 @@ Partial Class FrmMain
         'Panel_Sampler32
         Me.Panel_Sampler32.Controls.Add(Me.Button_Sampler32)
         Me.Panel_Sampler32.Controls.Add(Me.ProgressBar_Sampler32)
-        Me.Panel_Sampler32.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Label_Sampler_NAME32", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 4, .Visible = False})
-        Me.Panel_Sampler32.Controls("Sampler_Label_Sampler_NAME32").Controls.Add(New System.Windows.Forms.Panel() With {.BackColor = System.Drawing.Color.DodgerBlue, .Dock = System.Windows.Forms.DockStyle.Left, .Width = 0})
+        Me.Panel_Sampler32.Controls.Add(New System.Windows.Forms.Label() With {.Name = "Sampler_Label_Sampler_NAME32", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 18, .TextAlign = System.Drawing.ContentAlignment.MiddleCenter})
         Me.Panel_Sampler32.Controls.Add(New System.Windows.Forms.Panel() With {.Name = "Sampler_Effect_Panel_32", .BackColor = System.Drawing.Color.FromArgb(CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer), CType(CType(80, Byte), Integer)), .Dock = System.Windows.Forms.DockStyle.Top, .Height = 6})
         Me.Panel_Sampler32.AllowDrop = True
         Me.Panel_Sampler32.Dock = System.Windows.Forms.DockStyle.Fill
