@@ -169,4 +169,91 @@ Public Class PlaylistSamplerTests
                End Sub)
     End Sub
 
+    '// Clicks main's sampler Settings button and runs steps on the editor it opens once it is shown, one a tick; the
+    '// last closes it.
+    Private Shared Sub EditPads(main As FrmMain, ParamArray steps As Action(Of FrmEdit_Sampler)())
+        Dim queue As New Queue(Of Action(Of FrmEdit_Sampler))(steps)
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       Dim editor = Application.OpenForms.OfType(Of FrmEdit_Sampler)().FirstOrDefault()
+                                       If editor Is Nothing OrElse Not GetType(FrmEdit_Sampler).GetField("FormLoaded", Flags).GetValue(editor) OrElse queue.Count = 0 Then Return
+                                       timer.Stop()
+                                       queue.Dequeue()(editor)
+                                       timer.Start()
+                                   End Sub
+            timer.Start()
+            main.Button_SamplerSetting.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SamplerEditorSetsPadsThatTheProjectFileKeepsForTheNextStart()
+        Dim kick As String = WriteWav("pad_kick.wav", 2, 120), song As String = WriteMp3("pad_song.mp3")
+        Dim project As String = Path.Combine(Path.GetTempPath(), "pad_project.ds3")
+        Dim settings = DJMusicMixer.My.MySettingsProperty.Settings
+        Dim current As String = settings.Current_Sampler_Project
+        File.Delete(project)
+        settings.Current_Sampler_Project = project
+        RunSta(Sub()
+                   Try
+                       Dim main As FrmMain = DJMusicMixer.My.MyProject.Forms.FrmMain
+                       main.Show()
+                       Pump(Function() File.Exists(project))
+                       main.Button_Tab2.PerformClick()
+                       EditPads(main, Sub(ed) AnswerFileDialog(kick, AddressOf ed.Button_Browse.PerformClick),
+                                Sub(ed) ed.TextBox_Name.Text = "Kick", Sub(ed) ed.Button_Color3.PerformClick(),
+                                Sub(ed) CallMember(ed, "Button_Sampler_MouseDown", ed.Button_Sampler2, Nothing),
+                                Sub(ed) AnswerFileDialog(song, AddressOf ed.Button_Browse.PerformClick),
+                                Sub(ed) ed.TextBox_Name.Text = "Song", Sub(ed) ed.Button_Color5.PerformClick(),
+                                Sub(ed) ed.Button_OK.PerformClick())
+                       Assert.Equal("Song", main.Panel_Sampler2.Controls("Sampler_Label_Sampler_NAME2").Text)
+                       Assert.Equal(Color.FromArgb(150, 216, 0, 39), main.Panel_Sampler2.Controls("Sampler_Effect_Panel_2").BackColor)
+                       EditPads(main, Sub(ed) CallMember(ed, "Button_Sampler_MouseDown", ed.Button_Sampler2, Nothing),
+                                Sub(ed) ed.Button_Remove.PerformClick(), Sub(ed) ed.Button_OK.PerformClick())
+                       Assert.Equal(Color.FromArgb(255, 80, 80, 80), main.Panel_Sampler2.Controls("Sampler_Effect_Panel_2").BackColor)
+                       main.Dispose()
+                       Using frm As FrmMain = ShowMainForm()
+                           Assert.Equal("Kick", frm.Panel_Sampler1.Controls("Sampler_Label_Sampler_NAME1").Text)
+                           Assert.Equal(Color.FromArgb(150, 147, 62, 197), frm.Panel_Sampler1.Controls("Sampler_Effect_Panel_1").BackColor)
+                           CallMember(frm.Button_Sampler1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                           Assert.Equal(kick, frm.DJStudio.GetLoadedSoundFile(5S))
+                           Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_PLAYING, frm.DJStudio.GetPlayerStatus(5S))
+                           Assert.Equal(100.0F, frm.DJStudio.StreamVolumeLevelGet(5, AudioDjStudio.enumVolumeScales.SCALE_LINEAR))
+                       End Using
+                   Finally
+                       settings.Current_Sampler_Project = current
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SamplerPadShowsItsProgressUntilStoppedAndInHoldModeStopsOnRelease()
+        Dim pad As String = WriteWav("pad_hold.wav", 3, 120)
+        Dim settings = DJMusicMixer.My.MySettingsProperty.Settings
+        Dim mode As Integer = settings.Samplers_1To8_TriggerMode
+        Dim click = Sub(button As Button, name As String, which As MouseButtons) CallMember(button, name, New MouseEventArgs(which, 1, 5, 5, 0))
+        RunSta(Sub()
+                   Try
+                       settings.Samplers_1To8_TriggerMode = 1
+                       Using frm As FrmMain = ShowEmptyMain()
+                           CallMember(frm, "Sampler_SetupButton", frm.Panel_Sampler3, "START_POS3;" & pad & ";Hold;2;0;3000;100;")
+                           click(frm.Button_Sampler3, "OnMouseDown", MouseButtons.Left)
+                           click(frm.Button_Sampler3, "OnMouseUp", MouseButtons.Left)
+                           Pump(Function() frm.ProgressBarSampler3.Width > 0)
+                           Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_PLAYING, frm.DJStudio.GetPlayerStatus(7S))
+                           click(frm.Button_Sampler3, "OnMouseDown", MouseButtons.Right)
+                           Pump(Function() frm.ProgressBarSampler3.Width = 0)
+                           Assert.Equal(0, frm.ProgressBarSampler3.Width)
+                           settings.Samplers_1To8_TriggerMode = 3
+                           click(frm.Button_Sampler3, "OnMouseDown", MouseButtons.Left)
+                           Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_PLAYING, frm.DJStudio.GetPlayerStatus(7S))
+                           click(frm.Button_Sampler3, "OnMouseUp", MouseButtons.Left)
+                           Assert.Equal(AudioDjStudio.enumPlayerStatus.SOUND_STOPPED, frm.DJStudio.GetPlayerStatus(7S))
+                       End Using
+                   Finally
+                       settings.Samplers_1To8_TriggerMode = mode
+                   End Try
+               End Sub)
+    End Sub
+
 End Class
