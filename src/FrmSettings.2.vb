@@ -25,45 +25,45 @@ Partial Public Class FrmSettings
         intComboBox_Languages = Me.ComboBox_Languages.SelectedIndex
         Select Case intComboBox_Languages
           Case 0
-            Lang = "en-US"
-          Case 1
-            Lang = "fr-FR"
-          Case 2
-            Lang = "de-DE"
-          Case 3
-            Lang = "es-ES"
-          Case 4
-            Lang = "it-IT"
-          Case 5
-            Lang = "pt-PT"
-          Case 6
-            Lang = "nl-NL"
-          Case 7
-            Lang = "ru-RU"
-          Case 8
-            Lang = "ja-JP"
-          Case 9
-            Lang = "zh-CN"
-          Case 10
-            Lang = "ko-KR"
-          Case 11
             Lang = "ar-SA"
-          Case 12
-            Lang = "tr-TR"
-          Case 13
-            Lang = "pl-PL"
-          Case 14
-            Lang = "sv-SE"
-          Case 15
+          Case 1
+            Lang = "de-DE"
+          Case 2
+            Lang = "en-US"
+          Case 3
             Lang = "da-DK"
+          Case 4
+            Lang = "es-ES"
+          Case 5
+            Lang = "fr-FR"
+          Case 6
+            Lang = "it-IT"
+          Case 7
+            Lang = "ja-JP"
+          Case 8
+            Lang = "ko-KR"
+          Case 9
+            Lang = "th-TH"
+          Case 10
+            Lang = "tr-TR"
+          Case 11
+            Lang = "uk-UA"
+          Case 12
+            Lang = "id-ID"
+          Case 13
+            Lang = "nl-NL"
+          Case 14
+            Lang = "pt-PT"
+          Case 15
+            Lang = "he-IL"
           Case 16
             Lang = "el-GR"
           Case 17
-            Lang = "cs-CZ"
-          Case 18
-            Lang = "hu-HU"
-          Case 19
             Lang = "fi-FI"
+          Case 18
+            Lang = "bg-BG"
+          Case 19
+            Lang = "ga-IE"
         End Select
         ' The registry value persists the choice for the next start. The thread cultures affect
         ' only resources and formatting read afterwards on this thread.

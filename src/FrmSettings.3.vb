@@ -90,47 +90,47 @@ Partial Public Class FrmSettings
 
             '-------------------
             '---- Selected language
-            Dim sRegKeyValue_tmp As String = CStr(My.Computer.Registry.GetValue(My.Settings.RegistryPath, "LanguagesSupported", ""))
-            ' The code read from the registry must match these strings exactly. A missing value
-            ' comes back as "" and, like any unlisted code, selects index 0, the first item added.
+            Dim sRegKeyValue_tmp As String = CStr(My.Computer.Registry.GetValue(My.Settings.RegistryPath, "Language", ""))
+            ' The culture read from the registry must match these strings exactly, as Apply writes them. A missing
+            ' value comes back as "" and selects English, the start's default; any unlisted code (ar-SA) selects index 0.
             Select Case sRegKeyValue_tmp
-                Case "de"
+                Case "de-DE"
                     ComboBox_Languages.SelectedIndex = 1
-                Case "en"
+                Case "en-US", ""
                     ComboBox_Languages.SelectedIndex = 2
-                Case "dk" '    Danish_Denmark
+                Case "da-DK" '    Danish_Denmark
                     ComboBox_Languages.SelectedIndex = 3
-                Case "es"
+                Case "es-ES"
                     ComboBox_Languages.SelectedIndex = 4
-                Case "fr" '    French France
+                Case "fr-FR" '    French France
                     ComboBox_Languages.SelectedIndex = 5
-                Case "it" '    Italian_Italy
+                Case "it-IT" '    Italian_Italy
                     ComboBox_Languages.SelectedIndex = 6
-                Case "jp" '    Japanese_Japan
+                Case "ja-JP" '    Japanese_Japan
                     ComboBox_Languages.SelectedIndex = 7
-                Case "kr" '    Korean_Korea
+                Case "ko-KR" '    Korean_Korea
                     ComboBox_Languages.SelectedIndex = 8
-                Case "th"
+                Case "th-TH"
                     ComboBox_Languages.SelectedIndex = 9
-                Case "tr"
+                Case "tr-TR"
                     ComboBox_Languages.SelectedIndex = 10
-                Case "uk" '    Ukrainian_Ukraine
+                Case "uk-UA" '    Ukrainian_Ukraine
                     ComboBox_Languages.SelectedIndex = 11
-                Case "id" '     "Indonesian_Indonesia"
+                Case "id-ID" '     "Indonesian_Indonesia"
                     ComboBox_Languages.SelectedIndex = 12
-                Case "nl" '    Dutch_Netherlands
+                Case "nl-NL" '    Dutch_Netherlands
                     ComboBox_Languages.SelectedIndex = 13
-                Case "pt" '    Portuguese_Portugal
+                Case "pt-PT" '    Portuguese_Portugal
                     ComboBox_Languages.SelectedIndex = 14
-                Case "he" '    Hebrew_Israel
+                Case "he-IL" '    Hebrew_Israel
                     ComboBox_Languages.SelectedIndex = 15
-                Case "el" '    Greek_Greece
+                Case "el-GR" '    Greek_Greece
                     ComboBox_Languages.SelectedIndex = 16
-                Case "fi" '    Finnish_Finland
+                Case "fi-FI" '    Finnish_Finland
                     ComboBox_Languages.SelectedIndex = 17
-                Case "bg"
+                Case "bg-BG"
                     ComboBox_Languages.SelectedIndex = 18
-                Case "ga"
+                Case "ga-IE"
                     ComboBox_Languages.SelectedIndex = 19
                 Case Else
                     ComboBox_Languages.SelectedIndex = 0

@@ -146,9 +146,8 @@ Partial Module MainModule
             End If
             If My.Computer.FileSystem.DirectoryExists(playlists_folder_path) = False Then 'c-user-My Music Mixer Playlists
                 My.Computer.FileSystem.CreateDirectory(playlists_folder_path)
-                ' The playlist path is overwritten on every call. It is Playlist1.xml for a new
-                ' folder and Playlist.xml for an existing one.
-                My.Settings.Current_PlaylistPath = IO.Path.Combine(playlists_folder_path, "Playlist1.xml")
+                ' The playlist path is overwritten on every call, with the same name in both branches.
+                My.Settings.Current_PlaylistPath = IO.Path.Combine(playlists_folder_path, "Playlist.xml")
             Else
                 My.Settings.Current_PlaylistPath = IO.Path.Combine(playlists_folder_path, "Playlist.xml")
             End If
