@@ -199,4 +199,36 @@ Public Class AppJobsTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SavedSettingsKeepTheirDefaultsAtTheNextStart()
+        '// As at a first start: no saved settings yet.
+        For Each saved As String In Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories).Where(Function(f) f.Contains("DJMusicMixer.Tests"))
+            File.Delete(saved)
+        Next
+        Dim first As New DJMusicMixer.My.MySettings()
+        Assert.Equal("TRUE", first.SendReport)
+        first.Save()
+        Dim second As New DJMusicMixer.My.MySettings()
+        Assert.Equal("TRUE", second.SendReport)
+        Assert.Equal(1, second.Samplers_1To8_TriggerMode)
+    End Sub
+
+    <Fact>
+    Public Sub PlaylistComesBackAtTheNextStart()
+        Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "My Music Mixer Playlists")
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Dim songs() As String = {WriteMp3("app_next_a.mp3"), WriteMp3("app_next_b.mp3")}
+        RunSta(Sub()
+                   Dim frm As FrmMain = ShowMainForm()
+                   For Each song As String In songs
+                       frm.PlaylistView.Items.Add(Path.GetFileName(song)).Tag = song
+                   Next
+                   frm.Close()
+                   Using again As FrmMain = ShowMainForm()
+                       Pump(Function() again.PlaylistView.Items.Count = 2)
+                       Assert.Equal(songs, again.PlaylistView.Items.Cast(Of ListViewItem)().Select(Function(i) CStr(i.Tag)).ToArray())
+                   End Using
+               End Sub)
+    End Sub
+
 End Class
