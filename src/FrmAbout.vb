@@ -1,7 +1,7 @@
 Public Class FrmAbout
 
     Private Sub Label_EULA_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Label_EULA.LinkClicked
-        Process.Start(My.Settings.URL_Policy)
+        FrmMain.OpenURL(My.Settings.URL_Policy)
     End Sub
 
     Private Sub FrmAbout_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -42,11 +42,11 @@ Public Class FrmAbout
     Private Sub Button_FaceBook_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Twitter.Click, Button_Site.Click, Button_FaceBook.Click
         Select Case sender.Name
             Case Is = My.Resources.GlobalString.FrmAbout_Button_FaceBook_Name
-                Process.Start(My.Settings.URL_Facebook)
+                FrmMain.OpenURL(My.Settings.URL_Facebook)
             Case Is = My.Resources.GlobalString.FrmAbout_Button_Twitter_Name
-                Process.Start(My.Settings.URL_Twitter)
+                FrmMain.OpenURL(My.Settings.URL_Twitter)
             Case Is = My.Resources.GlobalString.FrmAbout_Button_Site_Name
-                Process.Start(My.Settings.URL_Home)
+                FrmMain.OpenURL(My.Settings.URL_Home)
             Case Else
                 Exit Sub
         End Select

@@ -54,7 +54,7 @@ Public Class FrmActivate
                 ActivateApp()
 
             Case "Button_BuyNow"
-                Process.Start(My.Settings.URL_Buy_App)
+                FrmMain.OpenURL(My.Settings.URL_Buy_App)
 
             Case "Button_Cancel"
                 Me.Close()

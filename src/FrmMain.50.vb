@@ -46,11 +46,11 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub OpenURL(ByVal URL As String)
+    Friend Shared Sub OpenURL(ByVal URL As String, Optional ByVal Arguments As String = "")
         Try
-            Process.Start(URL)
+            Process.Start(URL, Arguments)
         Catch ex As Exception
-            LogsForm_Add(ex.Message & " with this method <OpenURL> " & URL)
+            LogsForm_Add(ex.Message & " with this method <OpenURL> " & URL & " " & Arguments)
         End Try
     End Sub
 

@@ -122,7 +122,7 @@ Partial Public Class FrmSettings
         Me.Close()
 
       Case "Button_OpenOutput"
-        Process.Start("explorer.exe", TextBox_OutputPath.Text)
+        FrmMain.OpenURL("explorer.exe", TextBox_OutputPath.Text)
 
       Case "Button_OutputBrowse"
         Dim dialog As New FolderBrowserDialog

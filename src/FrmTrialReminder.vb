@@ -6,8 +6,8 @@ Public Class FrmTrialReminder
     Public TextMsg As String = ""
 
     Private Sub FrmTrialReminder_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        ' Closing the window reports Cancel, unlike OK for Activate and Retry for Continue.
-        If e.CloseReason = CloseReason.UserClosing Then
+        ' Closing the window reports Cancel, unlike OK for Activate and Retry for Continue, which set their result first.
+        If e.CloseReason = CloseReason.UserClosing And Me.DialogResult = Windows.Forms.DialogResult.None Then
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
             Me.Dispose()
         End If
@@ -20,7 +20,7 @@ Public Class FrmTrialReminder
             Case "Button_BuyNow"
                 ' Buy Now leaves the dialog open; only Activate, Continue or closing the window
                 ' end it.
-                System.Diagnostics.Process.Start(My.Settings.URL_Buy_App)
+                FrmMain.OpenURL(My.Settings.URL_Buy_App)
             Case "Button_Activate"
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Dispose()

@@ -78,4 +78,47 @@ Public Class DialogsTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TrialReminderActivateOpensTheActivationDialog()
+        RunSta(Sub()
+                   Dim settings = DJMusicMixer.My.MySettingsProperty.Settings
+                   Dim shown As Integer = settings.ShowMessageTime, activateShown As Boolean = False
+                   Using frm As FrmMain = ShowMainForm()
+                       Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
+                           AddHandler timer.Tick, Sub()
+                                                      For Each reminder In Application.OpenForms.OfType(Of FrmTrialReminder)().ToArray()
+                                                          reminder.Button_Activate.PerformClick()
+                                                      Next
+                                                      For Each dialog In Application.OpenForms.OfType(Of FrmActivate)().Where(Function(f) f.Visible).ToArray()
+                                                          activateShown = True
+                                                          dialog.Button_Cancel.PerformClick()
+                                                      Next
+                                                  End Sub
+                           timer.Start()
+                           Try
+                               settings.ShowMessageTime = 4
+                               CallMember(frm, "Timer_Trial_Stop_Tick", frm, EventArgs.Empty)
+                           Finally
+                               settings.ShowMessageTime = shown
+                           End Try
+                       End Using
+                       Assert.True(activateShown)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutLinkKeepsTheProgramUpAndLogsTheAddress()
+        RunSta(Sub()
+                   Dim log = GetType(FrmMain).Assembly.GetType("DJMusicMixer.MainModule").GetField("Report_ErrorMsg", Flags)
+                   log.SetValue(Nothing, "")
+                   Using frm As New FrmAbout()
+                       frm.Show()
+                       frm.Button_FaceBook.PerformClick()
+                       Assert.True(frm.Visible)
+                       Assert.Contains(DJMusicMixer.My.MySettingsProperty.Settings.URL_Facebook, CStr(log.GetValue(Nothing)))
+                   End Using
+               End Sub)
+    End Sub
+
 End Class
