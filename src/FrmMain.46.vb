@@ -285,7 +285,7 @@ Partial Public Class FrmMain
     Private Sub Label_RecFile_Click(sender As Object, e As EventArgs) Handles Label_RecFile.Click
         ' Text is set only once a recording has started; Tag holds the full path.
         If Label_RecFile.Text <> "" Then
-            Process.Start("EXPLORER.EXE", "/SELECT, " & Chr(34) & Label_RecFile.Tag)
+            OpenURL("EXPLORER.EXE", "/SELECT, " & Chr(34) & Label_RecFile.Tag & Chr(34))
         End If
     End Sub
     ' ***********************************************************************************
