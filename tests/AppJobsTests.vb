@@ -202,8 +202,8 @@ Public Class AppJobsTests
     <Fact>
     Public Sub SavedSettingsKeepTheirDefaultsAtTheNextStart()
         '// As at a first start: no saved settings yet.
-        For Each saved As String In Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories).Where(Function(f) f.Contains("DJMusicMixer.Tests"))
-            File.Delete(saved)
+        For Each saved As String In Directory.GetDirectories(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)).SelectMany(Function(d) Directory.GetDirectories(d, "DJMusicMixer.Tests_*"))
+            File.Delete(Path.Combine(saved, "user.config"))
         Next
         Dim first As New DJMusicMixer.My.MySettings()
         Assert.Equal("TRUE", first.SendReport)
