@@ -344,8 +344,8 @@ Partial Public Class FrmMain
             ' off and the button is recoloured.
             If PlaylistView.Items.Count = 0 Or Button_AutoMixPlaylist.Tag <> "AutoMixPlaylist is set to ON" Then
                 Button_AutoMixPlaylist.Tag = "AutoMixPlaylist is set to OFF"
-                Button_AutoMixPlaylist.ForeColor = Color.FromArgb(255, 64, 64, 64)
-                Button_AutoMixPlaylist.BackColor = Color.White
+                Button_AutoMixPlaylist.BackColor = Color.FromArgb(255, 64, 64, 64)
+                Button_AutoMixPlaylist.ForeColor = Color.White
                 Playlist_AutoMix(False)
             End If
 

@@ -63,6 +63,7 @@ Partial Public Class FrmMain
                     IsAutoMixON = False
                     Index_Player2 = 0
                     Button_AutoMixPlaylist.Text = My.Resources.GlobalString.FrmMain_Button_AutoMixPlaylist_Click_Play
+                    Button_AutoMixPlaylist.Tag = "AutoMixPlaylist is set to OFF"
                     Button_AutoMixPlaylist.BackColor = Color.FromArgb(255, 64, 64, 64)
                     Button_AutoMixPlaylist.ForeColor = Color.White
                     ' Stopping resets both player marks to the first item, so the next run starts
@@ -87,6 +88,7 @@ Partial Public Class FrmMain
                 IsAutoMixON = False
                 Index_Player1 = 0
                 Button_AutoMixPlaylist.Text = My.Resources.GlobalString.FrmMain_Button_AutoMixPlaylist_Click_Play
+                Button_AutoMixPlaylist.Tag = "AutoMixPlaylist is set to OFF"
                 Button_AutoMixPlaylist.BackColor = Color.FromArgb(255, 64, 64, 64)
                 Button_AutoMixPlaylist.ForeColor = Color.White
                 Playlist_ShowPlayerIcon(0, 0, True)
