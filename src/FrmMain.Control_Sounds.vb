@@ -151,11 +151,11 @@ Partial Public Class FrmMain
             Select Case sender.Name
 
                 Case Knob_High_PLAYER1.Name
-                    DJStudio.Effects.EqualizerBandSetGain(0, 12000, Knob_High_PLAYER1.Value)
+                    DJStudio.Effects.EqualizerBandSetGain(0, 100, Knob_High_PLAYER1.Value)
                     Sampler_ApplyVolume(1)
 
                 Case Knob_Low_PLAYER1.Name
-                    DJStudio.Effects.EqualizerBandSetGain(0, 100, Knob_Low_PLAYER1.Value)
+                    DJStudio.Effects.EqualizerBandSetGain(0, 12000, Knob_Low_PLAYER1.Value)
                     Sampler_ApplyVolume(1)
 
                 Case Knob_Mid_PLAYER1.Name
@@ -163,11 +163,11 @@ Partial Public Class FrmMain
                     Sampler_ApplyVolume(1)
 
                 Case Knob_High_PLAYER2.Name
-                    DJStudio.Effects.EqualizerBandSetGain(1, 12000, Knob_High_PLAYER2.Value)
+                    DJStudio.Effects.EqualizerBandSetGain(1, 100, Knob_High_PLAYER2.Value)
                     Sampler_ApplyVolume(2)
 
                 Case Knob_Low_PLAYER2.Name
-                    DJStudio.Effects.EqualizerBandSetGain(1, 100, Knob_Low_PLAYER2.Value)
+                    DJStudio.Effects.EqualizerBandSetGain(1, 12000, Knob_Low_PLAYER2.Value)
                     Sampler_ApplyVolume(2)
 
                 Case Knob_Mid_PLAYER2.Name

@@ -43,8 +43,10 @@ Public Class DeckJobsTests
                        Dim eq = CType(DeckField(frm, 0, "Eq"), Dictionary(Of Integer, Single))
                        frm.Knob_High_PLAYER1.Value = 6
                        frm.Knob_Mid_PLAYER1.Value = -4
-                       Assert.Equal(6.0F, eq(12000))
+                       frm.Knob_Low_PLAYER1.Value = 3
+                       Assert.Equal(6.0F, eq(100))
                        Assert.Equal(-4.0F, eq(1500))
+                       Assert.Equal(3.0F, eq(12000))
                        ' Filter 20: high and mid move to bands 0 and 9, bands 5 and 10 open, the rest shut.
                        frm.Knob_Filter_PLAYER1.Value = 20
                        Assert.Equal(6.0F, eq(100))
@@ -54,7 +56,7 @@ Public Class DeckJobsTests
                        Assert.Equal(-70.0F, eq(300))
                        Press(frm.Knob_High_PLAYER1, MouseButtons.Right)
                        Assert.Equal(0, frm.Knob_High_PLAYER1.Value)
-                       Assert.Equal(0.0F, eq(12000))
+                       Assert.Equal(0.0F, eq(100))
                    End Using
                End Sub)
     End Sub
