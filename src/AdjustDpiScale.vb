@@ -70,9 +70,9 @@ Public Module AdjustDpiScale
 		Dim bgMargin As Integer
 		Try
 			Dim img As Image = button.Image
-			' Return leaves the whole Sub, so a button without an Image never has its
+			' Exit Try leaves only this block, so a button without an Image still has its
 			' BackgroundImage resized.
-			If img Is Nothing Then Return
+			If img Is Nothing Then Exit Try
 			margin = 1
 			If button.Width > (button.Height * 2) Then
 				margin = CInt(Math.Round(button.Width / 100 * 20))
