@@ -27,7 +27,7 @@ Public Class ColorLinearGradientEditor
                 e.Graphics.FillRectangle(lgb, e.Bounds)
             End Using
             ' The border is drawn after the fill so the fill doesn't cover it.
-            e.Graphics.DrawRectangle(pen0, 1, 1, e.Bounds.Width - 1, e.Bounds.Height - 1)
+            e.Graphics.DrawRectangle(pen0, e.Bounds.X, e.Bounds.Y, e.Bounds.Width - 1, e.Bounds.Height - 1)
         End Using
     End Sub
 
