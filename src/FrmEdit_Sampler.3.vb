@@ -66,7 +66,9 @@ Partial Public Class FrmEdit_Sampler
             a += 1
             ' DoDragDrop blocks until the drop ends, so the cursor is no longer shown when it is
             ' disposed here.
+            Dim hIcon As IntPtr = dragcursor.Handle
             dragcursor.Dispose()
+            DestroyIcon(hIcon)
             a += 1
         Catch ex As Exception
             LogsForm_Add(ex.Message & "Button_MouseDown" & sender.name & " " & a.ToString)
@@ -89,7 +91,9 @@ Partial Public Class FrmEdit_Sampler
             dragtype = ctrl.GetType
 
             FlowLayoutPanel_2.DoDragDrop(ctrl, DragDropEffects.Move)
+            Dim hIcon As IntPtr = dragcursor.Handle
             dragcursor.Dispose()
+            DestroyIcon(hIcon)
         Catch ex As Exception
             LogsForm_Add(ex.Message & "Button_MouseDown" & sender.name)
         End Try
@@ -110,7 +114,9 @@ Partial Public Class FrmEdit_Sampler
 
             dragtype = ctrl.GetType
             FlowLayoutPanel_3.DoDragDrop(ctrl, DragDropEffects.Move)
+            Dim hIcon As IntPtr = dragcursor.Handle
             dragcursor.Dispose()
+            DestroyIcon(hIcon)
         Catch ex As Exception
             LogsForm_Add(ex.Message & "Button_MouseDown" & sender.name)
         End Try
@@ -131,7 +137,9 @@ Partial Public Class FrmEdit_Sampler
 
             dragtype = ctrl.GetType
             FlowLayoutPanel_4.DoDragDrop(ctrl, DragDropEffects.Move)
+            Dim hIcon As IntPtr = dragcursor.Handle
             dragcursor.Dispose()
+            DestroyIcon(hIcon)
         Catch ex As Exception
             LogsForm_Add(ex.Message & "Button_MouseDown" & sender.name)
         End Try
@@ -232,5 +240,10 @@ Partial Public Class FrmEdit_Sampler
         ' CType throws if sender is not a Button.
         SelectButton(CType(sender, Button))
     End Sub
+
+    ' A cursor made from an icon handle does not own it, so the handle is released here.
+    <System.Runtime.InteropServices.DllImport("user32.dll")>
+    Private Shared Function DestroyIcon(hIcon As IntPtr) As Boolean
+    End Function
 
 End Class
