@@ -50,7 +50,7 @@ Partial Public Class FrmEdit_Sampler
 
                 TextBox_Name.Text = File_Name
 
-                If Strings.Left(File, 1) = ":\" Then
+                If Strings.Left(File, 2) = ":\" Then
                     Label_FileName.Text = File_Name
                 Else
                     Label_FileName.Text = File
@@ -61,7 +61,7 @@ Partial Public Class FrmEdit_Sampler
 
                 ' The colour is applied only for pads that have a file.
                 If File <> "" Then
-                    ChooseColor(CInt(Color))
+                    ChooseColor(CInt(If(Color = "", "1", Color)))
                 End If
 
             End If
@@ -232,7 +232,7 @@ Partial Public Class FrmEdit_Sampler
 
             ' A pad shows its name and colour only when this check passes; otherwise it is greyed
             ' out and its text cleared.
-            If My.Computer.FileSystem.FileExists(Replace(File, ":\", "")) = True Or Strings.Left(File, 1) = ":\" = True Then
+            If My.Computer.FileSystem.FileExists(Replace(File, ":\", "")) = True Or Strings.Left(File, 2) = ":\" = True Then
                 Button.Text = File_Name
                 ' Colour is a 1-based index into SAMPLER_ColorArray, so "3" uses element 2. Alpha
                 ' 150 keeps the pad semi-transparent; a value of 0 or past the array end throws
