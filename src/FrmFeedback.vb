@@ -56,11 +56,11 @@ Public Class FrmFeedback
         'get screen size
         ScreenSize = Screen.PrimaryScreen.Bounds.Width.ToString & Chr(215) & Screen.PrimaryScreen.Bounds.Height.ToString
         Try
-          'select video controller data with windows auto login user and domain
-          Dim oSearcher As New ManagementObjectSearcher("select CurrentHorizontalResolution,Currentverticalresolution,AutoLogonUserName,AutoLogonDomain,Name,AdapterRAM from Win32_VideoController")
+          'select video controller data, windows auto login user and domain come from winlogon settings
+          Dim oSearcher As New ManagementObjectSearcher("select CurrentHorizontalResolution,Currentverticalresolution,Name,AdapterRAM from Win32_VideoController")
           For Each oQueryObject As ManagementBaseObject In oSearcher.Get
-            WindowsAutoLoginUser = oQueryObject.Item("AutoLogonUserName").ToString
-            WindowsAutoLoginDomain = oQueryObject.Item("AutoLogonDomain").ToString
+            WindowsAutoLoginUser = Convert.ToString(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon", "DefaultUserName", ""))
+            WindowsAutoLoginDomain = Convert.ToString(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon", "DefaultDomainName", ""))
             VideoCardName = oQueryObject.Item("Name").ToString
             Ram = oQueryObject.Item("AdapterRAM").ToString
 
@@ -91,7 +91,7 @@ Public Class FrmFeedback
         "Thing I didn't like: " & TextBox_Dislike.Text & vbNewLine & _
         "Email: " & TextBox_Email.Text & vbNewLine
 
-        Dim DestinationLink As String = GetTag(FileString, "Link", "") & "?Feedback=" & Replace(BodyString, vbNewLine & "Antivirus / Firewall: ", vbNewLine & "xuc: ", , , CompareMethod.Binary)
+        Dim DestinationLink As String = GetTag(FileString, "Link", "") & "?Feedback=" & Uri.EscapeDataString(Replace(BodyString, vbNewLine & "Antivirus / Firewall: ", vbNewLine & "xuc: ", , , CompareMethod.Binary))
 
         'send data
         Dim wc As New System.Net.WebClient
