@@ -76,7 +76,7 @@ Public Class FrmLogs
         TextBox_Skin.AppendText(Button15.Text & Space(5) & Button15.BackColor.ToString & vbCrLf)
         ' These replaces strip the colour text down to bare numbers. For example, "A=255, R=10,
         ' G=20, B=30" ends as "255,10,20,30".
-        TextBox_Skin.Text = Replace(TextBox_Skin.Text, "System.Drawing.Color [", "")
+        TextBox_Skin.Text = Replace(TextBox_Skin.Text, "Color [", "")
         TextBox_Skin.Text = Replace(TextBox_Skin.Text, "]", "")
         TextBox_Skin.Text = Replace(TextBox_Skin.Text, "A=", "")
         TextBox_Skin.Text = Replace(TextBox_Skin.Text, ", R=", ",")
@@ -128,7 +128,7 @@ Public Class FrmLogs
         TextBox_Skin.AppendText(Button13.Text & Space(5) & Button13.BackColor.ToString & vbCrLf)
         TextBox_Skin.AppendText(Button14.Text & Space(5) & Button14.BackColor.ToString & vbCrLf)
         TextBox_Skin.AppendText(Button15.Text & Space(5) & Button15.BackColor.ToString & vbCrLf)
-        TextBox_Skin.Text = Replace(TextBox_Skin.Text, "System.Drawing.Color [", "")
+        TextBox_Skin.Text = Replace(TextBox_Skin.Text, "Color [", "")
         TextBox_Skin.Text = Replace(TextBox_Skin.Text, "]", "")
         TextBox_Skin.Text = Replace(TextBox_Skin.Text, "A=", "")
         TextBox_Skin.Text = Replace(TextBox_Skin.Text, ", R=", ",")
