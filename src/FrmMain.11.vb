@@ -141,6 +141,7 @@ Partial Public Class FrmMain
                 Label_ScanningBPM_PLAYER2.Visible = False
                 Panel_PLAYER2.Enabled = True
             End If
+            DJStudio.ScaleUnits = timePosition
         End Try
     End Sub
 
