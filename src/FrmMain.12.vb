@@ -165,25 +165,25 @@ Partial Public Class FrmMain
         Try
             Select Case e.nPlayerIndex
                 Case enumWMP_Player.ePlayer1
-                    ' With no peaks the handler exits early. The progress bar is left showing and
-                    ' the previous peak data is kept.
-                    If e.nTotalPeaksDetected = 0 Then
-                        Exit Sub
-                    End If
                     LoadingProgress(Panel_ProgressBar_PLAYER1, 0, False, 100)
                     ' Peak count and peak duration are stored before DrawWaveformFull and
                     ' ScanAllBeats run for this deck.
                     m_nTotalWavePeaks(enumPlayer.ePlayer1) = e.nTotalPeaksDetected
                     m_fPeakDurationInMs(enumPlayer.ePlayer1) = e.fPeakDurationInMs
-                    DrawWaveformFull(enumPlayer.ePlayer1, PictureBox_FullWave_PLAYER1, m_nCurrentPosInPixels(enumPlayer.ePlayer1))
-                    ScanAllBeats(enumPlayer.ePlayer1)
-                Case enumWMP_Player.ePlayer2
+                    ' With no peaks the handler exits early, after the progress bar is hidden and
+                    ' the peak data is reset.
                     If e.nTotalPeaksDetected = 0 Then
                         Exit Sub
                     End If
+                    DrawWaveformFull(enumPlayer.ePlayer1, PictureBox_FullWave_PLAYER1, m_nCurrentPosInPixels(enumPlayer.ePlayer1))
+                    ScanAllBeats(enumPlayer.ePlayer1)
+                Case enumWMP_Player.ePlayer2
                     LoadingProgress(Panel_ProgressBar_PLAYER2, 0, False, 100)
                     m_nTotalWavePeaks(enumPlayer.ePlayer2) = e.nTotalPeaksDetected
                     m_fPeakDurationInMs(enumPlayer.ePlayer2) = e.fPeakDurationInMs
+                    If e.nTotalPeaksDetected = 0 Then
+                        Exit Sub
+                    End If
                     DrawWaveformFull(enumPlayer.ePlayer2, PictureBox_FullWave_PLAYER2, m_nCurrentPosInPixels(enumPlayer.ePlayer2))
                     ScanAllBeats(enumPlayer.ePlayer2)
             End Select
@@ -213,7 +213,7 @@ Partial Public Class FrmMain
                 Case enumWMP_Player.ePlayer2
                     Video_Window = PictureBox_FullWave_PLAYER2
             End Select
-            If Loaded_File_Format(e.nPlayerIndex) = ".mp3" Then
+            If Loaded_File_Format(e.nPlayerIndex) = ".mp4" Then
                 DJStudio.DisplayVideoPlayer.GetDuration(e.nPlayerIndex, nPos, False)
             Else
                 DJStudio.GetSoundDuration(e.nPlayerIndex, nPos, False)
@@ -221,10 +221,9 @@ Partial Public Class FrmMain
             ' When the duration is unknown (0), the stored position and the drawing are left
             ' unchanged.
             If nPos > 0.0F Then
-                ' The \ operator is integer division, so the ratio is whole milliseconds per
-                ' pixel. For example, 180000 ms over a 600 px box gives 300, and 90000 ms then
-                ' maps to pixel 300.
-                Dim nTimeRatio As Single = nPos \ Video_Window.Width
+                ' The ratio is milliseconds per pixel. For example, 180000 ms over a 600 px box
+                ' gives 300, and 90000 ms then maps to pixel 300.
+                Dim nTimeRatio As Single = nPos / Video_Window.Width
                 ' Video_Window stays Nothing for any player other than deck 1 or 2, so the Width
                 ' read above throws and the catch logs it.
                 m_nCurrentPosInPixels(e.nPlayerIndex) = CInt(Fix(e.nNewPosInMs / nTimeRatio))
@@ -252,6 +251,7 @@ Partial Public Class FrmMain
                 ' The current scale unit is saved so it can be put back once the seek and redraw
                 ' finish.
                 Dim nCurr As AudioDjStudio.enumScaleUnits = DJStudio.GetHorScrollbarText
+                Try
                 DJStudio.SetHorScrollbarText(AudioDjStudio.enumScaleUnits.TimelineScaleMinute)
                 If Loaded_File_Format(e.nPlayerIndex) = ".mp4" Then
                     ' A playing video is paused, moved and resumed. When it is not playing it is
@@ -275,18 +275,22 @@ Partial Public Class FrmMain
                         Video_Window = PictureBox_FullWave_PLAYER2
                 End Select
                 Dim nPos As Double
-                If Loaded_File_Format(e.nPlayerIndex) = ".mp3" Then
+                If Loaded_File_Format(e.nPlayerIndex) = ".mp4" Then
                     DJStudio.DisplayVideoPlayer.GetDuration(e.nPlayerIndex, nPos, True)
                 Else
                     DJStudio.GetSoundDuration(e.nPlayerIndex, nPos, True)
                 End If
-                ' The \ operator is integer division. For example, 240000 ms over an 800 px box
+                ' The ratio is milliseconds per pixel. For example, 240000 ms over an 800 px box
                 ' gives 300 ms per pixel, and a press at 60000 ms maps to pixel 200.
-                nTimeRatio = nPos \ Video_Window.Width
-                m_nCurrentPosInPixels(e.nPlayerIndex) = CInt(Fix(e.nPressPosInMs / nTimeRatio))
-                DrawWaveformFull(e.nPlayerIndex, Video_Window, m_nCurrentPosInPixels(e.nPlayerIndex))
+                nTimeRatio = nPos / Video_Window.Width
+                If nTimeRatio > 0 Then
+                    m_nCurrentPosInPixels(e.nPlayerIndex) = CInt(Fix(e.nPressPosInMs / nTimeRatio))
+                    DrawWaveformFull(e.nPlayerIndex, Video_Window, m_nCurrentPosInPixels(e.nPlayerIndex))
+                End If
                 'Normal Position Show
+                Finally
                 DJStudio.SetHorScrollbarText(nCurr)
+                End Try
             End If
         Catch ex As Exception
             LogsForm_Add(ex.Message & " From AudioDJ_WSMN In FrmMain" & e.nPlayerIndex.ToString & Loaded_File_Format(e.nPlayerIndex))
