@@ -37,10 +37,12 @@ Partial Public Class FrmMain
             '// Load a new media for the player
             If ZipFileEntryName = "" Then
                 If DJStudio.Player_LoadMedia(nPlayerIndex, FilePath) <> AudioDjStudio.enumErrorCodes.ERROR_SUCCESS Then
+                    DJStudio.ActiveScales_Set(nScale)
                     Exit Sub
                 End If
             Else
                 If DJStudio.Player_LoadMedia(nPlayerIndex, FilePath, ZipFilePassword, ZipFileEntryName, False) <> AudioDjStudio.enumErrorCodes.ERROR_SUCCESS Then
+                    DJStudio.ActiveScales_Set(nScale)
                     Exit Sub
                 End If
             End If
@@ -309,6 +311,7 @@ Partial Public Class FrmMain
                         g.DrawLine(pen, nCurrentPosInPixels, 0, nCurrentPosInPixels, pictureBox.Height)
 
                         brush.Dispose()
+                        pen.Dispose()
                         g.Dispose()
 
                         '// Disable this refreshwaveform for this player
