@@ -76,11 +76,8 @@ Partial Public Class FrmMain
                 ' The length is read again after the seek and reused to scale the full waveform.
                 DJStudio.DisplayVideoPlayer.GetNewPos(nPlayerIndex, dblPos, False)
 
-                ' Integer division gives whole milliseconds per pixel, e.g. 240000 \ 600 = 400. If
-                ' the length in milliseconds is smaller than the box width this is 0, the next
-                ' division gives infinity, CInt throws, and the outer Catch skips both the redraw
-                ' and the restore of ScaleUnits.
-                FullWave_Interval = CLng(dblPos) \ PictureBox_FullWave.Width
+                ' Floating division gives milliseconds per pixel, e.g. 240000 / 600 = 400.
+                FullWave_Interval = CSng(dblPos / PictureBox_FullWave.Width)
                 ' Continuing the example, a current position of 60000 ms over 400 ms per pixel
                 ' puts the marker at pixel 150.
                 m_nCurrentPosInPixels(nPlayerIndex) = CInt(Fix(DJStudio.GetCurrentPos(nPlayerIndex) / FullWave_Interval)) ' Position Full in pixels (take the new position in milliseconds / Interval pixels
@@ -105,7 +102,7 @@ Partial Public Class FrmMain
 
                 DJStudio.SoundDurationGet(nPlayerIndex, dblPos, True)
 
-                FullWave_Interval = CLng(dblPos) \ PictureBox_FullWave.Width
+                FullWave_Interval = CSng(dblPos / PictureBox_FullWave.Width)
                 m_nCurrentPosInPixels(nPlayerIndex) = CInt(Fix(DJStudio.GetCurrentPos(nPlayerIndex) / FullWave_Interval)) ' Position Full in pixels (take the new position in milliseconds / Interval pixels
 
                 DrawWaveformFull(nPlayerIndex, PictureBox_FullWave, m_nCurrentPosInPixels(nPlayerIndex))
@@ -115,6 +112,8 @@ Partial Public Class FrmMain
             End If
 
         Catch ex As Exception
+            DJStudio.ScaleUnits = enDisplayMode
+            LogsForm_Add(ex.Message)
 
         End Try
     End Sub
@@ -334,6 +333,7 @@ Partial Public Class FrmMain
                             formTag.m_FileName = s
                             formTag.Owner = Me
                             formTag.ShowDialog()
+                            formTag.Dispose()
                         End If
                     End If
 
