@@ -263,8 +263,8 @@ Partial Public Class FrmMain
                 ' exact names.
                 Select Case sender.Name
                     Case "Panel_PLAYER1"
-                        ' The playlist index is reset only when the load succeeds. After a failed
-                        ' load it keeps its value.
+                        ' The playlist index is reset after every drop, whether the load succeeds
+                        ' or not.
                         If Player(0, PlayerFunctions.Load, strFile, False) Then
                             'Put the Player1 icon ti the playlist
                             Playlist_ShowPlayerIcon(PlayListDragFileIndex, 0, False)
@@ -285,6 +285,10 @@ Partial Public Class FrmMain
 
             e.Effect = DragDropEffects.None
         Catch ex As Exception
+            LogsForm_Add(ex.ToString & " in DJMusicMixer==PANEL_PLAYER_DRAGDROP")
+        Finally
+            'this value will be valid only if we drop from our playlist
+            PlayListDragFileIndex = -1
         End Try
     End Sub
 
