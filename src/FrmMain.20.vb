@@ -72,10 +72,10 @@ Partial Public Class FrmMain
 
                         PixelsPerMs = 0
                         If nPlayerIndex = 0 Then
-                            PixelsPerMs = CLng(nDuration) \ PictureBox_FullWave_PLAYER1.Width
+                            PixelsPerMs = CSng(nDuration / PictureBox_FullWave_PLAYER1.Width)
                         End If
                         If nPlayerIndex = 1 Then
-                            PixelsPerMs = CLng(nDuration) \ PictureBox_FullWave_PLAYER2.Width
+                            PixelsPerMs = CSng(nDuration / PictureBox_FullWave_PLAYER2.Width)
                         End If
 
                         m_nCurrentPosInPixels(nPlayerIndex) = CInt(Fix(CSng(CuePosition) / PixelsPerMs))
@@ -212,7 +212,7 @@ Partial Public Class FrmMain
 
                         nHelp = 18
                         nCueButtonPictureBox.Top = PictureBox_FullWave_PLAYER2.Top
-                        nCueButtonPictureBox.Left = PictureBox_FullWave_PLAYER2.Left + m_nCurrentPosInPixels(1)
+                        nCueButtonPictureBox.Left = PictureBox_FullWave_PLAYER2.Left + m_nCurrentPosInPixels(1) - 2
 
                         nCueButtonPictureBox.Visible = True
 
@@ -374,8 +374,9 @@ Partial Public Class FrmMain
 
         Catch ex As Exception
 
-            ' ScaleUnits is put back only on the normal path above. The step number here shows
-            ' which call failed.
+            ' ScaleUnits is put back here as well as on the normal path above. The step number
+            ' here shows which call failed.
+            DJStudio.ScaleUnits = dtScaleUnits
             LogsForm_Add(ex.Message & My.Resources.GlobalString.FrmMain_ManageCuePoint & nHelp.ToString())
 
         End Try
