@@ -164,7 +164,7 @@ Partial Public Class FrmMain
 
                 TrackBar_CrossFade.Value = TrackBar_CrossFade.MaxValue
                 Player(1, PlayerFunctions.Play, "", False)
-                Playlist_ShowPlayerIcon(Index_Player1, 1, False)
+                Playlist_ShowPlayerIcon(Index_Player2, 1, False)
 
             End If
 
@@ -274,8 +274,7 @@ Partial Public Class FrmMain
 
         Try
 
-            Dim ofd As OpenFileDialog
-            ofd = New OpenFileDialog()
+            Using ofd As New OpenFileDialog()
 
             ' Falls back to My Music when the remembered folder no longer exists.
             If My.Computer.FileSystem.DirectoryExists(My.Settings.History_PlayList_OpenFile) Then
@@ -316,6 +315,7 @@ Partial Public Class FrmMain
 
 
             End If
+            End Using
 
 
         Catch ex As Exception
