@@ -139,7 +139,7 @@ Partial Public Class FrmMain
 
                 ElseIf (TagsAvailable And 16) <> 0 Then     'WMA
                     Year = DJStudio.TagsReader.WMA_TextFrameGet(AudioDjStudio.WMATags.WMAYear_Tag)
-                    Track = DJStudio.TagsReader.WMA_TextFrameGet(AudioDjStudio.WMATags.WMAYear_Tag)
+                    Track = DJStudio.TagsReader.WMA_TextFrameGet(WMA_TagFrame.AudioDjStudio_WmaTrack)
                     If Track = "" Then
                         Track = DJStudio.TagsReader.WMA_TextFrameGet("")
                     End If
