@@ -236,7 +236,9 @@ Partial Public Class FrmMain
 
             If Trim(FileName) <> "" Then
                 ' Append mode keeps the entries already in the playlist.
-                DJStudio.PlayListLoad(4, FileName, enumPlayListModes.PLAYLIST_MODE_APPEND)
+                If DJStudio.PlayListLoad(4, FileName, enumPlayListModes.PLAYLIST_MODE_APPEND) <> enumErrorCodes.ERR_NOERROR Then
+                    MyMessageBox(Me, FileName & "" & My.Resources.GlobalString.FrmMain_PlayListView_OpenPlaylist_UnableToLoadPlaylistFileMayBeCorrupt, My.Resources.GlobalString.FrmMain_PlayListView_OpenPlaylist_Error, MessageBoxButtons.OK, MessageBoxIcon.Error, Nothing)
+                End If
                 Exit Sub
             Else
                 fileFrm = New OpenFileDialog
@@ -273,6 +275,7 @@ Partial Public Class FrmMain
                     End If
 
                 End If
+                fileFrm.Dispose()
 
                 AllowToAddFile = True
 
@@ -280,6 +283,7 @@ Partial Public Class FrmMain
 
         Catch Ex As Exception
             LogsForm_Add(Ex.Message + " at : PlayListView_OpenPlaylist")
+            AllowToAddFile = True
         End Try
 
     End Sub
