@@ -38,7 +38,7 @@ Partial Public Class FrmMain
                     .DoDragDrop(.SelectedItems.Item(0), allowedEffect)
                     ' DoDragDrop blocks until the drop ends, so the selection is cleared only
                     ' after the drop has been handled.
-                    PlaylistView.SelectedItems.Clear()
+                    .SelectedItems.Clear()
                 Else
 
                     ' For a multi-item drag only the first selected row's index is kept.
@@ -71,6 +71,7 @@ Partial Public Class FrmMain
             End Select
 
         Catch ex As Exception
+            LogsForm_Add(ex.StackTrace & "PlaylistView_KeyDown_Error")
         End Try
     End Sub
 
