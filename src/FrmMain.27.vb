@@ -47,6 +47,7 @@ Partial Public Class FrmMain
                     End If
 
                 Case "Button_LoopMinus_PLAYER2"
+                    Player = 1
                     If LOOP_BeatTime(1) > 0 Then
                         LOOP_BeatTime(1) -= 1
                         Loop_Play(1, LOOP_BeatTimeArray(LOOP_BeatTime(1)), LOOP_Status(1))
@@ -54,6 +55,7 @@ Partial Public Class FrmMain
                     End If
 
                 Case "Button_LoopPlus_PLAYER2"
+                    Player = 1
                     If LOOP_BeatTime(1) < LOOP_BeatTimeArray.Count - 1 Then
                         LOOP_BeatTime(1) += 1
                         Loop_Play(1, LOOP_BeatTimeArray(LOOP_BeatTime(1)), LOOP_Status(1))
