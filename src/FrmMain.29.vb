@@ -58,6 +58,7 @@ Partial Public Class FrmMain
 
         ' ***** Contain the Scale Units used before the Loop was calculated
         Dim OldScaleUnits As AudioDjStudio.enumScaleUnits
+        Dim ScaleUnitsChanged As Boolean = False
 
         ' ***** Contain the Text of the LOOP Button
         Dim ButtonText As String
@@ -80,6 +81,7 @@ Partial Public Class FrmMain
 
             ' ***** Work in Milisecons while the Loop is calculated
             DJStudio.ScaleUnits = AudioDjStudio.enumScaleUnits.SCALE_MILLISECONDS
+            ScaleUnitsChanged = True
 
             ' ***** Get Milisecons for 1 Beat for this particular Player
             If nPlayerIndex = 0 Then
@@ -209,9 +211,6 @@ Partial Public Class FrmMain
             ' ******** Apply LOOP
             If ApplyLoop = True Then
 
-                ' ***** make it Flag True for specific Player
-                LOOP_Status(nPlayerIndex) = True
-
                 If Loaded_File_Format(nPlayerIndex) = My.Resources.GlobalString.SelectedAudioFormat_Beat Then
                     ' CInt rounds the millisecond positions to whole numbers, with halves going to
                     ' the even number.
@@ -219,6 +218,9 @@ Partial Public Class FrmMain
                 Else
                     DJStudio.AudioLoop(CShort(nPlayerIndex), CInt(LOOP_InPosition(nPlayerIndex)), CInt(LOOP_OutPosition(nPlayerIndex)), -1)
                 End If
+
+                ' ***** make it Flag True for specific Player
+                LOOP_Status(nPlayerIndex) = True
 
             End If
 
@@ -243,7 +245,10 @@ Partial Public Class FrmMain
             DJStudio.ScaleUnits = OldScaleUnits
 
         Catch ex As Exception
-            ' Any failure ends the call here without putting back the scale units saved above.
+            ' Any failure ends the call here after putting back the scale units saved above.
+            If ScaleUnitsChanged Then
+                DJStudio.ScaleUnits = OldScaleUnits
+            End If
             MainModule.LogsForm_Add(ex.ToString & " [Loop_Play]")
 
         End Try
