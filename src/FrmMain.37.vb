@@ -12,9 +12,9 @@ Partial Public Class FrmMain
             ' settings are saved.
             If FormObj.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
                 Sampler_CloseAll()
-                FormObj.Dispose()
                 Sampler_SaveSettings()
             End If
+            FormObj.Dispose()
         Catch ex As Exception
             ' The method name is appended straight after the message with no separator.
             LogsForm_Add(ex.Message & "Button_Sampler_Setting ")
