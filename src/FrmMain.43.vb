@@ -176,7 +176,7 @@ Partial Public Class FrmMain
 
     Private Sub ShowSetting(Optional SelectedTab As Integer = 1)
         Try
-            Dim FormObj As New FrmSettings
+            Using FormObj As New FrmSettings
             FormObj.m_DJStudio = DJStudio
             FormObj.m_AudioRecorder = AudioRecorder
             FormObj.m_SelectTabIndex = SelectedTab
@@ -229,6 +229,7 @@ Partial Public Class FrmMain
                 End If
 
             End If
+            End Using
 
         Catch ex As Exception
             MainModule.LogsForm_Add(ex.ToString & " ShowSetting")
