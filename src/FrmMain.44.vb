@@ -238,6 +238,7 @@ Partial Public Class FrmMain
 
 
                     Case "Button_TempoLock_PLAYER2"
+                        sender.BackColor = Color_ButtonNormal_PLAYER2_BackColor
                         Dim Pitch_PLAY2_Current_single As Single = CSng(TrackBar_Pitch_PLAYER2.Value / 100)
                         PitchVol_Apply(1, Pitch_PLAY2_Current_single, False)
 
