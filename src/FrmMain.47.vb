@@ -86,7 +86,7 @@ Partial Public Class FrmMain
             And LastErrorCode <> "Shift Point Re-located" _
             And LastErrorCode <> "Shift Point Removed" _
             And LastErrorCode <> "Already At Top Or Bottom Of List" _
-            And LastErrorCode <> "Spun Left/Right At Nativ e Speed" _
+            And LastErrorCode <> "Spun Left/Right At Native Speed" _
             And LastErrorCode <> "" _
             And LastErrorCode <> "Entry Fading In" _
             And LastErrorCode <> "Artist Fading In" _
