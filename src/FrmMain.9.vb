@@ -87,6 +87,7 @@ Partial Public Class FrmMain
                     DJMusicMixer.Activate.CheckUpdate(True)
             End Select
         Catch ex As System.Exception
+            LogsForm_Add(ex.Message)
         End Try
     End Sub
 
