@@ -144,11 +144,12 @@ Public Class FrmMessageBox
             Dim textFont As New Drawing.Font(Label_Msg.Font.Name, Label_Msg.Font.Size)
             Dim screenSize As Size
             screenSize = TextRenderer.MeasureText(n_text, textFont)
+            textFont.Dispose()
             If screenSize.Width > maxwidth_size Then maxwidth_size = screenSize.Width
             '至少350宽
             If maxwidth_size < 350 Then maxwidth_size = 350
             '最大宽度
-            If maxwidth_size > My.Computer.Screen.WorkingArea.Width Then maxwidth_size = My.Computer.Screen.WorkingArea.Width / 2
+            If maxwidth_size > My.Computer.Screen.WorkingArea.Width Then maxwidth_size = My.Computer.Screen.WorkingArea.Width
             ' Only the width changes. The height stays at the designer value.
             Me.Size = New Drawing.Size(maxwidth_size + 5, Me.Height)
             ' The form is centred again because StartPosition placed it before it was resized.
