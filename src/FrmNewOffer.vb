@@ -13,6 +13,7 @@ Public Class FrmNewOffer
     Dim APP_Button_Link_Text As String = ""
     Dim APP_Button_Close_Text As String = ""
     Dim OffersViewed As Boolean = False
+    Dim OfferShown As Boolean = False
     Dim OffersLng As String = UCase(My.Application.Culture.TwoLetterISOLanguageName)
     Dim ReportStr As String = ""
     Dim ActivateStatus As String = ""
@@ -27,7 +28,7 @@ Public Class FrmNewOffer
             Else
                 ActivateStatus = "Deactivated"
             End If
-            If OffersViewed = False Then
+            If OffersViewed = False AndAlso OfferShown = True Then
                 ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
                 ReportStr = String.Concat(DJMusicMixer.Activate.App_Sign, vbCrLf, ActivateStatus, vbCrLf, MainModule.Original_OS_Language, vbCrLf, Replace(Replace(APP_LINK, "Report_Type=-1", ""), "http://www.offers.example/SiteSearch", ""))
                 Dim OfferStr As String = "http://www.offers.example/AppsReport.htm?Viewed="
@@ -107,7 +108,9 @@ Public Class FrmNewOffer
                 CheckBox_DontShow.Visible = CBool(ContentTmpD(2))
                 If My.Computer.Registry.GetValue(My.Settings.RegistryPath, "NewOpViewed", "Activated") = "Deactivated" And CheckBox_DontShow.Visible = True Then
                     Close()
+                    Exit Sub
                 End If
+                OfferShown = True
                 Opacity = 100
                 CenterToParent()
             Else
