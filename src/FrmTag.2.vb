@@ -48,6 +48,7 @@ Partial Public Class FrmTag
 
             GC.Collect()
         Catch ex As Exception
+            LogsForm_Add(ex.ToString & " (" & System.Reflection.MethodInfo.GetCurrentMethod.Name & "." & ex.StackTrace & ")")
         End Try
     End Sub
 
