@@ -248,8 +248,11 @@ Partial Public Class FrmTag
 
             ' The bitmap is built from the handle and scaled to the current box size on every
             ' paint.
-            Dim coverBitmap As New Bitmap(Bitmap.FromHbitmap(m_hBitmapPicture), picSizeX, picSizeY)
-            e.Graphics.DrawImage(coverBitmap, 0, 0, picSizeX, picSizeY)
+            Using sourceBitmap As Bitmap = Bitmap.FromHbitmap(m_hBitmapPicture)
+                Using coverBitmap As New Bitmap(sourceBitmap, picSizeX, picSizeY)
+                    e.Graphics.DrawImage(coverBitmap, 0, 0, picSizeX, picSizeY)
+                End Using
+            End Using
 
         Catch ex As Exception
             LogsForm_Add(ex.Message & ErrorText & sender.Name & ErrorText)
