@@ -99,11 +99,11 @@ Partial Public Class FrmTag
                         Label_PictureDesc.Text = ""
                     End If
 
-                    ' After a delete the index is always 0, so these checks only switch buttons
-                    ' off. With one picture left, 0 >= 0 disables Next; with none left, 0 >= -1
-                    ' does too.
+                    ' After a delete the index is always 0, so Previous is switched off and Next
+                    ' stays on only while more pictures follow. With one picture left, 0 < 0
+                    ' disables Next; with none left, 0 < -1 does too.
                     If m_nPictureIndex <= 0 Then Button_Picture_Previous.Enabled() = False
-                    If m_nPictureIndex >= m_nAvailablePictures - 1 Then Button_Picture_Next.Enabled() = False
+                    Button_Picture_Next.Enabled() = (m_nPictureIndex < m_nAvailablePictures - 1)
 
                     FormIsChanged = True
 
