@@ -7,8 +7,8 @@ Partial Public Class FrmTag
 
     ''' <summary>
     ''' Writes the fields shown in FlowLayoutPanel_Tag back to the loaded file through the
-    ''' TagsEditor section for one tag format. Any exception is caught and dropped, so a failed save
-    ''' leaves FormIsChanged as it was.
+    ''' TagsEditor section for one tag format. Any exception is caught and shown to the user, and a
+    ''' failed save leaves FormIsChanged as it was.
     ''' </summary>
     Private Sub SaveTag(Optional ByVal TagsName As String = "")
 
@@ -214,7 +214,7 @@ Partial Public Class FrmTag
             FormIsChanged = False
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
