@@ -87,6 +87,7 @@ Public Class FrmTag_AddPicture
                         ' C:\Music\cover.jpg sets "cover".
                         TextBox_Description.Text = System.IO.Path.GetFileNameWithoutExtension(FileDialog.FileName)
                     End If
+                    FileDialog.Dispose()
 
                 Case "Button_Cancel"
                     Me.Close()
