@@ -149,6 +149,7 @@ Public Class FrmVideoMixer
             G.DrawRectangle(p, 0, 0, Me.Width - 1, Me.Height - 1) ' Applique la couleur sur la bordure de la fenêtre.
         Finally
             If p IsNot Nothing Then p.Dispose()
+            G.Dispose()
         End Try
 
     End Sub
