@@ -108,13 +108,13 @@ Partial Module MainModule
                     ScreenResolution & vbCrLf & "Colors: " &
                     Screen.PrimaryScreen.BitsPerPixel.ToString & "-bit" & vbCrLf & "Processors: " &
                     Environment.ProcessorCount.ToString & vbCrLf & "Ram: " &
-                    RoundObjectSize(BytesConvert(ComputerModel)) & vbCrLf & "System drive: " &
+                    RoundObjectSize(BytesConvert(My.Computer.Info.TotalPhysicalMemory.ToString)) & vbCrLf & "System drive: " &
                     Replace(Path.GetPathRoot(Environment.SystemDirectory & Path.DirectorySeparatorChar).ToString, "\", "") &
                     GetDriveFreeSize(Path.GetPathRoot(Environment.SystemDirectory & Path.DirectorySeparatorChar).ToString, ShowDiscSize.ConvertedSize) & vbCrLf & "Errors and Logs: " &
                     Report_ErrorMsg & vbCrLf
 
                 ' The whole report is sent after "?" as a GET query, with CRLF reduced to LF.
-                tag = GetTag(Data, "ZUrl", "") & "?" & Replace(Output, vbCrLf, vbLf)
+                tag = GetTag(Data, "ZUrl", "") & "?" & Uri.EscapeDataString(Replace(Output, vbCrLf, vbLf))
 
                 ' Send Logs
                 Dim myWebClient As Net.WebClient = New System.Net.WebClient
