@@ -95,7 +95,7 @@ Partial Public Class FrmTag
                     str_Type = ""
                     AnalyzeTags()
                 Case AudioSoundEditor.enumFileTypes.COB
-                    str_Type = If(AudioSoundEditor1.GetSoundInformation(AudioSoundEditor.enumEditorSoundInfo.Title), "")
+                    str_Type = If(AudioSoundEditor1.GetSoundInformation(AudioSoundEditor.enumEditorSoundInfo.SoundFormat), "")
                     AnalyzeTags()
                 Case AudioSoundEditor.enumFileTypes.CUE_SHEET
                     str_Type = ""
