@@ -272,6 +272,12 @@ Public Class DeckJobsTests
                        CallMember(frm.Button_LoopBounce4_PLAYER1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                        Press(frm.Button_LoopPlus_PLAYER1, MouseButtons.Left)
                        Assert.EndsWith("(1)", frm.Button_LoopOnOff_PLAYER1.Text)
+                       For i As Integer = 1 To 4
+                           Press(frm.Button_LoopMinus_PLAYER2, MouseButtons.Left)
+                       Next
+                       frm.Button_LoopMinus_PLAYER2.BackColor = Color.Black
+                       Press(frm.Button_LoopMinus_PLAYER2, MouseButtons.Left)
+                       Assert.Equal(Color.Red, frm.Button_LoopMinus_PLAYER2.BackColor)
                    End Using
                End Sub)
     End Sub

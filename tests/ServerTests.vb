@@ -34,24 +34,24 @@ Public Class ServerTests
                                                  Dim send As Button = DirectCast(frm.Controls.Find("Button_Send", True)(0), Button)
                                                  Pump(Function() False, 600)
                                                  sendEnabledWhileBlank = send.Enabled
-                                                 frm.Controls.Find("TextBox_Like", True)(0).Text = "the crossfader"
+                                                 frm.Controls.Find("TextBox_Like", True)(0).Text = "the crossfader #1 & the loops"
                                                  Pump(Function() False, 600)
                                                  AnswerModals(frm, DialogResult.Cancel, Sub() send.PerformClick())
                                              End Sub)
         Assert.False(sendEnabledWhileBlank)
         Assert.Contains("GET /feedback.htm?Feedback=", log)
-        Assert.Contains("Thing I like: the crossfader", log)
+        Assert.Contains("Thing I like: the crossfader #1 & the loops" & vbLf & "Thing I didn't like:", log.Replace(vbCr, ""))
     End Sub
 
     <Fact>
     Public Sub SendReportSendsTheBufferedLogToTheServer()
         Dim mainModule As Type = GetType(FrmMain).Assembly.GetType("DJMusicMixer.MainModule")
         Dim log As String = RunAgainstServer(Sub()
-                                                 mainModule.GetMethod("LogsForm_Add").Invoke(Nothing, New Object() {"deck A could not load track.mp3"})
+                                                 mainModule.GetMethod("LogsForm_Add").Invoke(Nothing, New Object() {"deck A could not load track #2.mp3"})
                                                  mainModule.GetMethod("SendReport").Invoke(Nothing, Nothing)
                                              End Sub)
         Assert.Contains("GET /report.htm?", log)
-        Assert.Contains("deck A could not load track.mp3", log)
+        Assert.Contains("deck A could not load track #2.mp3", log)
     End Sub
 
 End Class
