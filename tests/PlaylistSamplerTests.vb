@@ -97,6 +97,22 @@ Public Class PlaylistSamplerTests
     End Sub
 
     <Fact>
+    Public Sub RowDroppedOnAPlayingDeckAndRefusedIsNotLoadedByTheNextDrop()
+        Dim playing As String = WriteWav("list_drop1.wav", 10, 120), row As String = WriteWav("list_drop2.wav", 1, 120)
+        RunSta(Sub()
+                   Using frm As FrmMain = ShowEmptyMain()
+                       Assert.True(Player(frm, "Load", playing, True))
+                       CallMember(frm, "PlayListView_Add", row)
+                       GetType(FrmMain).GetField("PlayListDragFileIndex", Flags).SetValue(frm, 0)
+                       Dim drop = Sub(answer As DialogResult) AnswerModals(frm, answer, Sub() CallMember(frm, "Panel_PLAYER_DragDrop", frm.Panel_PLAYER1, New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {playing}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)))
+                       drop(DialogResult.No)
+                       drop(DialogResult.Yes)
+                       Assert.Equal(playing, frm.DJStudio.GetLoadedSoundFile(0S))
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AutoMixLoadsTheNextRowOnDeckBAndFadesOverWhenDeckANearsItsEnd()
         Dim first As String = WriteWav("list_mix1.wav", 20, 120), second As String = WriteWav("list_mix2.wav", 20, 120)
         Dim settings = DJMusicMixer.My.MySettingsProperty.Settings
