@@ -20,7 +20,7 @@ Partial Public Class FrmMain
         Dim nPosition As Double
         Dim nActualDisplayPosition As Double
         Dim nDuration As Double
-        Dim PixelsPerMs As Single
+        Dim MsPerPixel As Single
 
         Dim sCueNumber As Integer
 
@@ -70,15 +70,15 @@ Partial Public Class FrmMain
                     ' With no positive duration, the pixel position is left as it was.
                     If (nDuration > 0) Then
 
-                        PixelsPerMs = 0
+                        MsPerPixel = 0
                         If nPlayerIndex = 0 Then
-                            PixelsPerMs = CSng(nDuration / PictureBox_FullWave_PLAYER1.Width)
+                            MsPerPixel = CSng(nDuration / PictureBox_FullWave_PLAYER1.Width)
                         End If
                         If nPlayerIndex = 1 Then
-                            PixelsPerMs = CSng(nDuration / PictureBox_FullWave_PLAYER2.Width)
+                            MsPerPixel = CSng(nDuration / PictureBox_FullWave_PLAYER2.Width)
                         End If
 
-                        m_nCurrentPosInPixels(nPlayerIndex) = CInt(Fix(CSng(CuePosition) / PixelsPerMs))
+                        m_nCurrentPosInPixels(nPlayerIndex) = CInt(Fix(CSng(CuePosition) / MsPerPixel))
 
                     End If
 
