@@ -250,7 +250,7 @@ Partial Public Class FrmMain
             Dim m As Integer = 1
             ' The table is cleared first so each save holds exactly one row per pad.
             DataSet1.Tables("SAMPLER").Clear()
-packer:
+NextPad:
             ' AudioSetup_SaveSetup must return at least eight ';'-separated fields. Rows are added
             ' in pad order, which Sampler_LoadSetting relies on.
             ButtonSetup = CStr(AudioSetup_SaveSetup(CType(Me.Controls.Find("Panel_Sampler" & m, True)(0), Panel))).Split(";"c)
@@ -267,7 +267,7 @@ packer:
             DataSet1.SAMPLER.AddSAMPLERRow(CType(SAMPLER, DataSet.SAMPLERRow))
             If m <> 32 Then
                 m += 1
-                GoTo packer
+                GoTo NextPad
             End If
             ' An exception in any pad skips this call, so the preset file keeps its earlier
             ' contents.
