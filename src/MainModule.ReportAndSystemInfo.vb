@@ -83,18 +83,8 @@ Partial Module MainModule
 
             If SendAsPassword = True Then
 
-                Dim ComputerModel As String = ""
                 Dim ScreenWidth As Integer = Screen.PrimaryScreen.Bounds.Width
                 Dim ScreenResolution As String = ScreenWidth.ToString & "x" & Screen.PrimaryScreen.Bounds.Height.ToString
-
-                Try
-                    ' If several instances are returned, the last Model read wins.
-                    For Each manageobject As ManagementBaseObject In New ManagementObjectSearcher("SELECT * FROM Win32_ComputerSystem").Get()
-                        ComputerModel = manageobject.Item("Model").ToString
-                    Next
-                Catch
-
-                End Try
 
                 Dim Output As String
 
