@@ -263,22 +263,14 @@ Partial Public Class FrmMain
                 ' exact names.
                 Select Case sender.Name
                     Case "Panel_PLAYER1"
-                        ' The playlist index is reset after every drop, whether the load succeeds
-                        ' or not.
                         If Player(0, PlayerFunctions.Load, strFile, False) Then
                             'Put the Player1 icon ti the playlist
                             Playlist_ShowPlayerIcon(PlayListDragFileIndex, 0, False)
-
-                            'this value will be valid only if we drop from our playlist
-                            PlayListDragFileIndex = -1
                         End If
                     Case "Panel_PLAYER2"
                         If Player(1, PlayerFunctions.Load, strFile, False) Then
                             'Put the Player2 icon ti the playlist
                             Playlist_ShowPlayerIcon(PlayListDragFileIndex, 1, False)
-
-                            'this value will be valid only if we drop from our playlist
-                            PlayListDragFileIndex = -1
                         End If
                 End Select
             End If
@@ -287,7 +279,8 @@ Partial Public Class FrmMain
         Catch ex As Exception
             LogsForm_Add(ex.ToString & " in DJMusicMixer==PANEL_PLAYER_DRAGDROP")
         Finally
-            'this value will be valid only if we drop from our playlist
+            ' The playlist index is reset after every drop, whether the load succeeds or not; it
+            ' is valid only for a drop from our playlist.
             PlayListDragFileIndex = -1
         End Try
     End Sub
