@@ -51,7 +51,6 @@ Partial Public Class FrmMain
                     If LOOP_BeatTime(1) > 0 Then
                         LOOP_BeatTime(1) -= 1
                         Loop_Play(1, LOOP_BeatTimeArray(LOOP_BeatTime(1)), LOOP_Status(1))
-                        Player = 1
                     End If
 
                 Case "Button_LoopPlus_PLAYER2"
@@ -59,7 +58,6 @@ Partial Public Class FrmMain
                     If LOOP_BeatTime(1) < LOOP_BeatTimeArray.Count - 1 Then
                         LOOP_BeatTime(1) += 1
                         Loop_Play(1, LOOP_BeatTimeArray(LOOP_BeatTime(1)), LOOP_Status(1))
-                        Player = 1
                     End If
 
                 Case "Button_MasterLoop_PLAYER2"
