@@ -59,12 +59,12 @@ Public Class FrmFeedback
           'select video controller data, windows auto login user and domain come from winlogon settings
           Dim oSearcher As New ManagementObjectSearcher("select CurrentHorizontalResolution,Currentverticalresolution,Name,AdapterRAM from Win32_VideoController")
           For Each oQueryObject As ManagementBaseObject In oSearcher.Get
-            WindowsAutoLoginUser = Convert.ToString(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon", "DefaultUserName", ""))
-            WindowsAutoLoginDomain = Convert.ToString(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon", "DefaultDomainName", ""))
             VideoCardName = oQueryObject.Item("Name").ToString
             Ram = oQueryObject.Item("AdapterRAM").ToString
 
           Next
+          WindowsAutoLoginUser = Convert.ToString(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon", "DefaultUserName", ""))
+          WindowsAutoLoginDomain = Convert.ToString(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion\Winlogon", "DefaultDomainName", ""))
         Catch ex As Exception
           'add error to log
           LogsForm_Add(ex.Message & " at getting video card info..")
