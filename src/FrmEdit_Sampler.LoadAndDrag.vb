@@ -66,9 +66,7 @@ Partial Public Class FrmEdit_Sampler
             a += 1
             ' DoDragDrop blocks until the drop ends, so the cursor is no longer shown when it is
             ' disposed here.
-            Dim hIcon As IntPtr = dragcursor.Handle
-            dragcursor.Dispose()
-            DestroyIcon(hIcon)
+            ReleaseDragCursor()
             a += 1
         Catch ex As Exception
             LogsForm_Add(ex.Message & "Button_MouseDown" & sender.name & " " & a.ToString)
@@ -91,9 +89,7 @@ Partial Public Class FrmEdit_Sampler
             dragtype = ctrl.GetType
 
             FlowLayoutPanel_2.DoDragDrop(ctrl, DragDropEffects.Move)
-            Dim hIcon As IntPtr = dragcursor.Handle
-            dragcursor.Dispose()
-            DestroyIcon(hIcon)
+            ReleaseDragCursor()
         Catch ex As Exception
             LogsForm_Add(ex.Message & "Button_MouseDown" & sender.name)
         End Try
@@ -114,9 +110,7 @@ Partial Public Class FrmEdit_Sampler
 
             dragtype = ctrl.GetType
             FlowLayoutPanel_3.DoDragDrop(ctrl, DragDropEffects.Move)
-            Dim hIcon As IntPtr = dragcursor.Handle
-            dragcursor.Dispose()
-            DestroyIcon(hIcon)
+            ReleaseDragCursor()
         Catch ex As Exception
             LogsForm_Add(ex.Message & "Button_MouseDown" & sender.name)
         End Try
@@ -137,9 +131,7 @@ Partial Public Class FrmEdit_Sampler
 
             dragtype = ctrl.GetType
             FlowLayoutPanel_4.DoDragDrop(ctrl, DragDropEffects.Move)
-            Dim hIcon As IntPtr = dragcursor.Handle
-            dragcursor.Dispose()
-            DestroyIcon(hIcon)
+            ReleaseDragCursor()
         Catch ex As Exception
             LogsForm_Add(ex.Message & "Button_MouseDown" & sender.name)
         End Try
@@ -241,7 +233,13 @@ Partial Public Class FrmEdit_Sampler
         SelectButton(CType(sender, Button))
     End Sub
 
-    ' A cursor made from an icon handle does not own it, so the handle is released here.
+    ' A cursor made from an icon handle does not own it, so the handle is released with it.
+    Private Sub ReleaseDragCursor()
+        Dim hIcon As IntPtr = dragcursor.Handle
+        dragcursor.Dispose()
+        DestroyIcon(hIcon)
+    End Sub
+
     <System.Runtime.InteropServices.DllImport("user32.dll")>
     Private Shared Function DestroyIcon(hIcon As IntPtr) As Boolean
     End Function
