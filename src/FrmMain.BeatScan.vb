@@ -43,7 +43,7 @@ Partial Public Class FrmMain
             If Loaded_File_Format(nPlayerIndex) = ".MP3" Then
                 DJStudio.DisplayVideoPlayer.GetDuration(nPlayerIndex, cPoint, False)
             Else
-                DJStudio.Video_GetCurrentPosition(nPlayerIndex, cPoint, False)
+                DJStudio.SoundDurationGet(nPlayerIndex, cPoint, False)
             End If
 
             m_nSoundDuration(nPlayerIndex) = cPoint
@@ -140,6 +140,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub ShowBeatVerticalLines(ByVal nPlayerIndex As Integer, ByVal ListBox As ListBox)
         Dim nCount As Integer
+        Dim nLastKept As Integer
         Dim nBeatNumber As Integer
 
         Dim nBeatBase As Long
@@ -181,7 +182,7 @@ Partial Public Class FrmMain
             If Loaded_File_Format(nPlayerIndex) = ".MP3" Then
                 DJStudio.DisplayVideoPlayer.GetDuration(nPlayerIndex, cDuration, False)
             Else
-                DJStudio.Video_GetCurrentPosition(nPlayerIndex, cDuration, False)
+                DJStudio.SoundDurationGet(nPlayerIndex, cDuration, False)
             End If
 
             If (nDivisionBeats > 0) And (cDuration > 0) Then
@@ -202,11 +203,14 @@ Partial Public Class FrmMain
 
                 nCount = 0
                 Do
-                    ' Marks rather than removes, so the indices used by this loop stay valid. It
-                    ' needs at least two entries, otherwise the index throws and the Catch ends
-                    ' the method without drawing.
-                    If (CDbl(ListBox.Items(nCount + 1)) - CDbl(ListBox.Items(nCount))) < (nDivisionBeats - 50) Then
+                    ' Marks rather than removes, so the indices used by this loop stay valid. Each
+                    ' entry is measured from the last unmarked one, nLastKept. It needs at least two
+                    ' entries, otherwise the index throws and the Catch ends the method without
+                    ' drawing.
+                    If (CDbl(ListBox.Items(nCount + 1)) - CDbl(ListBox.Items(nLastKept))) < (nDivisionBeats - 50) Then
                         ListBox.Items(nCount + 1) = "DEL"
+                    Else
+                        nLastKept = nCount + 1
                     End If
 
                     nCount += 1

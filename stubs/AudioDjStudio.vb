@@ -476,11 +476,6 @@ Namespace AudioDjStudio
             SoundDurationGet(CShort(nPlayer), fDuration, bApplyTempo)
         End Sub
 
-        ' The program reads the sound's duration through this one before a beat scan.
-        Public Sub Video_GetCurrentPosition(nPlayer As Integer, ByRef fDuration As Double, bApplyTempo As Boolean)
-            SoundDurationGet(CShort(nPlayer), fDuration, bApplyTempo)
-        End Sub
-
         Public Function GetSoundFileDuration(strPath As String) As Integer
             Return CInt(SoundDecoder.FileDurationMs(strPath))
         End Function

@@ -221,6 +221,9 @@ Public Class DeckJobsTests
                        Dim seen As New List(Of Integer)
                        Assert.True(Player(frm, "Load", wav, False))
                        Pump(Function() frm.Panel_PLAYER1.Enabled AndAlso frm.Label_BPM_PLAYER1.Text <> "")
+                       ' The grid of a WAV track runs to the track's end (8000 ms), not to the playhead.
+                       Dim beats = Function() frm.ListBox_Beats_PLAYER1.Items.Cast(Of Object)().Select(Function(i) CStr(i)).ToArray()
+                       Assert.True(Val(beats().Last()) >= 8000)
                        Assert.True(Player(frm, "Play", "", False))
                        Pump(Function()
                                 Dim lit As Integer = Array.FindIndex(boxes, Function(b) b.BackColor = Color.DodgerBlue)
@@ -239,6 +242,12 @@ Public Class DeckJobsTests
                        Dim pos As Double
                        engine.SoundPositionGet(0S, pos, False)
                        Assert.InRange(pos, beat3, beat3 + 100)
+                       ' Over twenty detected beats: one too close to the beat before it is dropped, and the beats after it are kept.
+                       frm.ListBox_Beats_PLAYER1.Items.Clear()
+                       frm.ListBox_Beats_PLAYER1.Items.AddRange(Enumerable.Range(1, 24).Select(Function(b) CObj(b * 500)).Concat({CObj(1020)}).OrderBy(Function(b) CInt(b)).ToArray())
+                       CallMember(frm, "ShowBeatVerticalLines", 0, frm.ListBox_Beats_PLAYER1)
+                       Assert.Equal({"500_1", "1000_2", "1500_3", "2000_4"}, beats().Take(4))
+                       Assert.Equal(24, beats().Length)
                    End Using
                End Sub)
     End Sub
