@@ -36,13 +36,11 @@ Partial Public Class FrmMain
 
             'Saving Playlist in AudioDJStudio.NET
             If Trim(FileName) <> "" Then
-                ' A return of 0 is treated as success. Any other value shows the error message and
-                ' leaves before the engine table is emptied.
+                ' A return of 0 is treated as success. Any other value shows the error message; the
+                ' engine table is emptied below either way.
                 If DJStudio.PlaylistSaveEx(enumTable.tblPlayList, FileName, PlaylistFormat) = 0 Then
                 Else
                     MyMessageBox(Me, My.Resources.GlobalString.FrmMain_PlayListView_SavePlaylist_CanNotSavePlaylistFile, "", MessageBoxButtons.OK, MessageBoxIcon.Error, Nothing)
-
-                    Exit Sub
                 End If
             Else
                 SaveFileDialog1 = New SaveFileDialog
@@ -76,8 +74,6 @@ Partial Public Class FrmMain
                     If DJStudio.PlaylistSaveEx(enumTable.tblPlayList, SaveFileDialog1.FileName, SaveFileDialog1.FilterIndex - 1) = 0 Then
                     Else
                         MyMessageBox(Me, My.Resources.GlobalString.FrmMain_PlayListView_SavePlaylist_CanNotSavePlaylistFile, "", MessageBoxButtons.OK, MessageBoxIcon.Error, Nothing)
-
-                        Exit Sub
                     End If
                 End If
 

@@ -33,8 +33,9 @@ Partial Module MainModule
     ''' </summary>
     Public Function BytesConvert(ByVal value As String) As String
         Try
-            If value.Contains(".") = True Then
-                value = Replace(value, ".", ",")
+            ' Val reads only "." as the decimal separator, so a culture's "," is turned into one.
+            If value.Contains(",") = True Then
+                value = Replace(value, ",", ".")
             End If
 
             Dim tmp_val As Double = Val(value)

@@ -38,6 +38,7 @@ Public Class PlaylistSamplerTests
                        Assert.Equal({first, second}, Paths(frm))
                        Assert.Equal("list_second", frm.PlaylistView.Items(1).Text)
                        Assert.Equal("2000", frm.PlaylistView.Items(1).SubItems(18).Text)
+                       Assert.StartsWith("172.3 ", frm.PlaylistView.Items(1).SubItems(13).Text)
                        Assert.EndsWith(" 0:00:03", frm.Label_Playlist_TimeInfo.Text)
                        frm.PlaylistView.Items(1).Selected = False
                        frm.PlaylistView.Items(0).Selected = True
@@ -63,8 +64,10 @@ Public Class PlaylistSamplerTests
                    Using frm As FrmMain = ShowEmptyMain()
                        CallMember(frm, "PlayListView_Add", first)
                        CallMember(frm, "PlayListView_Add", second)
+                       ' A save that fails (its folder is missing) leaves nothing behind for the next save.
+                       Assert.True(AnswerModals(frm, DialogResult.OK, Sub() CallMember(frm, "PlayListView_SavePlaylist", Path.Combine(m3u, "missing", "list.m3u"), AudioDjStudio.enumPlayListFormats.PLAYLIST_FORMAT_M3U)))
                        CallMember(frm, "PlayListView_SavePlaylist", m3u, AudioDjStudio.enumPlayListFormats.PLAYLIST_FORMAT_M3U)
-                       Assert.Contains(second, File.ReadAllText(m3u))
+                       Assert.Single(File.ReadAllLines(m3u), second)
                        frm.PlaylistView.Items.Clear()
                        AnswerFileDialog(m3u, AddressOf frm.Button_OpenPlaylist_Playlist.PerformClick)
                        Pump(Function() frm.PlaylistView.Items.Count = 2)
