@@ -144,6 +144,21 @@ Partial Public Class FrmMain
     End Function
     ' ***********************************************************************************
     '
+    '                                   Recorder_SelectedFormat
+    '       
+    ' ***********************************************************************************
+    ' The device's index of the selected input format. UpdateInputFormats leaves out formats
+    ' above 48000 Hz, so the combo position is not the device's index; an entry that names no
+    ' device format ("None", "Enumerating...") keeps its position.
+    Private Function Recorder_SelectedFormat() As Short
+        Dim DeviceNum As Short = CShort(ComboBox_InputDevices.SelectedIndex)
+        For FormatID As Short = 0 To CShort(AudioRecorder.GetInputDeviceFormatCount(DeviceNum) - 1)
+            If AudioRecorder.GetInputDeviceFormatName(DeviceNum, FormatID) = CStr(ComboBox_InputFormats.SelectedItem) Then Return FormatID
+        Next
+        Return CShort(ComboBox_InputFormats.SelectedIndex)
+    End Function
+    ' ***********************************************************************************
+    '
     '                                   ComboBox_InputDevices_SelectedIndexChanged
     '       
     ' ***********************************************************************************
@@ -249,7 +264,7 @@ Partial Public Class FrmMain
             Dim lMaxBitRates As Integer
             Dim i As Integer
             ComboBox_OutputCBR.Items.Clear()
-            lMaxBitRates = AudioRecorder.EncodeFormats.MP3.GetMaxBitRates(CType(ComboBox_InputDevices.SelectedIndex, Integer), CType(ComboBox_InputFormats.SelectedIndex, Integer))
+            lMaxBitRates = AudioRecorder.EncodeFormats.MP3.GetMaxBitRates(CType(ComboBox_InputDevices.SelectedIndex, Integer), Recorder_SelectedFormat())
 
             ' With no bitrates, the CBR list stays empty with no selection.
             If lMaxBitRates <= 0 Then Exit Sub
@@ -257,7 +272,7 @@ Partial Public Class FrmMain
             ComboBox_OutputCBR.Items.Clear()
 
             For i = 0 To lMaxBitRates - 1
-                ComboBox_OutputCBR.Items.Add(AudioRecorder.EncodeFormats.MP3.GetMaxBitRate(CType(ComboBox_InputDevices.SelectedIndex, Integer), CType(ComboBox_InputFormats.SelectedIndex, Integer), i))
+                ComboBox_OutputCBR.Items.Add(AudioRecorder.EncodeFormats.MP3.GetMaxBitRate(CType(ComboBox_InputDevices.SelectedIndex, Integer), Recorder_SelectedFormat(), i))
             Next
 
             ' The first bitrate is selected by default.

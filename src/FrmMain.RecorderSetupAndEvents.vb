@@ -213,11 +213,9 @@ Partial Public Class FrmMain
 
                     Dim Channels As String = AudioRecorder.GetInputDeviceFormatName(CShort(DeviceNum), CShort(FormatID))
 
-                    ' Only formats whose name begins with a number of at most 48000 are listed. A
-                    ' name shorter than six characters makes Substring throw, and a non-numeric
-                    ' start makes CLng throw; either way the whole refresh ends in the Catch
-                    ' below.
-                    If (CLng(Channels.Substring(0, 6))) <= 48000 Then
+                    ' Only formats whose name begins with a number of at most 48000 are listed;
+                    ' Val reads that leading number, e.g. 8000 from "8000 Hz, 16 bits, Mono".
+                    If Val(Channels) <= 48000 Then
                         ComboBox_InputFormats.Items.Add(Channels)
                     End If
 
@@ -417,9 +415,8 @@ Partial Public Class FrmMain
                     ' The selected bitrate item must convert to a number for the CBR setting.
                     AudioRecorder.EncodeFormats.MP3.CBR = CLng(ComboBox_OutputCBR.SelectedItem)
                     AudioRecorder.EncodeFormats.ResampleMode = AudioSoundRecorder.enumResampleModes.Sampling
-                    ' The resample format is the position of the selection in the formats combo
-                    ' box.
-                    AudioRecorder.EncodeFormats.ResampleFormat = CShort(ComboBox_InputFormats.SelectedIndex)
+                    ' The resample format is the device's index of the selected format.
+                    AudioRecorder.EncodeFormats.ResampleFormat = Recorder_SelectedFormat()
 
 
                     ' The history folder is created before the output path is built inside it.

@@ -41,7 +41,7 @@ Partial Public Class FrmSettings
         ComboBox_InputChannels.SelectedIndex = REC_CurrentInputChannel
         For Index As Short = 0 To m_AudioRecorder.GetInputDeviceFormatCount(REC_CurrentInputDevice) - 1
             Dim FormatName As String = m_AudioRecorder.GetInputDeviceFormatName(REC_CurrentInputDevice, Index)
-            If CLng(FormatName.Substring(0, 6)) <= 48000 Then ComboBox_InputFormats.Items.Add(FormatName)
+            If Val(FormatName) <= 48000 Then ComboBox_InputFormats.Items.Add(FormatName)
         Next
         ComboBox_InputFormats.SelectedIndex = ComboBox_InputFormats.Items.Count - 1
         For Index As Integer = 0 To m_AudioRecorder.EncodeFormats.MP3.GetMaxBitRates(REC_CurrentInputDevice, 0) - 1
