@@ -203,13 +203,13 @@ Partial Public Class FrmTag
 
                     ' Text already names the newly chosen entry here, so the two ID3 versions are
                     ' swapped when saving; every other type passes an empty string.
-                    If ComboBox_AvailableTags.Text = "ID3v1" Then
+                    If ComboBox_AvailableTags.Text = My.Resources.GlobalString.FrmTag_AnalyzeTags_ID3v1Tag Then
 
-                        SaveTag("ID3v2")
+                        SaveTag(My.Resources.GlobalString.FrmTag_AnalyzeTags_ID3v2Tag)
 
-                    ElseIf ComboBox_AvailableTags.Text = "ID3v2" Then
+                    ElseIf ComboBox_AvailableTags.Text = My.Resources.GlobalString.FrmTag_AnalyzeTags_ID3v2Tag Then
 
-                        SaveTag("ID3v1")
+                        SaveTag(My.Resources.GlobalString.FrmTag_AnalyzeTags_ID3v1Tag)
 
                     Else
 
