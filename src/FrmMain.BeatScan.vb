@@ -59,15 +59,15 @@ Partial Public Class FrmMain
             DJStudio.Video_StartPlay(nPlayerIndex)
 
         Catch ex As Exception
-            ' Restores the panel so a failed start does not leave it hidden behind the scanning
+            ' Restores the panel so a failed start does not leave it disabled behind the scanning
             ' label.
             Select Case nPlayerIndex
                 Case 0
                     Label_ScanningBPM_PLAYER1.Visible = False
-                    Panel_PLAYER1.Visible = True
+                    Panel_PLAYER1.Enabled = True
                 Case 1
                     Label_ScanningBPM_PLAYER2.Visible = False
-                    Panel_PLAYER2.Visible = True
+                    Panel_PLAYER2.Enabled = True
             End Select
         End Try
     End Sub
