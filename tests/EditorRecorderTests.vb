@@ -120,10 +120,10 @@ Public Class EditorRecorderTests
         RecordFromDeck("editrec_records", False, Sub(frm, recorded, reported)
                                                      Assert.True(reported > 44)
                                                      Assert.Equal(New FileInfo(recorded).Length, reported)
-                                                     ' The size label gives the file's size once captioned: "Size : n.n KB".
+                                                     ' The size label gives the file's size once captioned, to a tenth: "Size : n.n KB".
                                                      Dim text As String = frm.Label_RecSize.Text
                                                      Assert.Matches("^Size : [0-9]+\.[0-9] KB$", text)
-                                                     Assert.InRange(Val(text.Substring(7)), reported / 1024 - 1, reported / 1024)
+                                                     Assert.InRange(Val(text.Substring(7)), reported / 1024 - 0.05, reported / 1024 + 0.05)
                                                  End Sub)
     End Sub
 
