@@ -263,8 +263,9 @@ Partial Public Class FrmMain
         Try
             Dim lMaxBitRates As Integer
             Dim i As Integer
+            Dim FormatID As Short = Recorder_SelectedFormat()
             ComboBox_OutputCBR.Items.Clear()
-            lMaxBitRates = AudioRecorder.EncodeFormats.MP3.GetMaxBitRates(CType(ComboBox_InputDevices.SelectedIndex, Integer), Recorder_SelectedFormat())
+            lMaxBitRates = AudioRecorder.EncodeFormats.MP3.GetMaxBitRates(CType(ComboBox_InputDevices.SelectedIndex, Integer), FormatID)
 
             ' With no bitrates, the CBR list stays empty with no selection.
             If lMaxBitRates <= 0 Then Exit Sub
@@ -272,7 +273,7 @@ Partial Public Class FrmMain
             ComboBox_OutputCBR.Items.Clear()
 
             For i = 0 To lMaxBitRates - 1
-                ComboBox_OutputCBR.Items.Add(AudioRecorder.EncodeFormats.MP3.GetMaxBitRate(CType(ComboBox_InputDevices.SelectedIndex, Integer), Recorder_SelectedFormat(), i))
+                ComboBox_OutputCBR.Items.Add(AudioRecorder.EncodeFormats.MP3.GetMaxBitRate(CType(ComboBox_InputDevices.SelectedIndex, Integer), FormatID, i))
             Next
 
             ' The first bitrate is selected by default.
